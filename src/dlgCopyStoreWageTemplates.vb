@@ -17,7 +17,7 @@ Friend Class dlgCopyStoreWageTemplates
 
         ' Excludes the current store and keeps only stores whose FFWINVersion matches this
         ' store's.
-        Dim Filter As String = "StoreID<>" + MyConverter.Store.StoreID.ToString + " AND FFWINVersion='" + MyStore.ToshibaTec.FFWINVersion + " '"
+        Dim Filter As String = "StoreID<>" + MyConverter.Store.StoreID.ToString + " AND FFWINVersion='" + MyStore.ToshibaTec.FFWINVersion + "'"
         Using StoreProperties As System.Data.DataView = New System.Data.DataView(MyStore.Properties.Table, Filter, "StoreNo", DataViewRowState.CurrentRows)
             For Each Row As DataRowView In StoreProperties
                 Dim myRow As NorroDex.tabStorePropertiesRow = CType(Row.Row, NorroDex.tabStorePropertiesRow)

@@ -168,9 +168,10 @@ Partial Friend Class dlgImport
     ''' During a global call this only raises the cancel flag. The loop stops at the next store and
     ''' the dialog stays open.
     ''' </summary>
-    Private Sub Cancel_Button_Click(sender As Object, e As System.EventArgs) Handles Cancel_Button.Click
+    Private Sub Cancel_Button_Click(sender As Object, e As System.EventArgs) Handles Button_Cancel.Click
         If fGlobalCallInProgress Then
             fCancelGlobalCallInProgress = True
+            Me.DialogResult = System.Windows.Forms.DialogResult.None
             Exit Sub
         End If
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel

@@ -195,7 +195,7 @@ Public Class frmStoreWageData
 
         'exportieren
         Dim RetVal As ToshibaTecWage.ExportWageDataResult = MyStore.ToshibaTec.Wage.ExportWageData(True,
-                                                        Me.ToolStripProgressBar1, 0, 0, False, fUseTaggedOption)
+                                                        Me.ToolStripProgressBar1, False, fUseTaggedOption)
         'Überschriftinformationen neu einsetzen:
         ShowHeaderInfo()
         'Messages

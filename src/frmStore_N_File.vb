@@ -398,6 +398,15 @@ Friend Class frmStore_N_File
 
     End Sub
 
+    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        Me.FitProtocolDocument()
+        Me.MyProtocolDocument.Print()
+    End Sub
+
+    Private Sub btnPageSetup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPageSetup.Click
+        MyProtocolDocument.PageSetup()
+    End Sub
+
     Private Sub btnExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExcel.Click
         Dim blnOK As Boolean = True
         ' This checks the store's full N-File data even when a filter has swapped in a coworker
