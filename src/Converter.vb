@@ -82,8 +82,8 @@ Friend Class Converter
 	End Enum
 	Friend Enum AccountingValueTypeIDs
 		All = 0
-		Goods = 1
-		AddtionalCosts = 2
+		MerchValueOnly = 1
+		NoMerchValueOnly = 2
 	End Enum
 	''' <summary>
 	''' The values are the row IDs in tabAccountingSystems; 3 is not used.
@@ -725,6 +725,7 @@ Friend Class Converter
 		DataSetToFill.AcceptChanges()
 
 		fLoadedSucessfully = True
+		RaiseEvent DataBaseCreated()
 	End Sub
 
 #Region " UndoCreationFunctions() "

@@ -185,7 +185,7 @@ Friend Class Coworker
 
         If MyCurrentCoworkerNo > 0 Then
 
-            Dim wp As ToshibaTecWageProperties = MyStore.ToshibaTec.Wage.WageProperties
+            Dim wp As NorroDex.tabStoreWagePropertiesRow = MyStore.ToshibaTec.Wage.WageProperties
 
             Try
 
@@ -680,7 +680,7 @@ Friend Class Coworker
 
                 If .NFileDate >= Day Then
 
-                    Dim WageProps As ToshibaTecWageProperties = MyStore.ToshibaTec.Wage.WageProperties
+                    Dim WageProps As NorroDex.tabStoreWagePropertiesRow = MyStore.ToshibaTec.Wage.WageProperties
 
                     ' With BookAlways, the first row on or after Day decides, even outside the
                     ' employment dates. Otherwise a Day before the earliest entry or after the

@@ -8,7 +8,6 @@ Imports System.Math
 Imports dekodiUniversal.Tools.DirectoryTools
 Imports dekodiUniversal.Tools.FileTools
 Imports dekodiUniversal.Tools.Strings
-Imports GarriZa.BKData.tabScrFunctions
 Imports GarriZa.Tools
 
 ''' <summary>

@@ -263,6 +263,15 @@ Friend Class Store
     End Get
   End Property
 
+  ''' <summary>
+  ''' A store keeps one cash register, so the list holds ToshibaTec only.
+  ''' </summary>
+  Friend ReadOnly Property AllToshibaTecs() As ToshibaTec()
+    Get
+      Return New ToshibaTec() {MyToshTec}
+    End Get
+  End Property
+
   Friend ReadOnly Property ZalbeVia() As ZalbeVia
     Get
       Return MyZalbeVia
@@ -370,7 +379,7 @@ Friend Class Store
     If MyConverter.AccountingSystem = "Sage Office Line" Or MyConverter.AccountingSystem = "Sage Office Line" Then
       DataSystemFound = True
       If StoreCostCenter.Length > 0 Then
-        If Tools.IsSageCostCenter_Or_Unit_Valid(StoreCostCenter) <> CostCenterCheckResult.Valid Then
+        If Tools.IsSageCostCenter_Or_Unit_Valid(StoreCostCenter) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
           If fShowErrorMsg Then MyConverter.Messenger.Message(502643).Show()
         Else
           Res.IsValid = True

@@ -67,6 +67,25 @@ Friend Class ToshibaTec
         End Get
     End Property
 
+    ''' <summary>
+    ''' A store keeps this one register only, so it is the main register.
+    ''' </summary>
+    Friend Class RegisterProperties
+        Friend Property IsMainCashRegister As Boolean = True
+    End Class
+    Private MyProperties As New RegisterProperties
+    Friend ReadOnly Property Properties() As RegisterProperties
+        Get
+            Return MyProperties
+        End Get
+    End Property
+
+    Friend ReadOnly Property FFWINSystemSettings() As BKData.FFWINSystemSetting
+        Get
+            Return New BKData.FFWINSystemSetting
+        End Get
+    End Property
+
     Friend ReadOnly Property DataProvider() As ToshibaTecDataProvider
 
         Get

@@ -629,7 +629,7 @@ Friend Class ToshibaTecCash
         Using MissingFiles As New DataView(MyConverter.StoresMissingFiles, _
                                      s, "", DataViewRowState.CurrentRows)
             Dim FileName As String
-            Dim BookingDate As DateTime
+            Dim BookingDate As Date
             Dim sDate As String
             Dim FilesList As String
 
@@ -665,7 +665,7 @@ Friend Class ToshibaTecCash
         Dim FoundAccountingAccountsForDetailPositions As Boolean = False
         'Erst die Meldungen, die nur bis FFWIN 2.81 durchlaufen werden, in dieser Version aber noch Fehler produzieren können, wenn es
         'doch noch gefundene Buchungskonten gibt, die aber nicht von Files aufgelöste Positionen beinhalten.
-        If dekodiUniversal.Tools.VersionCompare(MyStore.ToshibaTec.FFWINVersion, "2.8.1") = -1 Then
+        If Tools.VersionCompare(MyStore.ToshibaTec.FFWINVersion, "2.8.1") = -1 Then
             ' VersionCompare returning -1 means the store's FFWIN version is older than 2.8.1.
             For Each Drv As DataRowView In MyCashAccountingTemplates
                 Dim AccountingTemplate As NorroDex.tabStoreCashAccountingTemplatesRow
@@ -694,7 +694,7 @@ Friend Class ToshibaTecCash
         End If
 
         'Jetzt die Meldungen ab FFWIN 2.81 od. 2.82, die sogar dann gemeldet würden, wenn keine Buchungskonten definiert wären.
-        If dekodiUniversal.Tools.VersionCompare(MyStore.ToshibaTec.FFWINVersion, "2.8.1") >= 0 Then
+        If Tools.VersionCompare(MyStore.ToshibaTec.FFWINVersion, "2.8.1") >= 0 Then
 
             Dim HasEntry_LFile As Boolean = True
             Dim HasEntry_RFile As Boolean = True
@@ -1190,7 +1190,7 @@ Friend Class ToshibaTecCash
     ''' exported".
     ''' </summary>
     Friend Sub ClearExportLog()
-        Dim Dummy As DateTime
+        Dim Dummy As Date
 
         If Me.ExportLog IsNot Nothing Then
             With Me.ExportLog
@@ -1591,7 +1591,7 @@ Friend Class ToshibaTecCash
         Public AccountingID As Integer
         Public CashAccountingTemplateID As Integer
         Public Amount As Double
-        Public Bookingdate As DateTime
+        Public Bookingdate As Date
         Public TaxCodeContraAccount As String
         Public TaxKeyContraAccount As String
         Public ContraAccount As Integer
@@ -2708,7 +2708,7 @@ Friend Class ToshibaTecCash
     'Gibt die ID der geschriebenen Buchung zurück, sonst -1.
     Private Function WriteAccountingRow(ByVal AccConvBasic As AccountingConverterBasics, _
                                         ByVal TemplateID As Integer, ByVal fCompress As Boolean, _
-                                        ByVal Amount As Double, ByVal Currency As String, ByVal BookingDate As DateTime, _
+                                        ByVal Amount As Double, ByVal Currency As String, ByVal BookingDate As Date, _
                                         ByVal TaxCodeContraAccount As String, ByVal TaxKeyContraAccount As String, _
                                         ByVal ContraAccount As Integer, _
                                         ByVal TaxKeyAccount As String, ByVal Account As Integer, _
@@ -2750,7 +2750,7 @@ Friend Class ToshibaTecCash
 
         If fNormalRow Then
             'Wenn zum ersten Mal gebucht wird, hier mit dem Buchdatum arbeiten, sonst Monatsletzter.
-            Dim MyDate As DateTime
+            Dim MyDate As Date
             ' The first row of a compressed template is dated on the last day of the current
             ' period at 23:59:59. The string is parsed with the current culture, which must read
             ' the day first.
@@ -2790,7 +2790,7 @@ Friend Class ToshibaTecCash
     ''' </summary>
     Private Function FitBookingText( _
                         ByVal TemplateText As String, _
-                        ByVal Day As DateTime, ByVal DFileName As String) As String
+                        ByVal Day As Date, ByVal DFileName As String) As String
         'und hier wird der Buchungstext auch mit #TAG# und #Datei# umgeschrieben
         Dim ReturnValue, TempText As String
 

@@ -36,7 +36,7 @@ Friend Class ToshibaTecDataProvider
         Public SourceID As Integer
         Public DestID As Integer
     End Structure
-    Friend Structure SFTPParams
+    Friend Class SFTPParams
         Friend Hostname As String
         Friend FTPPort As Integer
         Friend UserName As String
@@ -49,7 +49,7 @@ Friend Class ToshibaTecDataProvider
         Friend ProxyFTPPort As Integer
         Friend ProxyUserName As String
         Friend ProxyPassword As String
-    End Structure
+    End Class
     Friend Enum ToshibaTecMonthlyFileTypes
         ''' <summary>
         ''' Monthly types use 10 to 13 and daily types 1 to 4, so both can share MissingFileType
@@ -136,7 +136,7 @@ Friend Class ToshibaTecDataProvider
         'Values
         Dim Success As Boolean = True
         Dim FetchGlobalFtpParams As Boolean = True
-        Dim RetVal As SFTPParams
+        Dim RetVal As New SFTPParams
         RetVal.Hostname = ""
         RetVal.UserName = ""
         RetVal.PassWord = ""
@@ -290,8 +290,6 @@ Friend Class ToshibaTecDataProvider
         If Success Then
             Return RetVal
         Else
-            ' For a Structure, Nothing is the default value. The caller receives a structure
-            ' with String fields set to Nothing and numbers set to 0, not a null reference.
             Return Nothing
         End If
     End Function
@@ -411,12 +409,12 @@ Friend Class ToshibaTecDataProvider
         End If
     End Sub
     ''' <summary>
-    ''' Removes this store's LoadData call-log rows. AcceptChanges drops them from the table at
+    ''' Removes this store's StoreData call-log rows. AcceptChanges drops them from the table at
     ''' once instead of leaving them marked as Deleted.
     ''' </summary>
     Friend Sub ClearGlobalCallLog()
         Dim dv As New DataView(MyConverter.StoresGlobalCallLog, _
-            "StoreID=" & MyStore.StoreID.ToString & " AND DataType=" & Convert.ToInt32(GlobalCallLogDataTypes.LoadData).ToString, _
+            "StoreID=" & MyStore.StoreID.ToString & " AND DataType=" & Convert.ToInt32(Converter.ImportDataTypes.StoreData).ToString, _
             "", DataViewRowState.CurrentRows)
         If dv IsNot Nothing Then
             For Each drv As DataRowView In dv
@@ -584,7 +582,7 @@ Friend Class ToshibaTecDataProvider
         Return RetVal
     End Function
     ''' <summary>
-    ''' Keeps one call-log row per store for LoadData and appends each message as a new line,
+    ''' Keeps one call-log row per store for StoreData and appends each message as a new line,
     ''' e.g. "A" then "B" gives "A" CrLf "B".
     ''' </summary>
     Friend Sub SetGlobalCallLogEntry(ByVal Value As String)
@@ -592,7 +590,7 @@ Friend Class ToshibaTecDataProvider
             MyGlobalCallLogRow = MyConverter.StoresGlobalCallLog.NewtabStoreGlobalCallLogRow
             With MyGlobalCallLogRow
                 .StoreID = MyStore.StoreID
-                .DataType = ConverterGlobalCallModules.LoadData
+                .DataType = Converter.ImportDataTypes.StoreData
                 .LogText = ""
             End With
             MyConverter.StoresGlobalCallLog.Rows.Add(MyGlobalCallLogRow)
@@ -638,7 +636,7 @@ Friend Class ToshibaTecDataProvider
             If dv.Count > 0 Then
                 MyImportLog = CType(dv(0).Row, NorroDex.tabStoreToshibaTecImportLogRow)
             End If
-            Dim mygcl() As NorroDex.tabStoreGlobalCallLogRow = CType(MyConverter.StoresGlobalCallLog.Select("StoreID=" & MyStore.StoreID.ToString & "AND DataType=" & Convert.ToInt32(ConverterGlobalCallModules.LoadData).ToString), NorroDex.tabStoreGlobalCallLogRow())
+            Dim mygcl() As NorroDex.tabStoreGlobalCallLogRow = CType(MyConverter.StoresGlobalCallLog.Select("StoreID=" & MyStore.StoreID.ToString & "AND DataType=" & Convert.ToInt32(Converter.ImportDataTypes.StoreData).ToString), NorroDex.tabStoreGlobalCallLogRow())
             ' Reset first, so a row from a previously assigned store is never reused.
             MyGlobalCallLogRow = Nothing
             If mygcl IsNot Nothing Then
@@ -2317,4 +2315,19 @@ Friend Class ToshibaTecDataProvider
         Return RetInfo
     End Function
 
+End Class
+
+''' <summary>
+''' The MissingFileType codes of tabStoreMissingFiles that the cash conversion asks for, as
+''' ToshibaTecDataProvider writes them. No reader writes coupon rows, so Coupons and
+''' PreviousPeriodCoupons have codes of their own that no row carries.
+''' </summary>
+Friend Class DataProviding
+    Friend Enum MissingFileType
+        Petty = ToshibaTecDataProvider.ToshibaTecDailyFileTypes.KFile
+        Coupons = 20
+        PreviousPeriodCoupons = 21
+        L_File = ToshibaTecDataProvider.ToshibaTecMonthlyFileTypes.LFile
+        R_File = ToshibaTecDataProvider.ToshibaTecMonthlyFileTypes.RFile
+    End Enum
 End Class

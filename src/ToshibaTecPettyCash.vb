@@ -79,6 +79,10 @@ Friend Class ToshibaTecPettyCash
     Advance = 1
   End Enum 'AFileRecordTypesWage
 
+  ''' <summary>Namen der K-Datei für Meldungen; K__File ist das Muster der Tagesdateien, die ReadKFiles liest.</summary>
+  Friend Const KFile As String = "K-File"
+  Friend Const K__File As String = "K???????.X??"
+
 #End Region 'ExportPettyCash
 
 #End Region 'Klassendeklarationen und Flags

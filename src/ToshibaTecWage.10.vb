@@ -23,6 +23,17 @@ Partial Friend Class ToshibaTecWage
         PersNoStoreAutoExtract = 6
     End Enum
 
+    ''' <summary>
+    ''' The MissingFileType codes of tabStoreMissingFiles that the wage conversion asks for, as
+    ''' ToshibaTecDataProvider writes them. The petty-cash check lists days, so it looks at the
+    ''' daily K-files (cash differences).
+    ''' </summary>
+    Friend Enum StoreMissingFileTypeValues
+        Eintrag_K_File = ToshibaTecDataProvider.ToshibaTecDailyFileTypes.KFile
+        Eintrag_L_File = ToshibaTecDataProvider.ToshibaTecMonthlyFileTypes.LFile
+        Eintrag_Handkasse_prüfen = ToshibaTecDataProvider.ToshibaTecDailyFileTypes.KFile
+    End Enum
+
     Friend Structure ExportWageDataResult
         Dim fSucceeded As Boolean
         Dim ExportFileName As String

@@ -10,7 +10,7 @@ Public Class Update_17_7_1_To_18_1_1
     ''' Rewrites the XML file in place as version 18.1.1 and returns the backup path. The backup is
     ''' taken before the file is read.
     ''' </summary>
-    Friend Function Update_17_7_1_To_18_1_1(ByVal DatabaseFileName As String) As String
+    Friend Function Update_170_2_PublicFields_To_18_1_1_PrivateFields(ByVal DatabaseFileName As String) As String
 
         Dim BackupPath As String = ""
         BackupPath = _Converter.BackupDataBase(DatabaseFileName, _

@@ -6,7 +6,7 @@ Friend Class Update_18_4_1_To_19_5_1
         _Converter = Converter
     End Sub
 
-    Friend Function Update_18_4_1_To_19_5_1(ByVal DatabaseFileName As String) As String
+    Friend Function Update(ByVal DatabaseFileName As String) As String
 
         Dim BackupPath As String = _Converter.BackupDataBase(DatabaseFileName, _
                                                              "GarriZaData_18_4_1_To_19_5_1.XML")

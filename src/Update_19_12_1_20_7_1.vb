@@ -6,7 +6,7 @@ Class Update_19_12_1_20_7_1
         _Converter = Converter
     End Sub
 
-    Friend Function Update_19_12_1_20_7_1(ByVal DataBaseFileName As String) As String
+    Friend Function Update(ByVal DataBaseFileName As String) As String
 
         Dim BackupPath As String = _Converter.BackupDataBase(DataBaseFileName,
                                                   "GarriZaData_19_12_1_To_20_7_1.XML")

@@ -6,7 +6,7 @@ Friend Class Update_19_5_1_To_19_12_1
         _Converter = Converter
     End Sub
 
-    Friend Function Update_19_5_1_To_19_12_1(ByVal DatabaseFileName As String) As String
+    Friend Function Update(ByVal DatabaseFileName As String) As String
 
         Dim BackupPath As String = ""
         BackupPath = _Converter.BackupDataBase(DatabaseFileName, _

@@ -10,7 +10,7 @@ Class Update_20_7_1_20_9_1
     ''' No data changes here; only the version moves to 20.9.1. A backup is still made, as in every
     ''' other step.
     ''' </summary>
-    Friend Function Update_20_7_1_20_9_1(ByVal dataBaseFileName As String) As String
+    Friend Function Update(ByVal dataBaseFileName As String) As String
 
         Dim BackupPath As String = _Converter.BackupDataBase(dataBaseFileName,
                                                   "GarriZaData_20_7_1_To_20_9_1.XML")

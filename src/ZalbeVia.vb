@@ -138,7 +138,7 @@ Friend Class ZalbeVia
             Dim CallLogRows() As NorroDex.tabStoreGlobalCallLogRow = _
                 MyConverter.StoresGlobalCallLog.Select("StoreID=" & MyStore.StoreID.ToString & _
                                                        " AND DataType=" & _
-                                                       Convert.ToInt32(Converter.GlobalCallLogDataTypeID.ZalbeVia).ToString)
+                                                       Convert.ToInt32(Converter.ImportDataTypes.ZalbeViaData).ToString)
             ' The global call log row may be missing. It stays Nothing here and is created by
             ' SetGlobalCallLogEntry on the first entry.
             MyGlobalCallLogRow = Nothing
@@ -412,7 +412,7 @@ Friend Class ZalbeVia
 
         Dim View As DataView = New DataView(MyConverter.StoresGlobalCallLog, _
                                             "StoreID=" & MyStore.StoreID.ToString & _
-                                            " AND DataType=" & Convert.ToInt32(Converter.GlobalCallLogDataTypeID.ZalbeVia).ToString, _
+                                            " AND DataType=" & Convert.ToInt32(Converter.ImportDataTypes.ZalbeViaData).ToString, _
                                             "", DataViewRowState.CurrentRows)
 
         If Not (View Is Nothing) Then
@@ -827,7 +827,7 @@ Friend Class ZalbeVia
             MyGlobalCallLogRow = MyConverter.StoresGlobalCallLog.NewtabStoreGlobalCallLogRow
             With MyGlobalCallLogRow
                 .StoreID = MyStore.StoreID
-                .DataType = Converter.GlobalCallLogDataTypeID.ZalbeVia
+                .DataType = Converter.ImportDataTypes.ZalbeViaData
                 .LogText = ""
             End With
             MyConverter.StoresGlobalCallLog.Rows.Add(MyGlobalCallLogRow)
@@ -1832,9 +1832,9 @@ Friend Class ZalbeVia
                                         ' amount; the name of the variable does not change
                                         ' this.
                                         Select Case TranscodeRow.BookingAmountTypeID
-                                            Case Converter.AccountingAmountTypeIDs.Brut
+                                            Case ZalbeVia.BookAmountTypeBrutID
                                                 AmountBrut = CDec(InvoiceAccount.Item("AmountBrut"))
-                                            Case Converter.AccountingAmountTypeIDs.Net
+                                            Case ZalbeVia.BookAmountTypeNetID
                                                 AmountBrut = CDec(InvoiceAccount.Item("AmountNet"))
                                         End Select
                                         TranscodeDestAccount = CInt(TranscodeRow.Item("TaxKeyAccount"))
@@ -2304,7 +2304,7 @@ Friend Class ZalbeVia
                             'Ohne Belege
 
                             If MyConverter.GeneralProperties.AccountingExportFormatID = _
-                                Converter.AccountingExportFormats.DatevREWE_PV Then
+                                Converter.AccountingExportFormatIDs.DatevPV Then
 
                                 Dim CreateDatevReweFileResult As AccountingExportConverter.CreateDatevReweFileResult = _
                                     MyAccountingExportConverter.CreateDatevReweFilePV(ExpAccountingDataView, _
@@ -2322,7 +2322,7 @@ Friend Class ZalbeVia
                             End If
 
                             If MyConverter.GeneralProperties.AccountingExportFormatID = _
-                                Converter.AccountingExportFormats.DatevREWE_CSV Then
+                                Converter.AccountingExportFormatIDs.DatevCSV Then
 
                                 Dim CreateDatevReweFileResult As AccountingExportConverter.CreateDatevReweFileResult = _
                                     MyAccountingExportConverter.CreateDatevReweFileCSV(ExpAccountingDataView, _
@@ -2452,12 +2452,12 @@ Friend Class ZalbeVia
 
         Select Case VATTypeID
 
-            Case Converter.VATTypeIDs.NoVAT
+            Case Converter.VATTypeID.NoVATID
                 If fIsImpersonalAccount Then
                     VatKey = "40"
                 End If
 
-            Case Converter.VATTypeIDs.FullVat
+            Case Converter.VATTypeID.FullVatID
 
                 If Not fIsImpersonalAccount Then
 
@@ -2473,7 +2473,7 @@ Friend Class ZalbeVia
 
                 End If
 
-            Case Converter.VATTypeIDs.RedVat
+            Case Converter.VATTypeID.RedVATID
                 If Not fIsImpersonalAccount Then
 
                     Select Case MyConverter.AccountingSystem

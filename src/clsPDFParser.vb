@@ -687,6 +687,7 @@ Friend Class clsPDFParser
         PeriodErr
         Store_NrErr
         InvoiceNoDuplicateErr
+        Init = -1
     End Enum
 
     Friend Structure ParseErrorLog

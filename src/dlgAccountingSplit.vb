@@ -463,7 +463,7 @@ Class dlgAccountingSplit
                         MessageToShow = 318
                     Case Tools.IsNumericValueValidResult.OutOfRange
                         MessageToShow = 317
-                    Case Tools.IsNumericValueValidResult.IsValid
+                    Case Tools.IsNumericValueValidResult.Ok
                         Dim tmpAccount As String = dgc.EditedFormattedValue.ToString.Trim
                         If Me.MyConverter.AccountingSystem = "Datev Kanzlei-Rewe" Then
                             With Me.MyStore.AccountingProperties

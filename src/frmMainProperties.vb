@@ -119,7 +119,7 @@ Public Class frmMainProperties
         frmProgress.AutocloseWhenComplete = True
         frmProgress.UseTimer(0, 300)
         frmProgress.Show()
-        If (Not SFTPParams Is Nothing) Then
+        If (Not SFTPParams.Hostname Is Nothing) Then
             Try
                 MyStore.ToshibaTec.DataProvider.sFTPTest(SFTPParams)
                 frmProgress.Close()

@@ -33,7 +33,7 @@ Public Class frmStoreAccountingDataProtocol
             Me.MyConverter = Value
             Me.MyStore = Me.MyConverter.Store
             ' Any other data type leaves the print document without a source or title.
-            If Me.CurrentDataType = GarriZa.Converter.AccountingDataTypes.ToshibaTecSalesData Then
+            If Me.CurrentDataType = GarriZa.Converter.AccountingDataTypes.CashData Then
                 ' Cash data has no key column, while invoices are keyed by InvoiceID.
                 Me.MyProtocolDocument.DataSource(Me.MyStore.ToshibaTec.Cash.D_T_FileDataConversionProtocol, "", "ProtocolText")
                 Me.MyProtocolDocument.Size = Me.Bounds
@@ -81,7 +81,7 @@ Public Class frmStoreAccountingDataProtocol
                 .AutoGenerateColumns = False
                 .AllowUserToAddRows = False
                 .AllowUserToDeleteRows = False
-                If Me.CurrentDataType = GarriZa.Converter.AccountingDataTypes.ToshibaTecSalesData Then
+                If Me.CurrentDataType = GarriZa.Converter.AccountingDataTypes.CashData Then
                     .DataSource = Me.MyStore.ToshibaTec.Cash.D_T_FileDataConversionProtocol
                     Me.Text = "Protokoll Konvertierung Kassendaten Store " & Me.MyStore.StoreNo.ToString
                 End If

@@ -244,7 +244,7 @@ Friend Class frmStoreCashAccountingKeycodes
                     Case Tools.IsNumericValueValidResult.ContentsInvalidChars
                         inError = 502435
                 End Select
-                If result = Tools.IsNumericValueValidResult.Valid Then
+                If result = Tools.IsNumericValueValidResult.Ok Then
                     ' prüfen ob Zahl mit Id-Länge+1 überschritten wird
                     Dim _temp As String = dgc.EditedFormattedValue.ToString.Trim
                     If MyConverter.AccountingSystem = "Datev Kanzlei-Rewe" Then

@@ -1032,7 +1032,7 @@ Friend Class frmStoreCashAccountingProperties
                 Select Case MyConverter.AccountingSystem
                     Case "Datev Kanzlei-Rewe"
                         Select Case IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case IsCostCenterOrUnitValidResult.IsTooSmall, IsCostCenterOrUnitValidResult.IsTooLarge
+                            Case IsCostCenterOrUnitValidResult.OutOfRange
                                 iRc = 277 'Die Kostenstelle kann maximal 3 Stellen umfassen"
                             Case IsCostCenterOrUnitValidResult.IsZero
                                 iRc = 276 'Die Kostenstelle muss mindestens eine Stelle umfassen."
@@ -1065,7 +1065,7 @@ Friend Class frmStoreCashAccountingProperties
                 Select Case MyConverter.AccountingSystem
                     Case "Datev Kanzlei-Rewe"
                         Select Case IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case IsCostCenterOrUnitValidResult.IsTooSmall, IsCostCenterOrUnitValidResult.IsTooLarge
+                            Case IsCostCenterOrUnitValidResult.OutOfRange
                                 iRc = 502692 'Der Kostenträger kann maximal 9 Stellen umfassen"
                             Case IsCostCenterOrUnitValidResult.IsZero
                                 iRc = 502691 'Der Kostenträger muss mindestens eine Stelle umfassen."

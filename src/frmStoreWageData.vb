@@ -1570,7 +1570,7 @@ Public Class frmStoreWageData
                                 errNo = 346
                         End Select
                     Case "Sage Office Line"
-                        If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsSageCostCenterResult.IsValid Then
+                        If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
                             errNo = 502650
                         End If
                 End Select
@@ -1598,7 +1598,7 @@ Public Class frmStoreWageData
                                 errNo = 502694
                         End Select
                     Case "Sage Office Line"
-                        If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsSageCostCenterResult.IsValid Then
+                        If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
                             errNo = 502650
                         End If
                 End Select

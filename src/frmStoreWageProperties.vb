@@ -1615,7 +1615,7 @@ Public Class frmStoreWageProperties
                 Select Case MyConverter.AccountingSystem
                     Case "Datev Kanzlei-Rewe"
                         Select Case Tools.IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case Tools.IsCostCenterOrUnitValidResult.ContainsInvalidChars, Tools.IsCostCenterOrUnitValidResult.ContainsInvalidLength
+                            Case Tools.IsCostCenterOrUnitValidResult.ContentsInvalidChars, Tools.IsCostCenterOrUnitValidResult.OutOfRange
                                 MyError = 277
                             Case Tools.IsCostCenterOrUnitValidResult.IsZero
                                 MyError = 276
@@ -1634,7 +1634,7 @@ Public Class frmStoreWageProperties
                         End Select
                     Case "Sage Office Line"
                         Select Case Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case Tools.IsCostCenterOrUnitValidResult.IsValid
+                            Case Tools.IsCostCenterOrUnitValidResult.Ok
                             Case Else
                                 MyError = 502650
                         End Select
@@ -1649,7 +1649,7 @@ Public Class frmStoreWageProperties
                 Select Case MyConverter.AccountingSystem
                     Case "Datev Kanzlei-Rewe"
                         Select Case Tools.IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case Tools.IsCostCenterOrUnitValidResult.ContainsInvalidChars, Tools.IsCostCenterOrUnitValidResult.ContainsInvalidLength
+                            Case Tools.IsCostCenterOrUnitValidResult.ContentsInvalidChars, Tools.IsCostCenterOrUnitValidResult.OutOfRange
                                 MyError = 502692
                             Case Tools.IsCostCenterOrUnitValidResult.IsZero
                                 MyError = 502691
@@ -1666,7 +1666,7 @@ Public Class frmStoreWageProperties
                         End Select
                     Case "Sage Office Line"
                         Select Case Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case Tools.IsCostCenterOrUnitValidResult.IsValid
+                            Case Tools.IsCostCenterOrUnitValidResult.Ok
                             Case Else
                                 MyError = 502651
                         End Select

@@ -434,9 +434,9 @@ Public Class frmStore_A_File
                      & " AND No=" _
                      & PersNoImport.ToString _
                      & " AND (RecordType=" _
-                     & Convert.ToInt32(PettyCashRecordTypes.Wage).ToString _
+                     & Convert.ToInt32(ToshibaTecPettyCash.AFileRecordTypesWage.Wage).ToString _
                      & " OR RecordType=" _
-                     & Convert.ToInt32(PettyCashRecordTypes.Advance).ToString _
+                     & Convert.ToInt32(ToshibaTecPettyCash.AFileRecordTypesWage.Advance).ToString _
                      & ")"
             ' aktuellen displayed Filter
             MyCurrentFilterText = "Pers.-Nr. Store: " _

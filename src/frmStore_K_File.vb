@@ -245,8 +245,8 @@ Public Class frmStore_K_File
 
             'Nachfrage beim Anwender
             Dim caption As String = "Datei " & _
-                                  PettyCash.KFile & " bzw. " & _
-                                  PettyCash.K__File & " " & _
+                                  ToshibaTecPettyCash.KFile & " bzw. " & _
+                                  ToshibaTecPettyCash.K__File & " " & _
                                   "im Store-Verz."
             Dim messagetext As String = " Möchten Sie alle Store-Dateien aktualisieren? (Die Netzwerkverbindung ist ggf. eingeschränkt oder unterbrochen?)"
             If MessageBox.Show(messagetext, caption, _

@@ -416,7 +416,7 @@ Friend Class frmStore_N_File
         End If
         If blnOK Then
             Try
-                Call DataGridViewToExcel(Me.DataGridView1)
+                Call DataGridViewToExcel(Me.DataGridView1, True)
             Catch ex As Exception
                 ' Export errors are reported to the user with the stack trace instead of being
                 ' passed on.
