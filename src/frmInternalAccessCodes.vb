@@ -12,7 +12,7 @@ Public Class frmInternalAccessCodes
     Private Sub frmInternalAccessCodes_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
         Dim FTPParams As ToshibaTecDataProvider.SFTPParams
         FTPParams = MyConverter.Store.ToshibaTec.DataProvider.GetFTPParams(True)
-        If FTPParams.Hostname Is Nothing Then
+        If FTPParams Is Nothing Then
             Me.Close()
             Exit Sub
         End If

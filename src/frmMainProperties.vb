@@ -110,6 +110,8 @@ Public Class frmMainProperties
         ' Commits pending edits of the options row before the SFTP parameters are read.
         MyGeneralProperties.AcceptChanges()
         Dim SFTPParams As ToshibaTecDataProvider.SFTPParams = MyStore.ToshibaTec.DataProvider.GetFTPParams(True)
+        ' GetFTPParams has shown its message already; the progress text below needs the host.
+        If SFTPParams Is Nothing Then Exit Sub
         Dim frmProgress As New frmProgress
         frmProgress.ProcesName = "SFTP - Test"
         frmProgress.CurrentStepName = "Verbindungsaufbau SFTP-Server " & SFTPParams.Hostname & " ..."
@@ -119,7 +121,7 @@ Public Class frmMainProperties
         frmProgress.AutocloseWhenComplete = True
         frmProgress.UseTimer(0, 300)
         frmProgress.Show()
-        If (Not SFTPParams.Hostname Is Nothing) Then
+        If (Not SFTPParams Is Nothing) Then
             Try
                 MyStore.ToshibaTec.DataProvider.sFTPTest(SFTPParams)
                 frmProgress.Close()

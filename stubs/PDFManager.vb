@@ -10,8 +10,6 @@ Namespace ixnoviaPDFManager
   Public Class ixnoviaPDFManager
     Implements IDisposable
 
-    Private ReadOnly MyPDFs As New List(Of PDF)
-
     Public Sub New()
     End Sub
 
@@ -23,12 +21,11 @@ Namespace ixnoviaPDFManager
           NewPDF.Pages.Add(New PDFPage(Page.GetWords()))
         Next
       End Using
-      MyPDFs.Add(NewPDF)
       Return NewPDF
     End Function
 
+    ''' <summary>Nothing is held open: AddPDF closes each file.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-      MyPDFs.Clear()
     End Sub
 
   End Class

@@ -1,7 +1,8 @@
 ' Replaces ixnoviaUniversal.xmlDBManager, the maker's XML "database" manager: a working replacement on System.Data.
 ' It keeps one DataSet in <data folder>\<BaseName> (written with an inline schema, read with or without one) and takes
-' a single-user lock on <data folder>\<LockFileName>: the file is opened with FileShare.None (seen within one process)
-' and one byte of it is locked (seen by other processes under Mono too). The file stays; only the lock goes.
+' a single-user lock on <data folder>\<LockFileName>: the file is opened with FileShare.None and one byte of it is
+' locked (seen by other processes under Mono too). Within one process the held lock files are kept in a list, because
+' under Mono a second open of the file, even a refused one, drops the byte lock. The file stays; only the lock goes.
 ' The data folder is kept
 '   - in the ini file IniFilePath (GarriZaXMLDB.ini beside the exe), a plain format of our own, one line:
 '       DataPath=<folder>
@@ -84,6 +85,8 @@ Namespace ixnoviaUniversal
     Private ReadOnly MyUpdate As UpdateDataBaseCallback
     Private MyDataPath As String = ""
     Private MyLock As FileStream = Nothing
+    Private MyLockFile As String = ""
+    Private Shared ReadOnly HeldLockFiles As New List(Of String)
     Private MyIsReadonly As Boolean = False
 
     Public Property EnableProgressForms As Boolean
@@ -167,6 +170,7 @@ Namespace ixnoviaUniversal
           End If
           MyDataSet.Clear()
           MyDataSet.ReadXml(DataBaseFileName, XmlReadMode.IgnoreSchema)
+          MyDataSet.AcceptChanges()
         End If
       Catch
         Unlock()
@@ -202,8 +206,11 @@ Namespace ixnoviaUniversal
     End Sub
 
     Private Sub Lock()
-      Dim LockFile As String = Path.Combine(MyDataPath, MyLockFileName)
+      Dim LockFile As String = Path.GetFullPath(Path.Combine(MyDataPath, MyLockFileName))
       Try
+        If HeldLockFiles.Contains(LockFile) Then
+          Throw New IOException("Die Datei " & LockFile & " ist in diesem Programm bereits gesperrt.")
+        End If
         MyLock = New FileStream(LockFile, FileMode.OpenOrCreate, FileAccess.ReadWrite, FileShare.None)
         Try
           MyLock.Lock(0, 1)
@@ -212,6 +219,8 @@ Namespace ixnoviaUniversal
           MyLock = Nothing
           Throw
         End Try
+        MyLockFile = LockFile
+        HeldLockFiles.Add(LockFile)
         MyIsReadonly = False
       Catch ex As IOException When File.Exists(LockFile)
         ' Sharing or lock violation: another instance holds the database.
@@ -234,6 +243,7 @@ Namespace ixnoviaUniversal
       MyLock.Unlock(0, 1)
       MyLock.Close()
       MyLock = Nothing
+      HeldLockFiles.Remove(MyLockFile)
     End Sub
 
     Private Function ReadDataPath() As String
