@@ -390,4 +390,38 @@ Partial Public Class NorroDex
         
     End Class
     
+    ''' <summary>
+    ''' IDs of the tabDataSupportTypes rows that Converter.CreateDataBase writes (0 "SFTP", 1 "Manuell").
+    ''' </summary>
+    Friend Enum DataSupportTypeIDs
+        SFTP = 0
+        Stick = 1
+    End Enum
+    
+    ''' <summary>
+    ''' Message numbers in GarriZaMsgs.XML for the import dialog (dlgImport).
+    ''' </summary>
+    Friend Enum InfoTexts
+        Error_Gloabel_Call_Error = 502801
+        Error_Licence_Expired = 502802
+        Hint_FFW_mode_with_Mobile_impoct = 502803
+        Info_Abruf_successful_Beschäftigungsart_added = 502804
+        Info_Abruf_successful_Beschäftigungsart_added_Datev = 502805
+        Info_Data_selct_for_import_sourceData = 502806
+        Info_GlobalCall_Data_select_for_import_sourceData = 502807
+        Info_GlobalCall_notPossible_only_1_FFW_store = 502808
+        Info_GlobalCall_successful = 502809
+        Info_GlobalCall_successful_Versions_changed = 502810
+        Info_Global_Call_Errors = 502811
+        Info_Global_Call_Transfer_failed = 502812
+        Info_Global_Call_canceld = 502813
+        Info_ImportStoreData_Successful = 502814
+        Info_Import_SingleStoreData_successful_Delim_required = 502815
+        Info_Import_SingleStore_successful = 502816
+        Info_Import_sourceData_now = 502817
+        Info_Period_Changed = 502818
+        Info_Start_Import_All_Stores = 502819
+        Info_ZalbeVia_Import_start = 502820
+    End Enum
+    
 End Class

@@ -88,7 +88,7 @@ Partial Friend Class frmStoreWageTemplateModeOfEmploymentMapping
         MySelection.AcceptChanges()
 
         With Me.DataGridView1
-            .DataSource = ""
+            .DataSource = Nothing
             .Columns.Clear()
             ' Set before binding so only the columns below appear.
             .AutoGenerateColumns = False

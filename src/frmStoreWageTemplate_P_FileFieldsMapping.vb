@@ -87,7 +87,7 @@ Partial Friend Class frmStoreWageTemplate_P_FileFieldsMapping
         MySelection.AcceptChanges()
 
         With Me.DataGridView1
-            .DataSource = ""
+            .DataSource = Nothing
             .Columns.Clear()
             ' Set before binding so only the columns below appear.
             .AutoGenerateColumns = False

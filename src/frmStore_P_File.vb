@@ -56,7 +56,7 @@ Partial Friend Class frmStore_P_File
 
             With Me.DataGridView1
                 .AutoGenerateColumns = False
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 .MultiSelect = False
                 .DataSource = Me.MyCurrentView
