@@ -63,7 +63,7 @@ Public Class dlgExclude_P_FileFields
         With Me.DataGridView1
             ' Detaching the old source first lets the columns be cleared and rebuilt from an empty
             ' grid.
-            .DataSource = ""
+            .DataSource = Nothing
 
             .Columns.Clear()
 

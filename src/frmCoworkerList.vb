@@ -50,7 +50,7 @@ Public Class frmCoworkerList
                 ' Only the columns added below appear. Clearing the source and the columns first
                 ' drops any earlier binding before the view is bound.
                 .AutoGenerateColumns = False
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 .MultiSelect = False
                 .DataSource = MyCoworkers

@@ -284,7 +284,7 @@ Friend Class frmStoreAccountingData
                 .AutoGenerateColumns = False
                 ' The grid is unbound first so that Columns.Clear can remove the columns of the
                 ' previous build.
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 .MultiSelect = False
             End With

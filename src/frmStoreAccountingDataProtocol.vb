@@ -76,7 +76,7 @@ Public Class frmStoreAccountingDataProtocol
             With Me.DataGridView1
                 ' Clearing the source and columns first means a rebind does not keep columns left
                 ' from an earlier source.
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 .AutoGenerateColumns = False
                 .AllowUserToAddRows = False

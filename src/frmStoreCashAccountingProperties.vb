@@ -234,7 +234,7 @@ Friend Class frmStoreCashAccountingProperties
                 ' Unbinding and clearing the columns lets the set of columns follow the current
                 ' accounting system and the store's cost center setting. The columns appear in the
                 ' order they are added.
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 .AutoGenerateColumns = False
                 .DataSource = MyCashAccountingTemplates

@@ -509,7 +509,7 @@ Public Class frmStoreWageData
                 .AutoGenerateColumns = False
                 ' The grid is unbound first so that Columns.Clear can remove the columns of the
                 ' previous build.
-                .DataSource = ""
+                .DataSource = Nothing
                 'Spalten entfernen
                 .Columns.Clear()
                 'Datensätze pro Eingabe auf einen festlegen

@@ -100,7 +100,7 @@ Friend Class frmStoreWageDataProtoCol
 
                 ' Detaching the old source first lets the columns be cleared and rebuilt for the
                 ' new binding.
-                .DataSource = ""
+                .DataSource = Nothing
                 ' Set before binding so only the ProtocolText column is shown, not one column per
                 ' table field.
                 .AutoGenerateColumns = False

@@ -67,7 +67,7 @@ Partial Friend Class frmStoreWagePettyMapping
 
             With Me.DataGridView1
 
-                .DataSource = ""
+                .DataSource = Nothing
                 ' The columns are cleared first, so the existence checks below always add every
                 ' column again.
                 .Columns.Clear()

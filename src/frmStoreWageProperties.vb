@@ -359,7 +359,7 @@ Public Class frmStoreWageProperties
                 ' The columns are removed here, so every column below is built anew on each call.
                 ' The columns match the wage system, the accounting system and the cost-center
                 ' setting of the store shown now.
-                .DataSource = ""                ' eine evt. vorhandene Bindung lösen
+                .DataSource = Nothing                ' eine evt. vorhandene Bindung lösen
                 .Columns.Clear()
                 ' Set before the new DataSource, otherwise binding would add a column for every
                 ' field of the template table.

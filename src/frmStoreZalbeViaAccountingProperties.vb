@@ -265,8 +265,8 @@ Friend Class frmStoreZalbeViaAccountingProperties
         Dim fIsFormValid As Boolean = Control Is Nothing
         Dim fShowMsg As Boolean = Me.Visible And Not fIsFormValid
 
-        ' A blink rate of 0 keeps the error icons steady.
-        MyErrorProviderHeader.BlinkRate = 0
+        ' The error icons stay steady.
+        MyErrorProviderHeader.BlinkStyle = ErrorBlinkStyle.NeverBlink
 
         ' Empty paths are accepted (the general paths apply then); a given one must exist.
         If fIsFormValid OrElse Control Is txtExportPath Then

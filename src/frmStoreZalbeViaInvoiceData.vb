@@ -87,7 +87,7 @@ Friend Class frmStoreZalbeViaInvoiceData
                 ' The old source is dropped and all columns are cleared, so every Shown rebuilds
                 ' the grid from scratch. Without this, columns from the previous store would
                 ' remain.
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
 
                 .MultiSelect = False
@@ -269,7 +269,7 @@ Friend Class frmStoreZalbeViaInvoiceData
                 'Grundeinstellungen, Quelle und Reset aller Spalten
                 With DataGridView2
                     .AutoGenerateColumns = False
-                    .DataSource = ""
+                    .DataSource = Nothing
                     .Columns.Clear()
                     ' Columns are cleared and rebuilt on every row change in DataGridView1, so the
                     ' checks below always find them missing.

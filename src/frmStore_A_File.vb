@@ -87,7 +87,7 @@ Public Class frmStore_A_File
                 .AutoGenerateColumns = False
                 ' Unbinding and clearing first means the existence checks below always find no
                 ' columns and each column is added fresh.
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 ' MultiSelect=False
                 .MultiSelect = False

@@ -53,7 +53,7 @@ Public Class frmStore_D_T_File
             ' The old source and columns are dropped first, so each Shown rebinds to whatever
             ' MyCurrentView holds now. With AutoGenerateColumns off, only the columns added below
             ' appear.
-            .DataSource = ""
+            .DataSource = Nothing
             .Columns.Clear()
             .MultiSelect = False
             .DataSource = MyCurrentView

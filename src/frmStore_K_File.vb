@@ -55,7 +55,7 @@ Public Class frmStore_K_File
                     ' The binding is dropped and the columns are cleared, so each rebuild starts
                     ' from nothing. With AutoGenerateColumns off, only the columns added below
                     ' appear.
-                    .DataSource = ""
+                    .DataSource = Nothing
                     .Columns.Clear()
 
                     .MultiSelect = False

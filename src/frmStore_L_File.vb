@@ -61,7 +61,7 @@ Public Class frmStore_L_File
                 ' Only the columns added below appear, in the order they are added. Each one binds
                 ' to a view column through DataPropertyName.
                 .AutoGenerateColumns = False
-                .DataSource = ""
+                .DataSource = Nothing
                 .Columns.Clear()
                 .MultiSelect = False
 

@@ -58,7 +58,7 @@ Friend Class frmStore_N_File
                 ' Only the columns added below appear, in this order. A field of the view that is
                 ' not listed stays hidden.
                 .AutoGenerateColumns = False
-                .DataSource = ""
+                .DataSource = Nothing
                 ' All columns are removed before binding, so every call rebuilds the full column
                 ' set.
                 .Columns.Clear()

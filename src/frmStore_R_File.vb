@@ -42,7 +42,7 @@ Public Class frmStore_R_File
 				.AutoGenerateColumns = False
 				' Unbinds before Columns.Clear, so a repeated Shown starts from an empty column
 				' set.
-				.DataSource = ""
+				.DataSource = Nothing
 				.Columns.Clear()
 				.MultiSelect = False
 				'=====================================================================
