@@ -1243,7 +1243,7 @@ Friend Class ToshibaTecCash
         If (MyStore.CurrentPeriodYear = 0 Or MyStore.CurrentPeriodMonth = 0) Then
             ReturnValue = False
             If fShowErrMsg Then
-                MyConverter.Messenger.Message(289).Show()
+                MyConverter.Messenger.Message(145).Show()
             End If
             ReturnValue = False
         End If

@@ -497,7 +497,7 @@ Public Class frmMainProperties
         ' Message boxes appear only when a single control is checked on a visible form. A full
         ' check only sets error icons.
         If Not (Me.Visible) Or CheckAll Then fShowMsg = False
-        MyErrorProvider.BlinkRate = 0
+        MyErrorProvider.BlinkStyle = ErrorBlinkStyle.NeverBlink
 
         If CheckAll Or ControlName = cbxAccSystem.Name Then
             MyErrorProvider.SetError(Me.cbxAccSystem, "")

@@ -191,7 +191,7 @@ Friend Class frmStoreAccountingProperties
         Dim fShowMessage As Boolean = False
         Dim ControlName As String = ""
 
-        MyErrorProviderHeader.BlinkRate = 0 'immer sichtbar
+        MyErrorProviderHeader.BlinkStyle = ErrorBlinkStyle.NeverBlink 'immer sichtbar
         If (Control Is Nothing) Then
             fShowMessage = True
         Else

@@ -659,7 +659,7 @@ Friend Class frmStoreCashAccountingProperties
         Dim strControlName As String = ""
 
         ' A blink rate of 0 keeps the error icons steady.
-        MyErrorProviderHeader.BlinkRate = 0
+        MyErrorProviderHeader.BlinkStyle = ErrorBlinkStyle.NeverBlink
 
         If Control Is Nothing Then 'Forminitialisierung oder Menüzuweisung
             fIsFormValid = True

@@ -253,7 +253,7 @@ Public Class frmStoreWageProperties
             MyWageProperties = MyStore.ToshibaTec.Wage.WageProperties
             MyWageTemplates = MyStore.ToshibaTec.Wage.WageTemplates
 
-            MyErrorProviderHeader.BlinkRate = 0
+            MyErrorProviderHeader.BlinkStyle = ErrorBlinkStyle.NeverBlink
             ' Every later Select Case on WageSystem assumes one of these names. An unknown system
             ' stops here, before any binding is made.
             Select Case MyConverter.WageSystem
