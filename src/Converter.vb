@@ -393,12 +393,13 @@ Friend Class Converter
 	End Function
 
 	''' <summary>
-	''' Writes nothing unless loading succeeded. Order: ConverterSaving handlers run before any file
+	''' Writes nothing unless loading succeeded and the database is not open read-only (a second
+	''' instance would overwrite the side files of the first). Order: ConverterSaving handlers run before any file
 	''' is written, then the main file is saved through the manager, then the three side files, then
 	''' ConverterSaved is raised. EmergencySave is only passed to the manager.
 	''' </summary>
 	Friend Sub SaveDataBase(ByVal EmergencySave As Boolean)
-		If Not (Me.fLoadedSucessfully) Then
+		If Not (Me.fLoadedSucessfully) OrElse MyXmlManager.IsReadonly Then
 			Exit Sub
 		End If
 		Dim BKWageDataBasePath As String = DataBasePath & "\" & BKWageBaseName

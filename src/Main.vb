@@ -306,7 +306,7 @@ Public Class Main
             Dim MyImport As New dlgImport
             MyImport.Converter = MyConverter
             MyImport.ShowDialog()
-            cbxFunctions.SelectedIndex = -1
+            cbxFunctions.ComboBox.SelectedIndex = -1
             cbxFunctionsInner.SelectedIndex = -1
             MyImport.Dispose()
           Case MyLicence.FuncGeneralProperties
@@ -532,11 +532,12 @@ Public Class Main
               MyForm.Show()
             End If
         End Select
-        ' Any failed check shows its message and clears both selections, so the function does not
-        ' stay selected.
+        ' Any failed check shows its message and clears the selection, so the function does not
+        ' stay selected. It is set twice: a data-bound ComboBox goes to item 0 on the first -1 (the
+        ' ToolStripComboBox's own SelectedIndex throws there under Mono, so its ComboBox is set).
         If MessageNo <> 0 Then
           MyConverter.Messenger.Message(MessageNo).Show()
-          cbxFunctions.SelectedIndex = -1
+          cbxFunctions.ComboBox.SelectedIndex = -1
           cbxFunctionsInner.SelectedIndex = -1
         End If
         ' The committed index is remembered so that Main_SizeChanged can restore it.

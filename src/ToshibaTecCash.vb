@@ -2956,7 +2956,7 @@ Friend Class ToshibaTecCash
 
             If ReturnValue Then
                 If MyConverter.AccountingSystem = "Datev Kanzlei-Rewe" Then
-                    If MyStore.GetImpersonalAccountLength(fShowErrMsg) = 0 Then
+                    If MyStore.GetImpersonalAccountLength(fShowErrMsg) < 0 Then
                         ReturnValue = False
                     End If
                 End If

@@ -423,6 +423,7 @@ Friend Class ToshibaTecDataProvider
             Next
             dv.Table.AcceptChanges()
         End If
+        MyGlobalCallLogRow = Nothing
         dv.Dispose()
     End Sub
     ''' <summary>

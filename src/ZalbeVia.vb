@@ -423,6 +423,8 @@ Friend Class ZalbeVia
                 GlobalCallLogRow.Delete()
             Next
             View.Table.AcceptChanges()
+            ' The deleted row is gone; the next entry creates a new one.
+            MyGlobalCallLogRow = Nothing
 
         End If
 
@@ -1077,8 +1079,8 @@ Friend Class ZalbeVia
 
         If Not FileName Is Nothing And ArchivePath.Length > 0 Then
 
-            ' Only the part after the last backslash is kept as the file name.
-            Dim ImportFileNameParts() As String = Split(FileName, "\")
+            ' Only the part after the last directory separator is kept as the file name.
+            Dim ImportFileNameParts() As String = Split(FileName, IO.Path.DirectorySeparatorChar)
             Dim NewFileName As String
             If ArchivePath.EndsWith("\") Then
                 NewFileName = ArchivePath & ImportFileNameParts(ImportFileNameParts.Length - 1)
@@ -2158,7 +2160,7 @@ Friend Class ZalbeVia
 
             If ExportOkAll AndAlso MyConverter.AccountingSystem = "Datev Kanzlei-Rewe" Then
 
-                If MyStore.GetImpersonalAccountLength(fShowErrMsg) = 0 Then ExportOkAll = False
+                If MyStore.GetImpersonalAccountLength(fShowErrMsg) < 0 Then ExportOkAll = False
 
             End If
 

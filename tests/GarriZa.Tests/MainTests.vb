@@ -1,0 +1,295 @@
+Imports System.Reflection
+Imports System.Runtime.Serialization
+Imports System.Windows.Forms
+Imports ixnoviaUniversal
+
+' The main window's jobs, begun behind the licence: Main's constructor reads the licence first, so the test builds the
+' Main object without it and runs the constructor's other steps itself (InitializeComponent, the handlers of the form's
+' own events, Converter.Init, Init). Modal dialogs are driven from a timer (DialogSteps).
+Public Class MainTests
+  Implements IDisposable
+
+  Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+  Private ReadOnly Opened As New List(Of Main)
+  Private ReadOnly Steps As New DialogSteps
+
+  Public Sub Dispose() Implements IDisposable.Dispose
+    Steps.Dispose()
+    For Each Frm As Main In Opened
+      If Not Frm.IsDisposed Then Frm.Close()
+    Next
+    Messenger.Answer = Nothing
+  End Sub
+
+  ''' <summary>Main as its constructor leaves it after a valid licence, shown.</summary>
+  Private Function OpenMain(ByVal Lic As Licence) As Main
+    Dim Frm As Main = CType(FormatterServices.GetUninitializedObject(GetType(Main)), Main)
+    GetType(Form).GetConstructor(Type.EmptyTypes).Invoke(Frm, Nothing)
+    For Each Field In New Dictionary(Of String, Object) From {{"MyLicence", Lic}, {"MyMessenger", Lic.Messenger}, {"DoCbxFunctionsInnerEvents", True}, {"cbxFunctionsLastCommittedIndex", -1}}
+      GetType(Main).GetField(Field.Key, Hidden).SetValue(Frm, Field.Value)
+    Next
+    ' Handles MyBase.X; FormClosed (Application.Exit) is left out, it would end the message loops of the test run.
+    For Each EventName As String In {"Shown", "FormClosing", "Deactivate", "SizeChanged"}
+      Dim Ev As EventInfo = GetType(Form).GetEvent(EventName)
+      Ev.AddEventHandler(Frm, [Delegate].CreateDelegate(Ev.EventHandlerType, Frm, GetType(Main).GetMethod("Main_" & EventName, Hidden)))
+    Next
+    Frm.MyConverter = New Converter
+    GetType(Main).GetMethod("InitializeComponent", Hidden).Invoke(Frm, Nothing)
+    Frm.WindowState = FormWindowState.Maximized
+    Frm.MyConverter.Parentform = Frm
+    Frm.MyConverter.Messenger = Lic.Messenger
+    Assert.True(Frm.MyConverter.Init(Lic))
+    GetType(Main).GetMethod("Init", Hidden).Invoke(Frm, Nothing)
+    Opened.Add(Frm)
+    Frm.Show()
+    Application.DoEvents()
+    Return Frm
+  End Function
+
+  ''' <summary>What the user does: picks the function in the function box (SelectionChangeCommitted).</summary>
+  Private Sub PickFunction(ByVal Frm As Main, ByVal Name As String)
+    Frm.cbxFunctions.SelectedIndex = Frm.cbxFunctions.Items.IndexOf(Name)
+    GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Hidden).Invoke(Frm.cbxFunctions.ComboBox, {EventArgs.Empty})
+    Application.DoEvents()
+  End Sub
+
+  Private Function TypeKey(ByVal Frm As Main, ByVal Key As Char) As KeyPressEventArgs
+    Dim e As New KeyPressEventArgs(Key)
+    GetType(Control).GetMethod("OnKeyPress", Hidden).Invoke(Frm.cbxFunctions.ComboBox, {e})
+    Return e
+  End Function
+
+  Private Function PanelForms(ByVal Frm As Main) As Control()
+    Return Frm.Panel1.Controls.Cast(Of Control)().ToArray()
+  End Function
+
+  <Fact>
+  Public Sub Start_NewDataBase_ShowsMessage29AndOpensTheLastFunction_LaterStartOpensNone()
+    TestEnv.AnswerAll()
+    TestEnv.NewDataFolder()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42))
+    Assert.Contains(29, TestEnv.ShownNumbers())
+    Assert.Equal(Frm.cbxFunctions.Items.Count - 1, Frm.cbxFunctions.SelectedIndex)
+    Assert.IsType(Of frmMainProperties)(Assert.Single(PanelForms(Frm)))
+    Frm.Close()
+
+    TestEnv.AnswerAll()
+    Frm = OpenMain(TestEnv.MakeLicence(42))
+    Assert.DoesNotContain(29, TestEnv.ShownNumbers())
+    Assert.Empty(PanelForms(Frm))
+    Assert.StartsWith("42", Frm.cbxStores.Text)
+  End Sub
+
+  <Fact>
+  Public Sub SelectStore_SwitchesTheStore_ReopensTheFunctionForIt_AndShowsItsPeriod()
+    TestEnv.AnswerAll()
+    TestEnv.NewDataFolder()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42, 7))
+    Assert.Equal(7, Frm.MyConverter.Store.StoreNo)
+    Dim Row As DataRow = Frm.MyConverter.StoresProperties.Select("StoreNo = 42")(0)
+    Row("PeriodYear") = 2024 : Row("PeriodMonth") = 3
+    PickFunction(Frm, Frm.MyConverter.Licence.FuncStoreProperties)
+    Dim Before As Control = Assert.IsType(Of frmStoreProperties)(Assert.Single(PanelForms(Frm)))
+
+    Frm.cbxStores.SelectedIndex = 1
+    Assert.Equal(42, Frm.MyConverter.Store.StoreNo)
+    Assert.True(Before.IsDisposed)
+    Assert.IsType(Of frmStoreProperties)(Assert.Single(PanelForms(Frm)))
+    Assert.Equal("Abrechnungszeitraum 3/2024", Frm.lblCurrentPeriod.Text.Trim)
+  End Sub
+
+  <Fact>
+  Public Sub PickFunction_EveryLicensedFunctionOpensItsForm()
+    TestEnv.Start(42).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42))
+    Frm.MyConverter.GeneralProperties.WageSystemID = 2         ' Datev Lodas
+    Frm.MyConverter.GeneralProperties.AccountingSystemID = 2   ' Datev Kanzlei-Rewe
+    Dim Lic As Licence = Frm.MyConverter.Licence
+    ' A form type opens in Panel1 (dlgImport as a dialog); a number: the booking needs imported data first.
+    Dim Expected As New Dictionary(Of String, Object) From {
+      {Lic.FuncStoreTransferToshTectFiles, GetType(dlgImport)}, {Lic.FuncStoreProperties, GetType(frmStoreProperties)},
+      {Lic.FuncAccountingProperties, GetType(frmStoreAccountingProperties)},
+      {Lic.FuncCashBooking, 302}, {Lic.FuncCashProperties, GetType(frmStoreCashAccountingProperties)},
+      {Lic.FuncWageBooking, 243}, {Lic.FuncWagePersKon, GetType(frmStorePersMapping)},
+      {Lic.FuncWagePersData, GetType(frmCoworkerList)}, {Lic.FuncWageProperties, GetType(frmStoreWageProperties)},
+      {Lic.FuncQSBooking, 436}, {Lic.FuncQSProperties, GetType(frmStoreZalbeViaAccountingProperties)},
+      {Lic.FuncGeneralProperties, GetType(frmMainProperties)}}
+    Assert.Equal(Expected.Keys.OrderBy(Function(k) k), Frm.cbxFunctions.Items.Cast(Of String)().OrderBy(Function(k) k))
+
+    Dim Faults As New List(Of String)
+    For Each Item In Expected
+      TestEnv.AnswerAll()
+      If Item.Value Is GetType(dlgImport) Then Steps.Add(Of dlgImport)(Sub(d) d.Button_Cancel.PerformClick())
+      Try
+        PickFunction(Frm, Item.Key)
+      Catch ex As Exception
+        Faults.Add(Item.Key & ": " & ex.GetBaseException().ToString())
+        Continue For
+      End Try
+      ' The form closed in Panel1 may show its own checks first; the refusal is the last message.
+      Dim Got As String = String.Join(",", PanelForms(Frm).Select(Function(c) c.GetType.Name)) & " / "
+      Dim Want As String
+      If TypeOf Item.Value Is Integer Then
+        Got &= TestEnv.ShownNumbers().LastOrDefault.ToString
+        Want = " / " & Item.Value.ToString
+      ElseIf Item.Value Is GetType(dlgImport) Then
+        Want = " / "
+        If Steps.Done.LastOrDefault <> "dlgImport" Then Faults.Add(Item.Key & ": no dlgImport")
+      Else
+        Want = CType(Item.Value, Type).Name & " / "
+      End If
+      If Got <> Want Then Faults.Add(Item.Key & ": " & Got & " instead of " & Want)
+    Next
+    Assert.True(Faults.Count = 0, String.Join(vbLf, Faults))
+  End Sub
+
+  <Fact>
+  Public Sub PickFunction_WithoutWageOrAccountingSystem_IsRefused()
+    TestEnv.Start(42).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42))
+    Dim Lic As Licence = Frm.MyConverter.Licence
+    For Each Item In New Dictionary(Of String, Integer) From {{Lic.FuncWageProperties, 144}, {Lic.FuncWagePersKon, 144}, {Lic.FuncWageBooking, 144},
+                      {Lic.FuncAccountingProperties, 250}, {Lic.FuncCashProperties, 250}, {Lic.FuncCashBooking, 250}, {Lic.FuncQSProperties, 250}}
+      TestEnv.AnswerAll()
+      PickFunction(Frm, Item.Key)
+      Assert.Equal({Item.Value}, TestEnv.ShownNumbers())
+      Assert.Empty(PanelForms(Frm))
+      Assert.Equal(-1, Frm.cbxFunctions.SelectedIndex)
+    Next
+  End Sub
+
+  <Fact>
+  Public Sub SaveButton_WritesTheDataBase_QuitClosesTheFunctionSavesAndFreesTheLock()
+    TestEnv.AnswerAll()
+    Dim Folder As String = TestEnv.NewDataFolder()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42))
+    Frm.MyConverter.GeneralProperties.FTPAlternateServer = "127.0.0.1"
+    Frm.ToolStripButtonSave.PerformClick()
+    Dim OnDisk As New DataSet
+    OnDisk.ReadXml(Path.Combine(Folder, "GarriZaData.XML"))
+    Assert.Equal("127.0.0.1", OnDisk.Tables("tabGeneralOptions").Rows(0)("FTPAlternateServer"))
+
+    Dim FunctionForm As Control = Assert.Single(PanelForms(Frm))
+    Frm.MyConverter.GeneralProperties.FTPAlternateUserName = "gzsftp"
+    Frm.btnQuit.PerformClick()
+    Assert.True(FunctionForm.IsDisposed)
+    TestEnv.AnswerAll()
+    Dim Again As Converter = TestEnv.StartConverter(TestEnv.MakeLicence(42))
+    Assert.Equal("gzsftp", Again.GeneralProperties.FTPAlternateUserName)
+    Assert.DoesNotContain(-1, TestEnv.ShownNumbers())
+    Again.Close()
+  End Sub
+
+  <Fact>
+  Public Sub InfoButton_ShowsProductAndVersions()
+    TestEnv.AnswerAll()
+    TestEnv.NewDataFolder()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42))
+    Dim Texts As String = ""
+    Steps.Add(Of SplashScreen)(Sub(s)
+                                 Texts = String.Join("|", s.lblProductName.Text, s.lblSerialNo.Text, s.lblProgrammVersion.Text, s.lblDataBaseVersion.Text)
+                                 s.OK_Button.PerformClick()
+                               End Sub)
+    Frm.btnInfo.PerformClick()
+    Assert.Equal("Antara-Konverter für Ixtenix-Daten|Seriennummer: 050010|Programmversion: " & Frm.MyConverter.ProgrammVersion & "|Datenbankversion: 20.9.1", Texts)
+  End Sub
+
+  <Fact>
+  Public Sub At_AsksForThePassword_WrongOneShows502527AndAsksAgain_RightOneOpensTheInternalArea_CancelEnds()
+    TestEnv.AnswerAll()
+    TestEnv.NewDataFolder()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(42))
+    TestEnv.AnswerAll()
+    Steps.Add(Of dlgGetPassword)(Sub(d)
+                                   d.txtPassword.Text = "falsch"
+                                   d.OK_Button.PerformClick()
+                                 End Sub)
+    Steps.Add(Of dlgGetPassword)(Sub(d)
+                                   d.txtPassword.Text = Frm.MyConverter.ImperatorPasssword
+                                   d.OK_Button.PerformClick()
+                                 End Sub)
+    Steps.Add(Of frmInternalFunctions)(Sub(f) f.Close())
+    Assert.True(TypeKey(Frm, "@"c).Handled)
+    Assert.Equal({"dlgGetPassword", "dlgGetPassword", "frmInternalFunctions"}, Steps.Done)
+    Assert.Equal({502527}, TestEnv.ShownNumbers())
+
+    Steps.Add(Of dlgGetPassword)(Sub(d) d.Cancel_Button.PerformClick())
+    Assert.True(TypeKey(Frm, "@"c).Handled)
+    Assert.Equal(4, Steps.Done.Count)
+    Assert.Equal({502527}, TestEnv.ShownNumbers())
+  End Sub
+
+  <Fact>
+  Public Sub InternalArea_EachButtonOpensItsForm()
+    Dim Conv As Converter = TestEnv.Start(42)
+    Dim Seen As New List(Of String)
+    Using Frm As New frmInternalFunctions
+      Frm.Converter = Conv
+      Frm.Show()
+      Steps.Add(Of frmInternalInfo)(Sub(f)
+                                      Seen.Add(f.txtDataBaseVersion.Text & " " & f.txtDataBasePath.Text)
+                                      f.Close()
+                                    End Sub)
+      Frm.btnInfo.PerformClick()
+      For Each Btn As Button In {Frm.btnTablesDataBase, Frm.btnTablesWage, Frm.btnTablesCash, Frm.btnTablesZalbeVia}
+        Steps.Add(Of frmInternalTables)(Sub(f)
+                                          Seen.Add(f.cbxTables.Items.Count.ToString)
+                                          f.Close()
+                                        End Sub)
+        Btn.PerformClick()
+      Next
+      Steps.Add(Of frmInternalAccessCodes)(Sub(f)
+                                             Seen.Add(f.txtIECode.Text.Split(":"c)(0) & ":" & f.txtIECode.Text.Split(":"c)(1))
+                                             f.Close()
+                                           End Sub)
+      Frm.btnAccessCodes.PerformClick()
+    End Using
+    Conv.Close()
+    Assert.Equal("20.9.1 " & Conv.DataBasePath, Seen(0))
+    Assert.Equal(Conv.Dataset.Tables.Count.ToString, Seen(1))
+    Assert.Equal("ftp://gzsftp", Seen(5))
+    Assert.Equal(6, Seen.Count)
+  End Sub
+
+  ''' <summary>
+  ''' Drives modal dialogs from a timer: each step waits until a visible modal form of its type is open (one tick more,
+  ''' so its Shown handler has run), then acts on it. A modal form no step expects is closed and noted.
+  ''' </summary>
+  Private Class DialogSteps
+    Implements IDisposable
+
+    Private ReadOnly Pending As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private WithEvents Ticker As New Timer With {.Interval = 100}
+    Private LastSeen As Form
+    Friend ReadOnly Done As New List(Of String)
+
+    Friend Sub Add(Of T As Form)(ByVal Act As Action(Of T))
+      Pending.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) Act(CType(f, T))))
+      Ticker.Start()
+    End Sub
+
+    Private Sub Ticker_Tick(sender As Object, e As EventArgs) Handles Ticker.Tick
+      Dim Open As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
+      If Open Is Nothing Then Return
+      If Open IsNot LastSeen Then
+        LastSeen = Open
+        Return
+      End If
+      LastSeen = Nothing
+      If Pending.Count = 0 OrElse Not Pending.Peek.Key.IsInstanceOfType(Open) Then
+        Done.Add("unerwartet " & Open.GetType.Name)
+        Open.Close()
+        Return
+      End If
+      Done.Add(Open.GetType.Name)
+      Pending.Dequeue().Value.Invoke(Open)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+      Ticker.Dispose()
+    End Sub
+  End Class
+
+End Class
