@@ -684,11 +684,11 @@ Friend Class Coworker
 
                     ' With BookAlways, the first row on or after Day decides, even outside the
                     ' employment dates. Otherwise a Day before the earliest entry or after the
-                    ' latest exit marks the coworker as exited.
+                    ' latest exit, if one is set, marks the coworker as exited.
                     If WageProps.BookAlways Then
                         Exit For
                     Else
-                        If Day < Entry Or Day > [Exit] Then
+                        If Day < Entry Or (Day > [Exit] And [Exit] <> Nothing) Then
                             R = -2
                             Exit For
                         End If

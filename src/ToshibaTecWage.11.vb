@@ -362,7 +362,7 @@ Partial Class ToshibaTecWage
 
         If MyCoworker.IsToIgnore(r.StaffNumber) Then Return False
         If Me.WageTemplatesNeedEntryDate AndAlso r.EntryDate = NullDate Then Return False
-        If Not BookAlways AndAlso (Date.Compare(r.Bookingdate, r.ExitDate) > 0 _
+        If Not BookAlways AndAlso (Date.Compare(r.Bookingdate, r.ExitDate) > 0 And r.ExitDate <> NullDate _
           Or Date.Compare(r.Bookingdate, r.EntryDate) < 0) Then Return False
 
         Try

@@ -272,9 +272,9 @@ Partial Friend Class ToshibaTecWage
 			If dblSecondFactor < 2 Then Throw New HourlyWageNotFoundException
 		End If
 
-		' Outside the employment span, BookAlways logs message 506 and still writes the value.
-		' Otherwise the exception is thrown before anything is written.
-		If Date.Compare(drPFile.Bookingdate, drPFile.ExitDate) > 0 _
+		' Outside the employment span (an unset exit date ends none), BookAlways logs message 506
+		' and still writes the value. Otherwise the exception is thrown before anything is written.
+		If Date.Compare(drPFile.Bookingdate, drPFile.ExitDate) > 0 And drPFile.ExitDate <> NullDate _
 		  Or Date.Compare(drPFile.Bookingdate, drPFile.EntryDate) < 0 Then
 			If BookAlways Then
 				Me.Add_P_FileConversionProtocolEntry(Me.GetWageTableName, _

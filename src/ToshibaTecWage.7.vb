@@ -128,6 +128,7 @@ Partial Class ToshibaTecWage
             For c = 0 To ATVs.Count - 1
                 Dim IsFirstATP As Boolean = False
                 Dim IsLastATP As Boolean = False
+                Dim Joined As Boolean = False
                 Dim ATV As AbsenceTimeValue = ATVs(c)
                 If c = 0 Then
                     IsFirstATP = True
@@ -151,6 +152,7 @@ Partial Class ToshibaTecWage
                         End If
                     End If
                     If Not IsLastATP Then
+                        Joined = True
                         CurrentATP.AbsenceTo = ATV.Day
                         ' A half-day value (0.5) on a later day than the period's start closes the
                         ' running period. AbsenceTo has already been moved to that day above, and
@@ -174,6 +176,8 @@ Partial Class ToshibaTecWage
 
                 If IsFirstATP Then
                     CurrentATP = New AbsenceTimePeriod(ATV.AlternateMandateNo, ATV.PersNoExport, ATV.PersNoImport, ATV.LANo, ATV.Day, ATV.Day, ATV.WageValue, ATV.WageValue, ATV.IsSpecialExport, ATV.WageTemplateID, ATV.CostCenter, ATV.CostUnit)
+                    ' A last value that did not join the running period is a period of its own.
+                    If c = ATVs.Count - 1 AndAlso Not Joined Then ATPs.Add(CurrentATP)
                 End If
                 ' Days in the middle of a period move its end and update the value of its last
                 ' day.
