@@ -209,7 +209,7 @@ Friend Class frmImportProtoCol
                 .Width = 84
             End With
 
-            With .Columns("Logtext")
+            With .Columns("LogText")
                 .HeaderText = "Beschreibung / Fehlermeldung"
                 .HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 .DefaultCellStyle.WrapMode = DataGridViewTriState.True

@@ -113,11 +113,17 @@ Friend Class StoreFiles
   Friend Shared Function WriteZip(ByVal ZipFolder As String, ByVal StoreNo As Integer, ByVal Year As Integer, ByVal Month As Integer, Optional ByVal FFWINVersion As String = "2.8.1") As String
     Dim Work As String = Path.Combine(Path.GetTempPath(), "GarriZaStoreFiles_" & Guid.NewGuid().ToString("N"))
     Write(Work, StoreNo, Year, Month, FFWINVersion)
+    Dim ZipFile As String = Pack(Work, ZipFolder, Year, Month)
+    Directory.Delete(Work, True)
+    Return ZipFile
+  End Function
+
+  ''' <summary>Packs every file in Folder into ZipFolder\YYYY_M.zip with the store archive password; returns the zip path.</summary>
+  Friend Shared Function Pack(ByVal Folder As String, ByVal ZipFolder As String, ByVal Year As Integer, ByVal Month As Integer) As String
     Directory.CreateDirectory(ZipFolder)
     Dim ZipFile As String = Path.Combine(ZipFolder, Year.ToString & "_" & Month.ToString & ".zip")
     Dim Packer As New FastZip With {.Password = ToshibaTecDataProvider.ToshibaTectZipFilePassword}
-    Packer.CreateZip(ZipFile, Work, False, Nothing)
-    Directory.Delete(Work, True)
+    Packer.CreateZip(ZipFile, Folder, False, Nothing)
     Return ZipFile
   End Function
 
