@@ -129,10 +129,10 @@ Friend Class frmMainSpecialProperties
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OK_Button.Click
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        ' Must come before Close, or the FormClosing handler would reject the user's edits as
-        ' well.
+        ' Must come before DialogResult and Close, or the FormClosing handler would reject the
+        ' user's edits as well (Mono raises FormClosing as soon as DialogResult is set).
         MyConverter.GeneralProperties.AcceptChanges()
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
@@ -140,6 +140,14 @@ Friend Class frmMainSpecialProperties
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' Closing a modal dialog validates nothing in .NET; Mono validates every child here, so the
+    ''' disabled Paginier-Nr. (0 until used) would show 502678 on OK and Cancel would be validated.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
 
     Private Sub frmMainSpecialProperties_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Runs on every close, including after OK. Because OK accepts the changes first, this only

@@ -102,6 +102,9 @@ Friend Class frmStoreCashAccountingProperties
                 If MyConverter.Messenger.Message(483).Show(CopyTemplate.SelectedStoreNo.ToString, MyConverter.Store.StoreNo.ToString) = MsgBoxResult.Ok Then
                     'User will Prozedur laufen lassen
                     DataGridview1.CancelEdit()
+                    ' Unbound while the copy adds rows (Shown binds it again): Mono's grid takes a
+                    ' row added to an empty list for a new row the user begins.
+                    DataGridview1.DataSource = Nothing
                     Dim CR As ToshibaTecCash.CopyAccountingTemplatesResult = MyStore.ToshibaTec.Cash.CopyAccountingTemplates(CopyTemplate.SelectedStoreNo, MyConverter.Store.StoreNo)
                     If CR.UserAbort = False Then
                         ' Rebinds the grid to the copied templates and refreshes the header error

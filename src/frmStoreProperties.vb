@@ -92,12 +92,13 @@ Friend Class frmStoreProperties
 
     ''' <summary>
     ''' By Validated the binding has written the entry to the row. Mono writes a left field back
-    ''' also when it is unchanged, so only a changed value is committed and refreshes Main's list.
+    ''' also when it is unchanged (an empty one as "" over DBNull), so only a changed value is
+    ''' committed and refreshes Main's list.
     ''' </summary>
     Private Sub Field_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStoreName.Validated, txtStoreTelephone.Validated, txtStoreCostCenter.Validated, txtStoreCostUnit.Validated, txtCostCenterCircleNo.Validated, chkGlobalCallAllowed.Validated, chkWithOutCash.Validated, chkWithoutWage.Validated
         If Not IsSaving Then
             Dim Column As String = CType(sender, System.Windows.Forms.Control).DataBindings(0).BindingMemberInfo.BindingField
-            If Not MyStoreProperties(Column, DataRowVersion.Original).Equals(MyStoreProperties(Column)) Then MyStoreProperties.AcceptChanges()
+            If MyStoreProperties(Column, DataRowVersion.Original).ToString <> MyStoreProperties(Column).ToString Then MyStoreProperties.AcceptChanges()
         End If
     End Sub
 

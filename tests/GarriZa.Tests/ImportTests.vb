@@ -51,7 +51,7 @@ Public Class SftpHost
     For Each Folder As String In Directory.GetDirectories(Root, "PRIROLOR*")
       Directory.Delete(Folder, True)
     Next
-    Script("stop")
+    Script("stop " & Port.ToString)
   End Sub
 
 End Class

@@ -1,8 +1,8 @@
 #!/usr/bin/env bash
-# Starts (start) or stops (stop) Debian's sshd on 127.0.0.1:$2 as the SFTP host for the import tests:
+# Starts (start PORT) or stops (stop PORT) Debian's sshd on 127.0.0.1:PORT as the SFTP host for the import tests:
 # user gzsftp / password Geheim-42, chroot /run/garriza-sftp (the store folders go below it). Needs root.
 set -e
-R=/run/garriza-sftp; D=/run/garriza-sshd
+R=/run/garriza-sftp; D=/run/garriza-sshd-$2
 if [ "$1" = stop ]; then
   [ -f $D/sshd.pid ] && kill "$(cat $D/sshd.pid)" 2>/dev/null || true
   exit 0

@@ -1,0 +1,553 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports ixnoviaUniversal
+
+''' <summary>
+''' What the settings tests share: stores 42 and 43 behind the licence, a host window standing for
+''' Main's Panel1, the control events the forms listen to, and a timer that works a modal dialog while
+''' ShowDialog waits.
+''' </summary>
+Public MustInherit Class SettingsTestBase
+  Implements IDisposable
+
+  Protected ReadOnly Host As New Form
+  Friend ReadOnly Conv As Converter = TestEnv.Start(42, 43)
+
+  Public Sub Dispose() Implements IDisposable.Dispose
+    Host.Dispose()
+    Messenger.Answer = Nothing
+  End Sub
+
+  ''' <summary>Raises a control's event as WinForms does (OnValidating, OnSelectionChangeCommitted, ...).</summary>
+  Protected Shared Sub Fire(ByVal Control As Control, ByVal EventName As String, ByVal Args As EventArgs)
+    Control.GetType().GetMethod("On" & EventName, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType()}, Nothing).Invoke(Control, {Args})
+  End Sub
+
+  ''' <summary>The user leaves the field: Validating, and Validated unless it was cancelled.</summary>
+  Protected Shared Sub Leave(ByVal Control As Control)
+    Dim e As New CancelEventArgs
+    Fire(Control, "Validating", e)
+    If Not e.Cancel Then Fire(Control, "Validated", EventArgs.Empty)
+  End Sub
+
+  ''' <summary>The user types Text into the field and leaves it.</summary>
+  Protected Shared Sub Enter(ByVal Box As Control, ByVal Text As String)
+    Box.Text = Text
+    Leave(Box)
+  End Sub
+
+  ''' <summary>The user picks the entry with Value from the list.</summary>
+  Protected Shared Sub Pick(ByVal Box As ComboBox, ByVal Value As Object)
+    Box.SelectedValue = Value
+    Fire(Box, "SelectionChangeCommitted", EventArgs.Empty)
+  End Sub
+
+  ''' <summary>Answers each message with its confirming button (OK; Yes for the Yes/No question 502473), Declined with Cancel.</summary>
+  Protected Shared Sub Confirm(Optional ByVal Declined As Integer = 0)
+    Messenger.Shown.Clear()
+    Messenger.Answer = Function(No) If(No = Declined, MsgBoxResult.Cancel, If(No = 502473, MsgBoxResult.Yes, MsgBoxResult.Ok))
+  End Sub
+
+  ''' <summary>The expected message numbers, 0 standing for none.</summary>
+  Protected Shared Function Messages(ByVal ParamArray Numbers() As Integer) As Integer()
+    Return Numbers.Where(Function(n) n <> 0).ToArray()
+  End Function
+
+  ''' <summary>Shows the embedded form in the visible host, as Main does in Panel1, and lets Shown run.</summary>
+  Protected Function Embed(Of T As Form)(ByVal Frm As T) As T
+    Host.Controls.Add(Frm)
+    Host.Show()
+    Frm.Show()
+    Application.DoEvents()
+    Return Frm
+  End Function
+
+  ''' <summary>Once a form of type T is shown (e.g. by ShowDialog), runs Work on it; the caller disposes the timer.</summary>
+  Protected Shared Function WhenShown(Of T As Form)(ByVal Work As Action(Of T)) As Timer
+    Dim Tmr As New Timer With {.Interval = 50}
+    AddHandler Tmr.Tick, Sub()
+                           Dim Dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                           If Dlg Is Nothing Then Return
+                           Tmr.Stop()
+                           Application.DoEvents()
+                           Work(Dlg)
+                         End Sub
+    Tmr.Start()
+    Return Tmr
+  End Function
+
+End Class
+
+' General settings ("Konverter - Einstellungen alle Stores", frmMainProperties) and its dialogs.
+Public Class GeneralSettingsTests
+  Inherits SettingsTestBase
+  Implements IClassFixture(Of SftpServer)
+
+  ''' <summary>Opens the page with Datev as accounting system (as after the first choice), store 42 with a cost centre.</summary>
+  Private Function Open(Optional ByVal WageSystemID As Integer = 0) As frmMainProperties
+    With Conv.GeneralProperties
+      .AccountingSystemID = Converter.AccountingSystemIDs.AccSystemDatev
+      .AccountingExportFormatID = Converter.AccountingExportFormatIDs.DatevCSV
+      .WageSystemID = WageSystemID
+      .DatevBeraterNo = 12345
+      .AcceptChanges()
+    End With
+    Conv.Store.Properties.StoreCostCenter = "100"
+    Conv.Store.Properties.AcceptChanges()
+    Dim Frm As New frmMainProperties
+    Frm.Converter = Conv
+    Confirm()
+    Return Embed(Frm)
+  End Function
+
+  ''' <summary>A wage template of store 42 booking the given work symbols.</summary>
+  Private Function AddWageTemplate(ByVal ParamArray P_FileFieldIDs() As Integer) As NorroDex.tabStoreWageTemplatesRow
+    Dim StoreRow As NorroDex.tabStorePropertiesRow = Conv.Store.Properties
+    Dim Template As NorroDex.tabStoreWageTemplatesRow = Conv.StoresWageTemplates.AddtabStoreWageTemplatesRow(StoreRow, "Std", "1", False, 0, 0, Date.Today, 0, False, 100, "", "", False, False, False, Conv.WageTypes(0), False, False, "", "", False, False)
+    For Each ID As Integer In P_FileFieldIDs
+      Conv.StoresWageTemplate_P_FileFieldMappings.AddtabStoreWageTemplate_P_FileFieldsMappingRow(StoreRow, Template, CType(Conv.P_FileFields.Select("P_FileFieldID=" & ID)(0), NorroDex.tab_P_FileFieldsRow))
+    Next
+    Conv.StoresWageTemplates.AcceptChanges()
+    Conv.StoresWageTemplate_P_FileFieldMappings.AcceptChanges()
+    Return Template
+  End Function
+
+  <Fact>
+  Public Sub AccountingSystemChange_Confirmed_SetsSystemAndFirstFormat_ClearsCostCentresAndAdviser()
+    Dim Frm As frmMainProperties = Open()
+    Pick(Frm.cbxAccSystem, CInt(Converter.AccountingSystemIDs.AccSystemSBS))
+    Assert.Equal({463, 464}, TestEnv.ShownNumbers())
+    Assert.Equal(CInt(Converter.AccountingSystemIDs.AccSystemSBS), Conv.GeneralProperties.AccountingSystemID)
+    Assert.Equal(CInt(Converter.AccountingExportFormatIDs.SBSRewe), Conv.GeneralProperties.AccountingExportFormatID)
+    Assert.Equal(0, Conv.GeneralProperties.DatevBeraterNo)
+    Assert.Equal("", Conv.StoresProperties.Select("StoreNo=42")(0)("StoreCostCenter"))
+  End Sub
+
+  ''' <summary>Cancel on 463, and a switch back to "&lt;Kein&gt;" (asked nothing), both keep Datev and the cost centres.</summary>
+  <Theory>
+  <InlineData(1, 463)>
+  <InlineData(0, 0)>
+  Public Sub AccountingSystemChange_DeclinedOrToNone_KeepsSystem(ByVal NewSystemID As Integer, ByVal Asked As Integer)
+    Dim Frm As frmMainProperties = Open()
+    Confirm(Declined:=463)
+    Pick(Frm.cbxAccSystem, NewSystemID)
+    Assert.Equal(Messages(Asked), TestEnv.ShownNumbers())
+    Assert.Equal("Datev Kanzlei-Rewe", Frm.cbxAccSystem.Text)
+    Assert.Equal(CInt(Converter.AccountingSystemIDs.AccSystemDatev), Conv.GeneralProperties.AccountingSystemID)
+    Assert.Equal("100", Conv.Store.Properties.StoreCostCenter)
+  End Sub
+
+  ''' <summary>Confirmed (465), the change deletes every wage template and mapping; declined, it keeps system and templates.</summary>
+  <Theory>
+  <InlineData(0, 2, 0)>
+  <InlineData(465, 1, 1)>
+  Public Sub WageSystemChange_DeletesAllWageTemplatesOnlyWhenConfirmed(ByVal Declined As Integer, ByVal ExpectedSystemID As Integer, ByVal ExpectedTemplates As Integer)
+    Dim Frm As frmMainProperties = Open(WageSystemID:=1)
+    AddWageTemplate(1)
+    Confirm(Declined)
+    Pick(Frm.cbxWageSystem, 2)
+    Assert.Equal(If(Declined = 0, {465, 464}, {465}), TestEnv.ShownNumbers())
+    Assert.Equal(ExpectedSystemID, Conv.GeneralProperties.WageSystemID)
+    Assert.Equal(ExpectedTemplates, Conv.StoresWageTemplates.Rows.Count)
+    Assert.Equal(ExpectedTemplates, Conv.StoresWageTemplate_P_FileFieldMappings.Rows.Count)
+    Assert.Equal(ExpectedSystemID, CInt(Frm.cbxWageSystem.SelectedValue))
+  End Sub
+
+  ''' <summary>
+  ''' The store data import path: required (15), an existing folder (16), with SBS-Windows-Lohn at most 139
+  ''' characters (17). A valid path is written to the options.
+  ''' </summary>
+  <Theory>
+  <InlineData("vorhanden", 0, 0)>
+  <InlineData("fehlt", 0, 16)>
+  <InlineData("", 0, 15)>
+  <InlineData("139", 1, 0)>
+  <InlineData("140", 1, 17)>
+  Public Sub ImportPath_IsCheckedWhenLeft(ByVal Kind As String, ByVal WageSystemID As Integer, ByVal Expected As Integer)
+    Dim Folder As String = Path.Combine(Path.GetTempPath(), "GarriZaImport_" & Guid.NewGuid().ToString("N"))
+    If IsNumeric(Kind) Then Folder &= "/" & New String("p"c, CInt(Kind) - Folder.Length - 1)
+    If Kind <> "fehlt" Then Directory.CreateDirectory(Folder)
+    If Kind = "" Then Folder = ""
+    Dim Frm As frmMainProperties = Open(WageSystemID)
+    Enter(Frm.txtGeneralStoreDataImportPath, Folder)
+    Assert.Equal(Messages(Expected), TestEnv.ShownNumbers())
+    If Expected = 0 Then Assert.Equal(Folder, Conv.GeneralProperties.GeneralStoreDataImportPath)
+  End Sub
+
+  ''' <summary>The SFTP test against 127.0.0.1 (the alternate server): 70 on success, 69 on a refused login, 95 for a port out of range.</summary>
+  <Theory>
+  <InlineData("2223", "Geheim-42", 70)>
+  <InlineData("2223", "falsch", 69)>
+  <InlineData("70000", "Geheim-42", 95)>
+  Public Sub SftpTestButton_ReportsTheConnection(ByVal Port As String, ByVal Password As String, ByVal Expected As Integer)
+    With Conv.GeneralProperties
+      .FTPAlternateServer = "127.0.0.1"
+      .FTPAlternateUserName = "gzsftp"
+      .FTPAlternateUserPassword = Password
+      .FTPPort = Port
+    End With
+    Dim Frm As frmMainProperties = Open()
+    Frm.btnFTPTest.PerformClick()
+    Assert.Equal({Expected}, TestEnv.ShownNumbers())
+  End Sub
+
+  <Fact>
+  Public Sub SpecialSettings_OK_KeepsTheEnteredValues()
+    Dim Frm As frmMainProperties = Open()
+    Using Tmr As Timer = WhenShown(Of frmMainSpecialProperties)(
+      Sub(Dlg)
+        Dlg.CheckBoxFillAccountingDocNoWithDate.Checked = True
+        Leave(Dlg.CheckBoxFillAccountingDocNoWithDate)
+        Enter(Dlg.txtOverTimeTresholdHours, "45,5")
+        Dlg.OK_Button.PerformClick()
+      End Sub)
+      Frm.btnExtraOptions.PerformClick()
+    End Using
+    Assert.Empty(TestEnv.ShownNumbers())
+    Assert.True(Conv.GeneralProperties.FillAccountingDocumentNoWithDate)
+    Assert.Equal(45.5D, Conv.GeneralProperties.OverTimeTresholdHours)
+    Assert.Equal(DataRowState.Unchanged, Conv.GeneralProperties.RowState)
+  End Sub
+
+  ''' <summary>Each validator shows its message for a value out of its bounds; Cancel then restores the values.</summary>
+  <Theory>
+  <InlineData("txtLowWageWorkersMaxMonthWage", "1000", 502557)>
+  <InlineData("txtLowWageWorkersMaxMonthWage", "999,99", 0)>
+  <InlineData("txtOverTimeTresholdHours", "250,01", 502670)>
+  <InlineData("txtOverTimeTresholdHours", "0", 502670)>
+  <InlineData("txtNextZalbeViaPaginNo", "1000000", 502678)>
+  <InlineData("txtNextZalbeViaPaginNo", "1", 0)>
+  Public Sub SpecialSettings_ValidatorsRefuseValuesOutOfBounds(ByVal Field As String, ByVal Text As String, ByVal Expected As Integer)
+    Dim Frm As frmMainProperties = Open()
+    Using Tmr As Timer = WhenShown(Of frmMainSpecialProperties)(
+      Sub(Dlg)
+        Dlg.CheckBoxUserZalbeViaPaginNo.Checked = True
+        Enter(Dlg.Controls.Find(Field, True)(0), Text)
+        Dlg.Cancel_Button.PerformClick()
+      End Sub)
+      Frm.btnExtraOptions.PerformClick()
+    End Using
+    Assert.Equal(Messages(Expected), TestEnv.ShownNumbers())
+    Assert.Equal(450D, Conv.GeneralProperties.LowWageWorkersMaxMonthWage)
+    Assert.Equal(169D, Conv.GeneralProperties.OverTimeTresholdHours)
+    Assert.Equal(0, Conv.GeneralProperties.NextZalbeViaPaginNo)
+    Assert.False(Conv.GeneralProperties.UseZalbeViaPaginNo)
+  End Sub
+
+  ''' <summary>Excluding "UU" (502473 Yes): a template that also books "BS" loses the mapping, one that books only "UU" is removed.</summary>
+  <Fact>
+  Public Sub ExcludeWorkSymbol_RemovesItFromTheWageTemplates()
+    Dim Frm As frmMainProperties = Open(WageSystemID:=1)
+    Dim Kept As NorroDex.tabStoreWageTemplatesRow = AddWageTemplate(4, 19)
+    AddWageTemplate(4)
+    Using Tmr As Timer = WhenShown(Of dlgExclude_P_FileFields)(
+      Sub(Dlg)
+        Dim Row As DataGridViewRow = Dlg.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("FieldName").Value) = "Unbez. Urlaub")
+        Dlg.DataGridView1.CurrentCell = Row.Cells("Exclude")
+        Row.Cells("Exclude").Value = True
+        Dlg.DataGridView1.EndEdit()
+        Dlg.OK_Button.PerformClick()
+      End Sub)
+      Frm.btnExclude_P_FileFields.PerformClick()
+    End Using
+    Assert.Equal({502473, 502474}, TestEnv.ShownNumbers())
+    Assert.Equal("1 Vorlagen wurden geändert, 1 Vorlagen wurden entfernt.", Messenger.Shown(1).Value)
+    Assert.True(CBool(Conv.P_FileFields.Select("P_FileFieldID=4")(0)("Exclude")))
+    Assert.Equal({Kept.WageTemplateID}, Conv.StoresWageTemplates.Select().Select(Function(r) CInt(r("WageTemplateID"))).ToArray())
+    Assert.Equal({19}, Conv.StoresWageTemplate_P_FileFieldMappings.Select().Select(Function(r) CInt(r("P_FileFieldID"))).ToArray())
+  End Sub
+
+End Class
+
+''' <summary>Debian's sshd on 127.0.0.1:2223 (sftp-server.sh), user gzsftp / Geheim-42, for the SFTP test button.</summary>
+Public Class SftpServer
+  Implements IDisposable
+
+  Public Sub New()
+    Run("start 2223")
+    ' sshd forks before it listens: wait until the port takes connections.
+    For Attempt As Integer = 1 To 50
+      Try
+        Using Client As New Net.Sockets.TcpClient("127.0.0.1", 2223)
+        End Using
+        Exit For
+      Catch ex As Net.Sockets.SocketException
+        Threading.Thread.Sleep(100)
+      End Try
+    Next
+  End Sub
+
+  Public Sub Dispose() Implements IDisposable.Dispose
+    Run("stop 2223")
+  End Sub
+
+  Private Shared Sub Run(ByVal Args As String)
+    Using Script As Process = Process.Start(New ProcessStartInfo("bash", Path.Combine(TestEnv.ProgramFolder, "sftp-server.sh") & " " & Args) With {.UseShellExecute = False})
+      Script.WaitForExit()
+    End Using
+  End Sub
+
+End Class
+
+' Store settings ("Store - Einstellungen", frmStoreProperties) and Fibu settings (frmStoreAccountingProperties).
+Public Class StoreSettingsTests
+  Inherits SettingsTestBase
+
+  Private Function OpenStore(ByVal AccountingSystemID As Integer) As frmStoreProperties
+    Conv.GeneralProperties.AccountingSystemID = AccountingSystemID
+    Dim Frm As New frmStoreProperties
+    Frm.Converter = Conv
+    Confirm()
+    Return Embed(Frm)
+  End Function
+
+  ''' <summary>The Fibu page with Datev, as Main opens it once an accounting system is chosen.</summary>
+  Private Function OpenFibu() As frmStoreAccountingProperties
+    Conv.GeneralProperties.AccountingSystemID = 2
+    Dim Frm As New frmStoreAccountingProperties
+    Frm.Converter = Conv
+    Confirm()
+    Return Embed(Frm)
+  End Function
+
+  <Fact>
+  Public Sub StoreName_WhenLeft_IsCommittedAndMainsStoreListRefreshes()
+    Dim Refreshed As New List(Of Integer)
+    AddHandler Conv.Store.StorePropertiesChanged, Sub(StoreNo) Refreshed.Add(StoreNo)
+    Dim Frm As frmStoreProperties = OpenStore(0)
+    Enter(Frm.txtStoreName, "Mitte")
+    Assert.Equal({42}, Refreshed.Distinct().ToArray())
+    Assert.Equal(DataRowState.Unchanged, Conv.Store.Properties.RowState)
+    Dim Count As Integer = Refreshed.Count
+    Leave(Frm.txtStoreTelephone)
+    Assert.Equal(Count, Refreshed.Count)
+    Assert.Equal("42 (Mitte)", Conv.GetStoreInfos()(0))
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>Cost centre by accounting system (Datev: at most 8 characters, not 0, text allowed; SBS: numeric; none: no rule) and cost unit (at most 11 characters).</summary>
+  <Theory>
+  <InlineData("txtStoreCostCenter", 2, "123456789", 226)>
+  <InlineData("txtStoreCostCenter", 2, "0", 227)>
+  <InlineData("txtStoreCostCenter", 2, "K-100", 0)>
+  <InlineData("txtStoreCostCenter", 1, "12a", 229)>
+  <InlineData("txtStoreCostCenter", 0, "12a", 0)>
+  <InlineData("txtStoreCostUnit", 2, "123456789012", 502649)>
+  <InlineData("txtStoreCostUnit", 2, "12345678901", 0)>
+  Public Sub CostCentreAndUnit_AreCheckedWhenLeft(ByVal Field As String, ByVal AccountingSystemID As Integer, ByVal Text As String, ByVal Expected As Integer)
+    Dim Frm As frmStoreProperties = OpenStore(AccountingSystemID)
+    Enter(Frm.Controls.Find(Field, True)(0), Text)
+    Assert.Equal(Messages(Expected), TestEnv.ShownNumbers())
+    If Expected = 0 Then Assert.Equal(Text, Conv.Store.Properties(If(Field = "txtStoreCostCenter", "StoreCostCenter", "StoreCostUnit")))
+  End Sub
+
+  <Fact>
+  Public Sub FibuSettings_EnteredValuesAreKept()
+    Dim Frm As frmStoreAccountingProperties = OpenFibu()
+    Enter(Frm.txtMandantenNr, "4711")
+    Enter(Frm.txtImpersonalAccountsLength, "5")
+    Enter(Frm.txtAccountProlongation, "1")
+    Frm.cbxFinancialYearBeginMonth.SelectedValue = 4
+    Leave(Frm.cbxFinancialYearBeginMonth)
+    Frm.Close()
+    Assert.Empty(TestEnv.ShownNumbers())
+    With Conv.Store.AccountingProperties
+      Assert.Equal({4711, 5, 4}, {.MandateNo, .ImpersonalAccountsLength, .FinancialYearBeginMonth})
+      Assert.Equal("1", .AccountProlongation)
+      Assert.Equal(DataRowState.Unchanged, .RowState)
+    End With
+    Assert.Equal("42 (Mdt.-Nr. Fibu 4711)", Conv.GetStoreInfos()(0))
+  End Sub
+
+  ''' <summary>Client number 1-99999 (363 empty, 362 otherwise), Datev account length 4-7 (364/365/366), prolongation 0-999 (367/368).</summary>
+  <Theory>
+  <InlineData("txtMandantenNr", "", 363)>
+  <InlineData("txtMandantenNr", "100000", 362)>
+  <InlineData("txtImpersonalAccountsLength", "8", 366)>
+  <InlineData("txtImpersonalAccountsLength", "x", 365)>
+  <InlineData("txtImpersonalAccountsLength", "", 364)>
+  <InlineData("txtAccountProlongation", "1000", 367)>
+  <InlineData("txtAccountProlongation", "a", 368)>
+  Public Sub FibuSettings_ValuesOutOfRangeShowTheirMessage(ByVal Field As String, ByVal Text As String, ByVal Expected As Integer)
+    Dim Frm As frmStoreAccountingProperties = OpenFibu()
+    Enter(Frm.Controls.Find(Field, True)(0), Text)
+    Assert.Equal({Expected}, TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>Cash bookings lock the page on first show (498); OK deletes them and unlocks, Cancel keeps both.</summary>
+  <Theory>
+  <InlineData(0, True)>
+  <InlineData(498, False)>
+  Public Sub FibuSettings_WithCashBookings_LockedUntilTheyAreDeleted(ByVal Declined As Integer, ByVal Unlocked As Boolean)
+    Dim Bookings As DataTable = Conv.CashAccountingDataSet.Tables.Add("tab42CashAccountingDataDatev")
+    Bookings.Columns.Add("StoreID", GetType(Integer))
+    Conv.GeneralProperties.AccountingSystemID = 2
+    Dim Frm As New frmStoreAccountingProperties
+    Frm.Converter = Conv
+    Confirm(Declined)
+    Embed(Frm)
+    Assert.Equal({498}, TestEnv.ShownNumbers())
+    Assert.Equal(Unlocked, Frm.cbxFinancialYearBeginMonth.Enabled)
+    Assert.Equal(Unlocked, Frm.txtImpersonalAccountsLength.Enabled)
+    Assert.Equal(Not Unlocked, Conv.CashAccountingDataSet.Tables.Contains("tab42CashAccountingDataDatev"))
+  End Sub
+
+End Class
+
+' Cash settings ("Kasse - Einstellungen", frmStoreCashAccountingProperties), its function keys and the copy dialogs.
+Public Class CashSettingsTests
+  Inherits SettingsTestBase
+
+  ''' <summary>Datev (account length 4), the page opened for StoreNo.</summary>
+  Private Function Open(Optional ByVal StoreNo As Integer = 42) As frmStoreCashAccountingProperties
+    Conv.GeneralProperties.AccountingSystemID = 2
+    Conv.GeneralProperties.AcceptChanges()
+    Conv.Store.SelectStore(StoreNo)
+    Dim Frm As New frmStoreCashAccountingProperties
+    Frm.Converter = Conv
+    Confirm()
+    Return Embed(Frm)
+  End Function
+
+  Private Function StoreID(ByVal StoreNo As Integer) As Integer
+    Return CInt(Conv.StoresProperties.Select("StoreNo=" & StoreNo)(0)("StoreID"))
+  End Function
+
+  ''' <summary>Store 42: cash account 1600 and one booking template (revenue to 8400).</summary>
+  Private Sub AddTemplateToStore42()
+    Dim ID As Integer = StoreID(42)
+    Conv.StoresCashAccountingProperties.Select("StoreID=" & ID)(0)("CashAccountNo") = 1600
+    Dim Template As NorroDex.tabStoreCashAccountingTemplatesRow = Conv.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
+    Template.StoreID = ID
+    Template.CashAccountingFieldID = CInt(Conv.StoresCashAccountingFields.Select("StoreID=" & ID)(0)("CashAccountingFieldID"))
+    Template.ContraAccount = 8400
+    Template.Account = 1600
+    Template.Text = "Umsatz"
+    Conv.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(Template)
+    Conv.StoresCashAccountingProperties.AcceptChanges()
+    Conv.StoresCashAccountingTemplates.AcceptChanges()
+  End Sub
+
+  <Fact>
+  Public Sub CashSettings_EnteredValuesAreKept()
+    Dim Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "GarriZaExport_" & Guid.NewGuid().ToString("N"))).FullName
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Enter(Frm.txtExportDataPath, Folder)
+    Enter(Frm.txtCashAccount, "1000")
+    Frm.chkUseDatevCSVFile.Checked = True
+    Leave(Frm.chkUseDatevCSVFile)
+    Frm.Close()
+    Assert.Empty(TestEnv.ShownNumbers())
+    With Conv.Store.ToshibaTec.Cash.CashAccountingProperties
+      Assert.Equal(Folder, .ExportPath)
+      Assert.Equal(1000, .CashAccountNo)
+      Assert.True(.UseDatevCSVFile)
+      Assert.Equal(DataRowState.Unchanged, .RowState)
+    End With
+  End Sub
+
+  ''' <summary>Cash account 1-9999999 (254, 256), with Datev no longer than the account length 4 (375); the export folder must exist (253).</summary>
+  <Theory>
+  <InlineData("txtCashAccount", "0", 254)>
+  <InlineData("txtCashAccount", "10000000", 256)>
+  <InlineData("txtCashAccount", "12345", 375)>
+  <InlineData("txtCashAccount", "1234", 0)>
+  <InlineData("txtExportDataPath", "/GarriZa/fehlt", 253)>
+  Public Sub CashSettings_HeaderValuesAreChecked(ByVal Field As String, ByVal Text As String, ByVal Expected As Integer)
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Enter(Frm.Controls.Find(Field, True)(0), Text)
+    Assert.Equal(Messages(Expected), TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>Store 43 copies store 42's templates and cash account (483, 299); a store with another FFWIN version is not offered (298).</summary>
+  <Theory>
+  <InlineData("2.8.0", 1)>
+  <InlineData("2.8.1", 0)>
+  Public Sub CopyTemplates_FromAStoreWithTheSameFFWINVersion(ByVal Store43Version As String, ByVal Copied As Integer)
+    AddTemplateToStore42()
+    Conv.StoresProperties.Select("StoreNo=43")(0)("FFWINVersion") = Store43Version
+    Conv.StoresProperties.AcceptChanges()
+    Dim Frm As frmStoreCashAccountingProperties = Open(43)
+    Using Tmr As Timer = WhenShown(Of dlgCopyStoreAccountingTemplates)(Sub(Dlg) Dlg.OK_Button.PerformClick())
+      Frm.btnCopyTemplate.PerformClick()
+    End Using
+    Assert.Equal(If(Copied = 1, {483, 299}, {298}), TestEnv.ShownNumbers())
+    Dim Templates As DataRow() = Conv.StoresCashAccountingTemplates.Select("StoreID=" & StoreID(43))
+    Assert.Equal(Copied, Templates.Length)
+    Assert.Equal(Copied, Frm.DataGridview1.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+    If Copied = 1 Then
+      Assert.Equal("Es wurden 1 Buchungsvorlagen von Store 42 kopiert.", Messenger.Shown(1).Value)
+      Assert.Equal({8400, 1600}, {CInt(Templates(0)("ContraAccount")), CInt(Templates(0)("Account"))})
+      Assert.Equal("Umsatz", Templates(0)("Text"))
+      Assert.Equal(1600, Conv.Store.ToshibaTec.Cash.CashAccountingProperties.CashAccountNo)
+    End If
+  End Sub
+
+  ''' <summary>A function key's account typed into the grid is kept with OK.</summary>
+  <Fact>
+  Public Sub FunctionKeys_OK_KeepsTheAccount()
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Using Tmr As Timer = WhenShown(Of frmStoreCashAccountingKeycodes)(
+      Sub(Dlg)
+        TypeIntoCell(Dlg.DataGridview1, "F5", "Account", "4711")
+        Dlg.OK_Button.PerformClick()
+      End Sub)
+      Frm.btnKeyCodes.PerformClick()
+    End Using
+    Assert.Empty(TestEnv.ShownNumbers())
+    Dim F5 As DataRow = Conv.StoresCashAccountingKeyCodes.Select("StoreID=" & StoreID(42) & " AND KeyCapture='F5'")(0)
+    Assert.Equal(4711, CInt(F5("Account")))
+    Assert.Equal(DataRowState.Unchanged, F5.RowState)
+  End Sub
+
+  ''' <summary>Account 1-9999999 (502434), tax key 0-999 (502432); Cancel drops the entry.</summary>
+  <Theory(Skip:="Mono's DataGridView never sets IsCurrentCellDirty, so the dialog's cell checks never run under Mono")>
+  <InlineData("Account", "10000000", 502434)>
+  <InlineData("TaxKeyAccount", "1000", 502432)>
+  Public Sub FunctionKeys_ValuesOutOfRange_ShowTheirMessage(ByVal Column As String, ByVal Text As String, ByVal Expected As Integer)
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Using Tmr As Timer = WhenShown(Of frmStoreCashAccountingKeycodes)(
+      Sub(Dlg)
+        TypeIntoCell(Dlg.DataGridview1, "F5", Column, Text)
+        Dlg.DataGridview1.CurrentCell = Dlg.DataGridview1.CurrentRow.Cells("Remarks")
+        Dlg.Cancel_Button.PerformClick()
+      End Sub)
+      Frm.btnKeyCodes.PerformClick()
+    End Using
+    Assert.Equal({Expected}, TestEnv.ShownNumbers())
+    Assert.Equal(0, CInt(Conv.StoresCashAccountingKeyCodes.Select("StoreID=" & StoreID(42) & " AND KeyCapture='F5'")(0)(Column)))
+  End Sub
+
+  ''' <summary>Store 43 takes over store 42's function keys (502437, 502438); with another FFWIN version there is no store to copy from (502439).</summary>
+  <Theory>
+  <InlineData("2.8.0", 4711)>
+  <InlineData("2.8.1", 0)>
+  Public Sub CopyFunctionKeys_FromAStoreWithTheSameFFWINVersion(ByVal Store43Version As String, ByVal ExpectedAccount As Integer)
+    Conv.StoresCashAccountingKeyCodes.Select("StoreID=" & StoreID(42) & " AND KeyCapture='F5'")(0)("Account") = 4711
+    Conv.StoresCashAccountingKeyCodes.AcceptChanges()
+    Conv.StoresProperties.Select("StoreNo=43")(0)("FFWINVersion") = Store43Version
+    Conv.StoresProperties.AcceptChanges()
+    Open(43)
+    Dim Dlg As New frmStoreCashAccountingKeycodes(Conv)
+    Dlg.Show()
+    Application.DoEvents()
+    Using Tmr As Timer = WhenShown(Of dlgCopyStoreAccountingKeycodes)(Sub(Copy) Copy.OK_Button.PerformClick())
+      Dlg.btnCopyKeycodes.PerformClick()
+    End Using
+    Dlg.OK_Button.PerformClick()
+    Assert.Equal(If(ExpectedAccount = 0, {502439}, {502437, 502438}), TestEnv.ShownNumbers())
+    Dim Keys As DataRow() = Conv.StoresCashAccountingKeyCodes.Select("StoreID=" & StoreID(43))
+    Assert.Equal(16, Keys.Length)
+    Assert.Equal(ExpectedAccount, CInt(Keys.First(Function(k) CStr(k("KeyCapture")) = "F5")("Account")))
+  End Sub
+
+  ''' <summary>The user puts the cell of the key's row into edit mode and types Text.</summary>
+  Private Shared Sub TypeIntoCell(ByVal Grid As System.Windows.Forms.DataGridView, ByVal Key As String, ByVal Column As String, ByVal Text As String)
+    Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("KeyCapture").Value) = Key).Cells(Column)
+    Grid.BeginEdit(True)
+    Grid.EditingControl.Text = Text
+    Grid.NotifyCurrentCellDirty(True)
+  End Sub
+
+End Class
