@@ -26,7 +26,7 @@ Partial Friend Class ToshibaTecWage
         End If
 
         Using PersNoMappingsView As New DataView(MyConverter.StoresPersonalMappings, Filter, "", DataViewRowState.CurrentRows)
-            If PersNoMappingsView.Count >= 1 Then
+            If PersNoMappingsView.Count = 0 Then
                 isUnique = True
             End If
         End Using

@@ -541,8 +541,8 @@ Partial Friend Class ToshibaTecWage
         Return ReturnValue
     End Function
     ''' <summary>
-    ''' Returns True when another mapping of this store already uses PersNoImport, that is, when
-    ''' the value is not unique. A negative PersNoMappingID is treated as a mapping not yet
+    ''' Returns True when no other mapping of this store uses PersNoImport, that is, when the
+    ''' value is unique. A negative PersNoMappingID is treated as a mapping not yet
     ''' stored, so every mapping is compared. Otherwise the mapping itself is left out, so
     ''' saving it unchanged does not count as a duplicate.
     ''' </summary>
@@ -559,7 +559,7 @@ Partial Friend Class ToshibaTecWage
                 IsDuplicate = True
             End If
         End Using
-        Return IsDuplicate
+        Return Not IsDuplicate
     End Function
 
 
