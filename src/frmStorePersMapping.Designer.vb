@@ -33,7 +33,7 @@ Partial Class frmStorePersMapping
         Me.btnPageSetup = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.btnShowMasterData = New System.Windows.Forms.ToolStripButton()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New ixnoviaUniversal.DataGridview()
         Me.ToolStrip1.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -158,7 +158,7 @@ Partial Class frmStorePersMapping
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents btnNewMapping As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnDeleteMapping As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents btnShowMasterData As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton

@@ -502,7 +502,7 @@ Public Class CashSettingsTests
   End Sub
 
   ''' <summary>Account 1-9999999 (502434), tax key 0-999 (502432); Cancel drops the entry.</summary>
-  <Theory(Skip:="Mono's DataGridView never sets IsCurrentCellDirty, so the dialog's cell checks never run under Mono")>
+  <Theory>
   <InlineData("Account", "10000000", 502434)>
   <InlineData("TaxKeyAccount", "1000", 502432)>
   Public Sub FunctionKeys_ValuesOutOfRange_ShowTheirMessage(ByVal Column As String, ByVal Text As String, ByVal Expected As Integer)
