@@ -15,7 +15,8 @@ Friend Class dlgCopyStoreAccountingTemplates
         Dim filteredStores As New List(Of String)
         MyConverter = value
 
-        Dim Filter As String = "StoreID<>" + MyConverter.Store.StoreID.ToString + " AND FFWINVersion='" + MyConverter.Store.ToshibaTec.FFWINVersion + "'"
+        Dim Filter As String = "StoreID<>" + MyConverter.Store.StoreID.ToString
+        If SameFFWINVersionOnly Then Filter += " AND FFWINVersion='" + MyConverter.Store.ToshibaTec.FFWINVersion + "'"
         Using StoreProperties As System.Data.DataView = New System.Data.DataView(MyConverter.StoresProperties, Filter, "StoreNo", DataViewRowState.CurrentRows)
             For Each Row As DataRowView In StoreProperties
                 Dim myRow As NorroDex.tabStorePropertiesRow = CType(Row.Row, NorroDex.tabStorePropertiesRow)
@@ -30,6 +31,15 @@ Friend Class dlgCopyStoreAccountingTemplates
             cbxStores.SelectedIndex = 0
         End If
     End Sub
+
+    ''' <summary>
+    ''' Only stores with the current store's FFWIN version are offered: the cash data depends on it.
+    ''' </summary>
+    Protected Overridable ReadOnly Property SameFFWINVersionOnly() As Boolean
+        Get
+            Return True
+        End Get
+    End Property
 
     ''' <summary>
     ''' True when the store has something to copy: here cash booking templates.

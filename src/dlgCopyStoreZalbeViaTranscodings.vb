@@ -10,6 +10,15 @@ Friend Class dlgCopyStoreZalbeViaTranscodings
         Me.Text = "ZalbeVia-Kontoumschlüsselungen von anderem Store übernehmen"
     End Sub
 
+    ''' <summary>
+    ''' The transcodes don't depend on the till's FFWIN version, so every store is offered.
+    ''' </summary>
+    Protected Overrides ReadOnly Property SameFFWINVersionOnly() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
     Protected Overrides Function HasCopySource(ByVal StoreRow As NorroDex.tabStorePropertiesRow) As Boolean
         Return StoreRow.GetChildRows("FK_tabStoreProperties_tabStoreZalbeViaAccountingTranscodes").Length > 0
     End Function

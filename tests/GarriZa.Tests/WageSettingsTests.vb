@@ -488,6 +488,8 @@ Public Class WageSettingsTests
     Conv.Store.ZalbeVia.SetAccountTranscoding(4900, False, 7.0)
     Conv.Store.SelectStore(42)
     Conv.Store.ZalbeVia.SetAccountTranscoding(3300, True, 19.0)
+    ' Transcodes don't depend on the till: a store with another FFWIN version is offered too.
+    Conv.StoresProperties.Select("StoreNo=43")(0)("FFWINVersion") = "2.7.9"
     Dim Frm As frmStoreZalbeViaAccountingProperties = Embed(New frmStoreZalbeViaAccountingProperties With {.Converter = Conv})
     Dim Offered As New List(Of String)
     Using OnDialog(Of dlgCopyStoreZalbeViaTranscodings)(
