@@ -96,6 +96,36 @@ Public Class CashTests
     Return Frm
   End Function
 
+  ''' <summary>The user right-clicks the booking's row (the screen builds its menu then) and clicks the menu's item ItemName.</summary>
+  Private Shared Sub ClickMenu(ByVal Frm As frmStoreAccountingData, ByVal Row As DataGridViewRow, ByVal ItemName As String)
+    Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+    Frm.DataGridview1.GetType().GetMethod("OnCellMouseClick", Flags).Invoke(Frm.DataGridview1, {New DataGridViewCellMouseEventArgs(0, Row.Index, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))})
+    Dim Menu As ContextMenuStrip = CType(GetType(frmStoreAccountingData).GetProperty("MyGridContextMenue", Flags).GetValue(Frm), ContextMenuStrip)
+    ' the user's click raises the menu's ItemClicked (Mono's PerformClick raises only the item's Click)
+    Menu.GetType().GetMethod("OnItemClicked", Flags).Invoke(Menu, {New ToolStripItemClickedEventArgs(Menu.Items(ItemName))})
+  End Sub
+
+  ''' <summary>Does Click, which opens the modal form FormName; returns the rows its grid shows once shown (from a timer in its message loop), then closes it.</summary>
+  Private Shared Function RowsShownBy(ByVal FormName As String, ByVal Click As Action) As DataRowView()
+    Dim Rows As DataRowView() = Nothing
+    Using Tmr As New Timer With {.Interval = 50}
+      AddHandler Tmr.Tick, Sub()
+                             Dim Dlg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = FormName)
+                             If Dlg Is Nothing Then Exit Sub
+                             Tmr.Stop()
+                             Try
+                               Rows = CType(Dlg.Controls.Find("DataGridView1", True)(0), System.Windows.Forms.DataGridView).Rows.Cast(Of DataGridViewRow).Select(Function(r) CType(r.DataBoundItem, DataRowView)).ToArray()
+                             Finally
+                               Dlg.Close()
+                             End Try
+                           End Sub
+      Tmr.Start()
+      Click()
+    End Using
+    Assert.True(Rows IsNot Nothing, FormName & " was not shown")
+    Return Rows
+  End Function
+
   Private Function Bookings() As DataRow()
     Return Conv.Store.ToshibaTec.Cash.CashAccountingData.Cast(Of DataRowView).Select(Function(r) r.Row).ToArray()
   End Function
@@ -266,6 +296,45 @@ Public Class CashTests
     Assert.Equal({"01.03.2024", "300", "1000", "8300", "Umsatz außer Haus", "100"},
                  {Format(NewPart("Date"), "dd.MM.yyyy"), NewPart("Amount").ToString, NewPart("Account").ToString, NewPart("ContraAccount").ToString, NewPart("BookingText").ToString, NewPart("CostCenter").ToString})
     Assert.Equal(Rows.Length, Frm.DataGridview1.Rows.Count)
+  End Sub
+
+  ' The booking's context menu leads to the source data it was made from: the view of the D/T, L, R or A file,
+  ' filtered to the booking, shows the rows behind it ("day amount").
+  <Theory>
+  <InlineData("2.8.1", "Kassendifferenz 02.03.2024", "D_T-File", "frmStore_D_T_File", "02.03. -2,50")>
+  <InlineData("2.8.1", "Bürobed Reinigungsmittel", "L-File", "frmStore_L_File", "05.03. 12,50")>
+  <InlineData("2.8.1", "Kreditkarte", "R-File", "frmStore_R_File", "01.03. 120,00")>
+  <InlineData("2.8.0", "Reinigungsmittel", "A-File", "frmStore_A_File", "05.03. 12,50")>
+  Public Sub SourceData_OfABooking_ShowsTheRowsBehindIt(ByVal FFWINVersion As String, ByVal BookingText As String, ByVal ItemName As String, ByVal FormName As String, ByVal Expected As String)
+    Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV, FFWINVersion:=FFWINVersion,
+            MoreTemplates:=If(FFWINVersion = "2.8.1", Nothing, {({"Petty Cash pro Tag", "4980", "0", "Petty Cash #TAG#", "ShowDetailPositions"})}))
+    Dim Frm As frmStoreAccountingData = OpenBookingScreen()
+    Frm.btnReloadData.PerformClick()
+    Dim Row As DataGridViewRow = Frm.DataGridview1.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, DataRowView)("BookingText").ToString.Trim = BookingText)
+    Dim Rows As DataRowView() = RowsShownBy(FormName, Sub() ClickMenu(Frm, Row, ItemName))
+    Assert.Equal(Expected, String.Join(" | ", Rows.Select(Function(r) Format(r("BookingDate"), "dd.MM.") & " " & Format(r(If(r.Row.Table.Columns.Contains("Value"), "Value", "Amount")), "0.00"))))
+  End Sub
+
+  ' "Protokoll anzeigen": the protocol of the bookings just created (here the days whose petty cash has no A-file entry).
+  <Fact>
+  Public Sub ShowProtocol_ShowsTheConversionProtocol()
+    Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV, FFWINVersion:="2.8.0",
+            MoreTemplates:={({"Petty Cash pro Tag", "4980", "0", "Petty Cash #TAG#", "ShowDetailPositions"})})
+    Dim Frm As frmStoreAccountingData = OpenBookingScreen()
+    Frm.btnReloadData.PerformClick()
+    Dim Lines As String() = RowsShownBy("frmStoreAccountingDataProtocol", Sub() Frm.btnShowProtoCol.PerformClick()).Select(Function(r) r("ProtocolText").ToString).ToArray()
+    Assert.Equal(Conv.Store.ToshibaTec.Cash.D_T_FileDataConversionProtocol.Cast(Of DataRowView).Select(Function(r) r("ProtocolText").ToString), Lines)
+    Assert.Equal(30, Lines.Count(Function(l) l.Contains("nicht aufgelöst")))
+  End Sub
+
+  ' "Funktionstasten": the store's function-key accounts (frmStoreCashAccountingKeycodes) open from the booking screen.
+  <Fact>
+  Public Sub KeyCodes_OpenWithTheStoresFunctionKeys()
+    Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV)
+    Dim Frm As frmStoreAccountingData = OpenBookingScreen()
+    Dim Keys As String() = RowsShownBy("frmStoreCashAccountingKeycodes", Sub() Frm.btnKeyCodes.PerformClick()).Select(Function(r) r("KeyCapture").ToString).ToArray()
+    Assert.Equal(16, Keys.Length)
+    Assert.Contains("F5", Keys)
   End Sub
 
 End Class

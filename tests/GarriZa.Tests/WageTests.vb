@@ -134,6 +134,32 @@ Public Class WageTests
       Where(Function(r) If(CDate(r("Date")) = Date.MinValue, "", CDate(r("Date")).ToString("dd.MM.")) = Day).Sum(Function(r) CDec(r(TemplateID & "Main")))
   End Function
 
+  ''' <summary>Does Click, which opens the modal view T; returns what Look reads from it once shown (from a timer in its message loop), then closes it.</summary>
+  Private Shared Function FromDialog(Of T As Form, R)(ByVal Look As Func(Of T, R), ByVal Click As Action) As R
+    Dim Result As R, Seen As Boolean = False
+    Using Tmr As New Timer With {.Interval = 50}
+      AddHandler Tmr.Tick, Sub()
+                             Dim Dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                             If Dlg Is Nothing Then Exit Sub
+                             Tmr.Stop()
+                             Try
+                               Result = Look(Dlg) : Seen = True
+                             Finally
+                               Dlg.Close()
+                             End Try
+                           End Sub
+      Tmr.Start()
+      Click()
+    End Using
+    Assert.True(Seen, GetType(T).Name & " was not shown")
+    Return Result
+  End Function
+
+  ''' <summary>The time-sheet view's rows as "staff number, from date".</summary>
+  Private Shared Function TimeSheetRows(ByVal Dlg As frmStore_P_File) As String()
+    Return Dlg.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("StaffNumber").Value.ToString & " " & CDate(r.Cells("FromDate").Value).ToString("dd.MM.")).ToArray()
+  End Function
+
   Private Function Protocol(ByVal MessageID As Integer) As String()
     Return Conv.Stores_P_Files_ConversionProtcols.Select("MessageID=" & MessageID).Select(Function(r) r("ProtocolText").ToString).ToArray()
   End Function
@@ -264,6 +290,61 @@ Public Class WageTests
     Assert.Equal({MessageNo}, TestEnv.ShownNumbers())
     Assert.Empty(Directory.GetFiles(ExportFolder))
     Assert.Equal("Lohndaten wurden noch nicht exportiert.", Frm.lblExportDate.Text)
+  End Sub
+
+  ' "Stempelzeiten" (btnShowWorkData): the store's time sheet (P file) of the month in its modal view.
+  <Fact>
+  Public Sub ShowWorkData_ShowsTheStoresTimeSheetRows()
+    ImportMonth(Lodas)
+    OpenWageData()
+    Dim Rows As String() = FromDialog(Of frmStore_P_File, String())(AddressOf TimeSheetRows, Sub() Frm.btnShowWorkData.PerformClick())
+    ' Jörg Schäfer's night shift is split at midnight into a row of each day
+    Assert.Equal({"1001 01.03.", "1001 02.03.", "1001 03.03.", "1002 01.03.", "1002 02.03.", "1002 03.03.", "1002 04.03."}, Rows.OrderBy(Function(r) r))
+  End Sub
+
+  ' The grid's menu "Stempeldaten <Name>" on a person's row: frmStore_P_File.Filter to the person, the view shows
+  ' the person's rows; a person without time-sheet rows (here only left in the N file) gets 502570 instead.
+  <Theory>
+  <InlineData(False)>
+  <InlineData(True)>
+  Public Sub TimeSheetOfPerson_FromTheGridsMenu_ShowsThePersonsRowsOrTellsThereAreNone(ByVal WithoutRows As Boolean)
+    ImportMonth(Lodas)
+    OpenWageData()
+    CreateBookings()
+    If WithoutRows Then
+      For Each Row As DataRow In Conv.Stores_P_Files.Select("StaffNumber=1001")
+        Row.Delete()
+      Next
+      Conv.Stores_P_Files.AcceptChanges()
+    End If
+    Dim Person As DataGridViewRow = Frm.DataGridview1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("PersNoImport").Value.ToString = "1001")
+    Frm.DataGridview1.GetType().GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+      Invoke(Frm.DataGridview1, {New DataGridViewCellMouseEventArgs(0, Person.Index, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))})
+    TestEnv.AnswerAll()
+    ' the user's click on the item (Mono's PerformClick raises only the item's Click, not the menu's ItemClicked)
+    Dim Menu As ContextMenuStrip = Frm.DataGridview1.ContextMenuStrip
+    Dim Click As Action = Sub() Menu.GetType().GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                                  Invoke(Menu, {New ToolStripItemClickedEventArgs(Menu.Items("P-File"))})
+    If WithoutRows Then
+      Click()
+      Assert.Equal({502570}, TestEnv.ShownNumbers())
+    Else
+      Assert.Equal({"1001 01.03.", "1001 02.03.", "1001 03.03."}, FromDialog(Of frmStore_P_File, String())(AddressOf TimeSheetRows, Click))
+      Assert.Empty(TestEnv.ShownNumbers())
+    End If
+  End Sub
+
+  ' "Protokoll anzeigen" (btnShowProtoCol): the protocol of the bookings just created in frmStoreWageDataProtoCol.
+  <Fact>
+  Public Sub ShowProtocol_ShowsTheBookingProtocol()
+    ImportMonth(Lodas)
+    OpenWageData()
+    CreateBookings()
+    Dim Lines As String() = FromDialog(Of frmStoreWageDataProtoCol, String())(
+      Function(Dlg) Dlg.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("ProtocolText").Value.ToString).ToArray(),
+      Sub() Frm.btnShowProtoCol.PerformClick())
+    Assert.Equal(Conv.Store.ToshibaTec.Wage.P_FileDataConversionProtocol.Cast(Of DataRowView).Select(Function(r) r("ProtocolText").ToString), Lines)
+    Assert.Contains(Protocol(176)(0), Lines)
   End Sub
 
 End Class

@@ -108,7 +108,7 @@ Public Class ZalbeViaTests
   ''' item, the description at the left); then the totals lines.
   ''' </summary>
   Private Sub WriteInvoice(ByVal FileName As String, Optional ByVal StoreNo As Integer = 42, Optional ByVal InvoiceDate As String = "15.03.2024",
-                           Optional ByVal Gross As String = "356,90", Optional ByVal WithRows As Boolean = True)
+                           Optional ByVal Gross As String = "356,90", Optional ByVal WithRows As Boolean = True, Optional ByVal InvoiceNo As String = "4711")
     Dim Centres As Double() = {60, 160, 205, 250, 290, 340, 385, 430, 470, 525}
     Using Document As New PdfDocument
       Using Gfx As XGraphics = XGraphics.FromPdfPage(Document.AddPage())
@@ -123,7 +123,7 @@ Public Class ZalbeViaTests
                      Y += 14
                    End Sub
         Line({"Store-Nr.", "", "", "Rechnungsdatum", "", "", "", "RG-Nummer"}, False)
-        Line({StoreNo.ToString, "", "", InvoiceDate, "", "", "", "4711"}, False)
+        Line({StoreNo.ToString, "", "", InvoiceDate, "", "", "", InvoiceNo}, False)
         Y += 30
         Line({"Waren-", "Datev-", "Wert", "MWST", "MWST", "Datev-", "Wert", "MWST", "MWST", "Netto-"}, True)
         Line({"bezeichnung", "Konto", "", "%", "Betrag", "Konto", "", "%", "Betrag", "betrag"}, True)
@@ -140,6 +140,15 @@ Public Class ZalbeViaTests
       End Using
       Document.Save(Path.Combine(ImportFolder, FileName))
     End Using
+  End Sub
+
+  ''' <summary>The user right-clicks the booking's row (the screen builds its menu then) and clicks the menu's item ItemName.</summary>
+  Private Shared Sub ClickMenu(ByVal Screen As frmStoreAccountingData, ByVal Row As DataGridViewRow, ByVal ItemName As String)
+    Const Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+    Screen.DataGridview1.GetType().GetMethod("OnCellMouseClick", Flags).Invoke(Screen.DataGridview1, {New DataGridViewCellMouseEventArgs(0, Row.Index, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))})
+    Dim Menu As ContextMenuStrip = CType(GetType(frmStoreAccountingData).GetProperty("MyGridContextMenue", Flags).GetValue(Screen), ContextMenuStrip)
+    ' the user's click raises the menu's ItemClicked (Mono's PerformClick raises only the item's Click)
+    Menu.GetType().GetMethod("OnItemClicked", Flags).Invoke(Menu, {New ToolStripItemClickedEventArgs(Menu.Items(ItemName))})
   End Sub
 
   Private Function ImportInvoices() As Boolean
@@ -262,6 +271,42 @@ Public Class ZalbeViaTests
     Assert.Equal(2 + 3, ExportLines("EXTF_Buchungsstapel_ZalbeVia_123_03_2024_42.csv").Length)
     Assert.Equal(3, Conv.Store.ZalbeVia.ExportLog.ExportedBookingsCount)
     Host.Close()
+  End Sub
+
+  ' The booking's menu "ZalbeVia-Rechnung": frmStoreZalbeViaInvoiceData.ShowInvoice opens the invoice view on the
+  ' booking's invoice (one of two) with its original account assignment.
+  <Fact>
+  Public Sub BookingScreen_InvoiceOfABooking_ShowsTheImportedInvoice()
+    StartStore()
+    WriteInvoice("RG4711.pdf")
+    WriteInvoice("RG4712.pdf", InvoiceNo:="4712")
+    Assert.True(ImportInvoices(), ShownText())
+    Dim Host As New Form
+    Dim Screen As New frmStoreAccountingData(Converter.AccountingDataTypes.ZalbeViaData)
+    Screen.Converter = Conv
+    Host.Controls.Add(Screen)
+    Host.Show()
+    Screen.Show()
+    Application.DoEvents()
+
+    Dim Shown As String() = Nothing
+    Using Tmr As New Timer With {.Interval = 50}
+      AddHandler Tmr.Tick, Sub()
+                             Dim Dlg As frmStoreZalbeViaInvoiceData = Application.OpenForms.OfType(Of frmStoreZalbeViaInvoiceData)().FirstOrDefault(Function(f) f.Visible)
+                             If Dlg Is Nothing Then Exit Sub
+                             Tmr.Stop()
+                             Try
+                               Shown = {Dlg.DataGridView1.RowCount.ToString, Dlg.DataGridView1.CurrentRow.Cells("InvoiceNo").Value.ToString, Dlg.ToolStripLabel2.Text}.
+                                 Concat(Dlg.DataGridView2.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("BookingText").Value.ToString & " " & Format(r.Cells("AmountBrut").Value, "0.00"))).ToArray()
+                             Finally
+                               Dlg.Close()
+                             End Try
+                           End Sub
+      Tmr.Start()
+      ClickMenu(Screen, Screen.DataGridview1.Rows.Cast(Of DataGridViewRow).First(Function(r) CType(r.DataBoundItem, DataRowView)("DocNo1").ToString = "4712"), "Invoice")
+    End Using
+    Host.Close()
+    Assert.Equal({"2", "4712", "Originalkontierung zu Rechung-Nr. 4712", "Verpackung 238,00", "Lebensmittel 107,00", "Lebensmittel 11,90"}, Shown)
   End Sub
 
   ' What the lines don't cover: a rounding difference (BookDifferences) goes with the last line's
