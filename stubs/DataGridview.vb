@@ -1,6 +1,10 @@
 ' Replaces ixnoviaUniversal.DataGridview and dekodiUniversal.DataGridview, the maker's grid (the same grid under
 ' two names): a working replacement. A DataGridView that opens a combo cell's list on one click, can commit
-' the pending edit to the bound row and reports IsCurrentCellDirty as .NET's grid does (Mono's never sets it).
+' the pending edit to the bound row, and does under Mono what .NET's grid does and Mono's doesn't: it reports
+' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row is left, CellValidating
+' once (also when a cell check ends the edit itself) and CellValidated after the value is written, and its combo
+' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
+' its first entry and can't save a pick: DataError "zwei is not a valid value for Int32").
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
 
 Namespace ixnoviaUniversal
@@ -49,6 +53,118 @@ Namespace ixnoviaUniversal
     Private Sub ComboPicked(ByVal sender As Object, ByVal e As EventArgs)
       If CType(sender, ComboBox).SelectedIndex <> -1 Then CType(sender, IDataGridViewEditingControl).EditingControlValueChanged = True
     End Sub
+
+    ''' <summary>Set when an edited cell of the current row is committed; cleared when the row is left.</summary>
+    Private RowChanged As Boolean
+
+    ''' <summary>Whether the current row holds a committed cell edit since it was entered, or a dirty cell.</summary>
+    Public Shadows ReadOnly Property IsCurrentRowDirty As Boolean
+      Get
+        Return RowChanged OrElse IsCurrentCellDirty
+      End Get
+    End Property
+
+    ''' <summary>Set while CellValidating is raised.</summary>
+    Private CellChecking As Boolean
+
+    ''' <summary>
+    ''' The forms' cell checks end the edit from CellValidating; Mono raises CellValidating again for that, without
+    ''' end. As on .NET, the nested end of the edit commits without a second CellValidating.
+    ''' </summary>
+    Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
+      If CellChecking Then Exit Sub
+      CellChecking = True
+      Try
+        MyBase.OnCellValidating(e)
+      Finally
+        CellChecking = False
+      End Try
+    End Sub
+
+    ''' <summary>
+    ''' Mono raises CellValidated as it commits a cell edit, before it writes the value; .NET writes it first, and the
+    ''' forms read it there. So a changed value is written here (Mono writes it once more) and marks the row.
+    ''' </summary>
+    Protected Overrides Sub OnCellValidated(ByVal e As DataGridViewCellEventArgs)
+      If IsCurrentCellDirty Then
+        RowChanged = True
+        CurrentCell.Value = CurrentCell.ParseFormattedValue(CurrentCell.EditedFormattedValue, CurrentCell.InheritedStyle, Nothing, Nothing)
+      End If
+      MyBase.OnCellValidated(e)
+    End Sub
+
+    ''' <summary>Set while the current cell moves: the moves Mono makes meanwhile (new row, binding) validate nothing.</summary>
+    Private Moving As Boolean
+
+    ''' <summary>
+    ''' Leaving a row first ends the cell edit, then raises RowValidating (a cancel keeps the current cell) and
+    ''' RowValidated, as .NET does and Mono doesn't; with CausesValidation off (as the forms set it to delete a row)
+    ''' the row is left unvalidated.
+    ''' </summary>
+    Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+      If Moving Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+      Dim LeftCell = CurrentCellAddress
+      Moving = True
+      Try
+        If LeftCell.Y <> -1 AndAlso rowIndex <> LeftCell.Y Then
+          If Not EndEdit() Then Return False
+          If CausesValidation AndAlso rowIndex <> -1 Then
+            Dim Args As New DataGridViewCellCancelEventArgs(LeftCell.X, LeftCell.Y)
+            OnRowValidating(Args)
+            If Args.Cancel Then Return False
+            OnRowValidated(New DataGridViewCellEventArgs(LeftCell.X, LeftCell.Y))
+          End If
+          RowChanged = False
+        End If
+        Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+      Finally
+        Moving = False
+      End Try
+    End Function
+
+    ''' <summary>A combo column over a DataSource gets cells that show, offer and save its entries as .NET's do.</summary>
+    Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
+      Dim Combo As DataGridViewComboBoxColumn = TryCast(e.Column, DataGridViewComboBoxColumn)
+      If Combo IsNot Nothing AndAlso Combo.DataSource IsNot Nothing AndAlso Not TypeOf Combo.CellTemplate Is EntryCell Then
+        Combo.CellTemplate = New EntryCell With {.DataSource = Combo.DataSource, .DisplayMember = Combo.DisplayMember, .ValueMember = Combo.ValueMember}
+        For Each Row As DataGridViewRow In Rows
+          Row.Cells(Combo.Index) = CType(Combo.CellTemplate.Clone(), DataGridViewCell)
+        Next
+      End If
+      MyBase.OnColumnAdded(e)
+    End Sub
+
+    ''' <summary>
+    ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value, starts
+    ''' the list on that entry and saves the ValueMember of the entry picked.
+    ''' </summary>
+    Private Class EntryCell
+      Inherits DataGridViewComboBoxCell
+
+      ''' <summary>The ToMember of the list entry whose FromMember equals Value; Nothing if there is none. Member names in any case.</summary>
+      Private Function Lookup(ByVal FromMember As String, ByVal Value As Object, ByVal ToMember As String) As Object
+        For Each Entry As Object In Items
+          Dim Members As System.ComponentModel.PropertyDescriptorCollection = System.ComponentModel.TypeDescriptor.GetProperties(Entry)
+          If Object.Equals(Members.Find(FromMember, True).GetValue(Entry), Value) Then Return Members.Find(ToMember, True).GetValue(Entry)
+        Next
+        Return Nothing
+      End Function
+
+      Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As System.ComponentModel.TypeConverter, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
+        Return If(Lookup(ValueMember, value, DisplayMember), MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context))
+      End Function
+
+      Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+        Return If(Lookup(DisplayMember, formattedValue, ValueMember), MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+      End Function
+
+      Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
+        MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+        Dim List As ComboBox = CType(DataGridView.EditingControl, ComboBox)
+        List.SelectedIndex = List.FindStringExact(CStr(initialFormattedValue))
+      End Sub
+
+    End Class
 
     ''' <summary>Ends the pending cell edit and commits it to the bound row.</summary>
     Public Sub AcceptChanges()

@@ -460,6 +460,25 @@ Public Class CashSettingsTests
     Assert.Equal(Messages(Expected), TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>A cash field picked for a template reaches it; a field without detail positions clears the template's "Auflösen in Einzelposten".</summary>
+  <Fact>
+  Public Sub CashTemplate_PickedFieldWithoutDetailPositions_ClearsThem()
+    AddTemplateToStore42()
+    Dim Template As NorroDex.tabStoreCashAccountingTemplatesRow = Conv.StoresCashAccountingTemplates.Single()
+    Dim Fields = Conv.StoresCashAccountingFields.Where(Function(f) f.StoreID = Template.StoreID).ToLookup(Function(f) Conv.Store.ToshibaTec.Cash.GetCashAccountingFieldConversionProperties(f.CashAccountingFieldID).CanShowDetailPositions)
+    Template.CashAccountingFieldID = Fields(True).First().CashAccountingFieldID
+    Template.ShowDetailPositions = True
+    Template.AcceptChanges()
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    Grid.CurrentCell = Grid.Rows(0).Cells("CashAccountingFieldID")
+    Grid.BeginEdit(True)
+    CType(Grid.EditingControl, ComboBox).SelectedValue = Fields(False).First().CashAccountingFieldID
+    Grid.CurrentCell = Grid.Rows(0).Cells("Text")
+    Assert.Equal(Fields(False).First().CashAccountingFieldID, Template.CashAccountingFieldID)
+    Assert.False(Template.ShowDetailPositions)
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
   ''' <summary>Store 43 copies store 42's templates and cash account (483, 299); a store with another FFWIN version is not offered (298).</summary>
   <Theory>
   <InlineData("2.8.0", 1)>

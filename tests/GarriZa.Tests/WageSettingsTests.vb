@@ -46,29 +46,14 @@ Public Class WageSettingsTests
   End Sub
 
   ''' <summary>
-  ''' Types Text into Cell and moves on to NextCell. Under .NET typing marks the cell dirty, and leaving the cell
-  ''' raises CellValidating, leaving the row RowValidating, which the forms check. Mono's grid never sets the dirty
-  ''' flag and never raises RowValidating: with Validate both are done here as .NET does them.
+  ''' Types Text into Cell (in a combo cell: picks the entry shown as Text) and moves on to NextCell, as the user does:
+  ''' the grid checks the cell on leaving it and the row on leaving the row.
   ''' </summary>
-  Private Shared Sub TypeInto(ByVal Cell As DataGridViewCell, ByVal Text As String, ByVal NextCell As DataGridViewCell, Optional ByVal Validate As Boolean = False)
-    Dim Grid As DataGridView = Cell.DataGridView
-    Dim Dirty As FieldInfo = GetType(DataGridView).GetField("isCurrentCellDirty", BindingFlags.NonPublic Or BindingFlags.Instance)
-    Grid.CurrentCell = Cell
-    Grid.BeginEdit(True)
-    Grid.EditingControl.Text = Text
-    Dirty.SetValue(Grid, Validate)
-    Try
-      If Not Grid.EndEdit() Then Exit Sub
-      If Validate AndAlso NextCell.RowIndex <> Cell.RowIndex Then
-        Dim RowArgs As New DataGridViewCellCancelEventArgs(Cell.ColumnIndex, Cell.RowIndex)
-        Raise(Grid, "OnRowValidating", RowArgs)
-        If RowArgs.Cancel Then Exit Sub
-        Raise(Grid, "OnRowValidated", New DataGridViewCellEventArgs(Cell.ColumnIndex, Cell.RowIndex))
-      End If
-    Finally
-      Dirty.SetValue(Grid, False)
-    End Try
-    Grid.CurrentCell = NextCell
+  Private Shared Sub TypeInto(ByVal Cell As DataGridViewCell, ByVal Text As String, ByVal NextCell As DataGridViewCell)
+    Cell.DataGridView.CurrentCell = Cell
+    Cell.DataGridView.BeginEdit(True)
+    Cell.DataGridView.EditingControl.Text = Text
+    Cell.DataGridView.CurrentCell = NextCell
   End Sub
 
   ''' <summary>Toggles a check box cell with the space key, then moves on to NextCell.</summary>
@@ -251,6 +236,21 @@ Public Class WageSettingsTests
   End Sub
 
   <Fact>
+  Public Sub WageSettings_PickedWageType_ReachesTheDatabase()
+    Dim Conv As Converter = StartLodas()
+    AddTemplate(Conv, "Stunden", 100)
+    Dim GridRow As DataGridViewRow = Embed(New frmStoreWageProperties With {.Converter = Conv}).DataGridview1.Rows(0)
+    TypeInto(GridRow.Cells("WageTypeID"), "Gehaltsempfänger", GridRow.Cells("ShowAs"))
+    Assert.Equal("Gehaltsempfänger", GridRow.Cells("WageTypeID").FormattedValue)
+    Assert.Empty(TestEnv.ShownNumbers())
+    Conv.SaveDataBase(False)
+    Conv.Close()
+    Dim Again As Converter = TestEnv.StartConverter(TestEnv.MakeLicence(42, 43))
+    Assert.Equal(2, CInt(Again.StoresWageTemplates.Select("ShowAs='Stunden'").Single()("WageTypeID")))
+    Again.Close()
+  End Sub
+
+  <Fact>
   Public Sub CopyTemplates_OffersAStoreOfTheSameVersionWithTemplates_AndReplacesTheStoresTemplates()
     Dim Conv As Converter = StartLodas()
     Conv.Store.SelectStore(43)
@@ -386,7 +386,7 @@ Public Class WageSettingsTests
     AddPersMapping(Conv, 1002, 0, True)
     Dim Frm As frmStorePersMapping = Embed(New frmStorePersMapping With {.Converter = Conv})
     Dim Grid As DataGridView = Frm.DataGridView1
-    TypeInto(Grid.Rows(0).Cells("PersNoExport"), "5001", Grid.Rows(1).Cells("PersNoExport"), Validate:=True)
+    TypeInto(Grid.Rows(0).Cells("PersNoExport"), "5001", Grid.Rows(1).Cells("PersNoExport"))
     Raise(Frm, "OnValidated", EventArgs.Empty)
     Dim Mapping As NorroDex.tabStorePersNoMappingRow = CType(Conv.StoresPersonalMappings.Select("PersNoImport=1001").Single(), NorroDex.tabStorePersNoMappingRow)
     Assert.Equal(5001, Mapping.PersNoExport)
@@ -406,7 +406,7 @@ Public Class WageSettingsTests
     AddPersMapping(Conv, 1002, 5002, False)
     Dim Frm As frmStorePersMapping = Embed(New frmStorePersMapping With {.Converter = Conv})
     Dim Grid As DataGridView = Frm.DataGridView1
-    TypeInto(Grid.Rows(0).Cells(Column), Typed, Grid.Rows(1).Cells(Column), Validate:=True)
+    TypeInto(Grid.Rows(0).Cells(Column), Typed, Grid.Rows(1).Cells(Column))
     Assert.Equal({MessageNo}, TestEnv.ShownNumbers())
     Assert.Equal(0, Grid.CurrentCell.RowIndex)
     Assert.Equal(0, CType(Conv.StoresPersonalMappings.Select("PersNoImport=1001").Single(), NorroDex.tabStorePersNoMappingRow).PersNoExport)
