@@ -2,7 +2,9 @@
 ' two names): a working replacement. A DataGridView that opens a combo cell's list on one click, can commit
 ' the pending edit to the bound row, and does under Mono what .NET's grid does and Mono's doesn't: it reports
 ' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row is left, CellValidating
-' once (also when a cell check ends the edit itself) and CellValidated after the value is written, and its combo
+' once (also when a cell check ends the edit itself) and CellValidated after the value is written, its text box
+' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
+' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
 ' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
 ' its first entry and can't save a pick: DataError "zwei is not a valid value for Int32").
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
@@ -67,11 +69,15 @@ Namespace ixnoviaUniversal
     ''' <summary>Set while CellValidating is raised.</summary>
     Private CellChecking As Boolean
 
+    ''' <summary>The value Mono parsed from the edit; it hands it to CellValidating as the FormattedValue.</summary>
+    Private Parsed As Object
+
     ''' <summary>
     ''' The forms' cell checks end the edit from CellValidating; Mono raises CellValidating again for that, without
     ''' end. As on .NET, the nested end of the edit commits without a second CellValidating.
     ''' </summary>
     Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
+      Parsed = e.FormattedValue
       If CellChecking Then Exit Sub
       CellChecking = True
       Try
@@ -83,12 +89,13 @@ Namespace ixnoviaUniversal
 
     ''' <summary>
     ''' Mono raises CellValidated as it commits a cell edit, before it writes the value; .NET writes it first, and the
-    ''' forms read it there. So a changed value is written here (Mono writes it once more) and marks the row.
+    ''' forms read it there. So a changed value is written here as Mono parsed it (Mono writes it once more) and marks
+    ''' the row.
     ''' </summary>
     Protected Overrides Sub OnCellValidated(ByVal e As DataGridViewCellEventArgs)
       If IsCurrentCellDirty Then
         RowChanged = True
-        CurrentCell.Value = CurrentCell.ParseFormattedValue(CurrentCell.EditedFormattedValue, CurrentCell.InheritedStyle, Nothing, Nothing)
+        CurrentCell.Value = Parsed
       End If
       MyBase.OnCellValidated(e)
     End Sub
@@ -122,17 +129,46 @@ Namespace ixnoviaUniversal
       End Try
     End Function
 
-    ''' <summary>A combo column over a DataSource gets cells that show, offer and save its entries as .NET's do.</summary>
+    ''' <summary>
+    ''' A combo column over a DataSource gets cells that show, offer and save its entries as .NET's do; a text box
+    ''' column gets cells that raise CellParsing. The cells Mono has already made for the rows are replaced (the new
+    ''' row is made anew after this).
+    ''' </summary>
     Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
       Dim Combo As DataGridViewComboBoxColumn = TryCast(e.Column, DataGridViewComboBoxColumn)
+      Dim Template As DataGridViewCell = Nothing
       If Combo IsNot Nothing AndAlso Combo.DataSource IsNot Nothing AndAlso Not TypeOf Combo.CellTemplate Is EntryCell Then
-        Combo.CellTemplate = New EntryCell With {.DataSource = Combo.DataSource, .DisplayMember = Combo.DisplayMember, .ValueMember = Combo.ValueMember}
+        Template = New EntryCell With {.DataSource = Combo.DataSource, .DisplayMember = Combo.DisplayMember, .ValueMember = Combo.ValueMember}
+      ElseIf TypeOf e.Column Is DataGridViewTextBoxColumn AndAlso Not TypeOf e.Column.CellTemplate Is TextCell Then
+        Template = New TextCell
+      End If
+      If Template IsNot Nothing Then
+        e.Column.CellTemplate = Template
         For Each Row As DataGridViewRow In Rows
-          Row.Cells(Combo.Index) = CType(Combo.CellTemplate.Clone(), DataGridViewCell)
+          If Row.IsNewRow Then Continue For
+          Row.Cells.RemoveAt(e.Column.Index)
+          Row.Cells.Insert(e.Column.Index, CType(Template.Clone(), DataGridViewCell))
         Next
       End If
       MyBase.OnColumnAdded(e)
     End Sub
+
+    ''' <summary>
+    ''' A text box cell whose parse of the edited value first raises the grid's CellParsing, as .NET's does: the value a
+    ''' handler applies, else its own parse. DesiredType is the column's ValueType, as .NET's cells take it (Mono's
+    ''' cells keep Object).
+    ''' </summary>
+    Private Class TextCell
+      Inherits DataGridViewTextBoxCell
+
+      Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+        Dim e As New DataGridViewCellParsingEventArgs(RowIndex, ColumnIndex, formattedValue, If(OwningColumn.ValueType, ValueType), cellStyle)
+        CType(DataGridView, DataGridview).OnCellParsing(e)
+        If e.ParsingApplied Then Return e.Value
+        Return MyBase.ParseFormattedValue(e.Value, e.InheritedCellStyle, formattedValueTypeConverter, valueTypeConverter)
+      End Function
+
+    End Class
 
     ''' <summary>
     ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value, starts

@@ -503,20 +503,24 @@ Public Class CashSettingsTests
     End If
   End Sub
 
-  ''' <summary>A function key's account typed into the grid is kept with OK.</summary>
-  <Fact>
-  Public Sub FunctionKeys_OK_KeepsTheAccount()
+  ''' <summary>A function key's account typed into the grid is kept with OK; a blank one clears the key's account 1 to 0.</summary>
+  <Theory>
+  <InlineData("4711", 4711)>
+  <InlineData(" ", 0)>
+  Public Sub FunctionKeys_OK_KeepsTheAccount(ByVal Text As String, ByVal Expected As Integer)
+    Dim F5 As DataRow = Conv.StoresCashAccountingKeyCodes.Select("StoreID=" & StoreID(42) & " AND KeyCapture='F5'")(0)
+    F5("Account") = 1
+    F5.AcceptChanges()
     Dim Frm As frmStoreCashAccountingProperties = Open()
     Using Tmr As Timer = WhenShown(Of frmStoreCashAccountingKeycodes)(
       Sub(Dlg)
-        TypeIntoCell(Dlg.DataGridview1, "F5", "Account", "4711")
+        TypeIntoCell(Dlg.DataGridview1, "F5", "Account", Text)
         Dlg.OK_Button.PerformClick()
       End Sub)
       Frm.btnKeyCodes.PerformClick()
     End Using
     Assert.Empty(TestEnv.ShownNumbers())
-    Dim F5 As DataRow = Conv.StoresCashAccountingKeyCodes.Select("StoreID=" & StoreID(42) & " AND KeyCapture='F5'")(0)
-    Assert.Equal(4711, CInt(F5("Account")))
+    Assert.Equal(Expected, CInt(F5("Account")))
     Assert.Equal(DataRowState.Unchanged, F5.RowState)
   End Sub
 
