@@ -22,7 +22,7 @@ Partial Class frmStore_A_File
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New ixnoviaUniversal.DataGridview()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
         Me.btnPrint = New System.Windows.Forms.ToolStripButton()
         Me.btnPreview = New System.Windows.Forms.ToolStripButton()
@@ -111,7 +111,7 @@ Partial Class frmStore_A_File
     End Sub
 
     Friend WithEvents btnPreview As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
     Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip

@@ -28,7 +28,7 @@ Partial Class frmStore_D_T_File
         Me.btnPageSetup = New System.Windows.Forms.ToolStripButton()
         Me.lblFilterInfo = New System.Windows.Forms.ToolStripLabel()
         Me.btnExcel = New System.Windows.Forms.ToolStripButton()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New ixnoviaUniversal.DataGridview()
         Me.ToolStrip1.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -122,6 +122,6 @@ Partial Class frmStore_D_T_File
     Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnPrintPreview As System.Windows.Forms.ToolStripButton
     Friend WithEvents lblFilterInfo As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
     Friend WithEvents btnExcel As System.Windows.Forms.ToolStripButton
 End Class

@@ -23,7 +23,7 @@ Partial Class frmStore_L_File
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.btnPreview = New System.Windows.Forms.ToolStripButton
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.DataGridView1 = New ixnoviaUniversal.DataGridview
         Me.btnPrint = New System.Windows.Forms.ToolStripButton
         Me.btnPageSetup = New System.Windows.Forms.ToolStripButton
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
@@ -110,7 +110,7 @@ Partial Class frmStore_L_File
 
     End Sub
     Friend WithEvents btnPreview As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
     Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip

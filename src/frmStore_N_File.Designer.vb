@@ -27,7 +27,7 @@ Partial Class frmStore_N_File
         Me.btnPreview = New System.Windows.Forms.ToolStripButton
         Me.btnPageSetup = New System.Windows.Forms.ToolStripButton
         Me.btnExcel = New System.Windows.Forms.ToolStripButton
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView
+        Me.DataGridView1 = New ixnoviaUniversal.DataGridview
         Me.ToolStrip1.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -113,6 +113,6 @@ Partial Class frmStore_N_File
     Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnPreview As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
     Friend WithEvents btnExcel As System.Windows.Forms.ToolStripButton
 End Class

@@ -22,7 +22,7 @@ Partial Class frmStore_R_File
 	'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
 	<System.Diagnostics.DebuggerStepThrough()> _
 	Private Sub InitializeComponent()
-		Me.DataGridView1 = New System.Windows.Forms.DataGridView
+		Me.DataGridView1 = New ixnoviaUniversal.DataGridview
 		Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
 		Me.btnPrint = New System.Windows.Forms.ToolStripButton
 		Me.btnPreview = New System.Windows.Forms.ToolStripButton
@@ -113,6 +113,6 @@ End Sub
 	Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton
 	Friend WithEvents btnPageSetup As System.Windows.Forms.ToolStripButton
 	Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-	Private WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+	Private WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
 	Friend WithEvents btnExcel As System.Windows.Forms.ToolStripButton
 End Class

@@ -6,7 +6,9 @@
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
 ' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
-' its first entry and can't save a pick: DataError "zwei is not a valid value for Int32").
+' its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column bound
+' through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns it
+' generates itself; the Excel export writes only columns with a ValueType).
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
 
 Namespace ixnoviaUniversal
@@ -135,6 +137,7 @@ Namespace ixnoviaUniversal
     ''' row is made anew after this).
     ''' </summary>
     Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
+      SetBoundValueType(e.Column)
       Dim Combo As DataGridViewComboBoxColumn = TryCast(e.Column, DataGridViewComboBoxColumn)
       Dim Template As DataGridViewCell = Nothing
       If Combo IsNot Nothing AndAlso Combo.DataSource IsNot Nothing AndAlso Not TypeOf Combo.CellTemplate Is EntryCell Then
@@ -151,6 +154,21 @@ Namespace ixnoviaUniversal
         Next
       End If
       MyBase.OnColumnAdded(e)
+    End Sub
+
+    ''' <summary>Columns bound before the DataSource was set get their fields' types.</summary>
+    Protected Overrides Sub OnDataBindingComplete(ByVal e As DataGridViewBindingCompleteEventArgs)
+      For Each Column As DataGridViewColumn In Columns
+        SetBoundValueType(Column)
+      Next
+      MyBase.OnDataBindingComplete(e)
+    End Sub
+
+    ''' <summary>A column without a ValueType whose DataPropertyName names a field of the bound list (in any case) gets the field's type, as on .NET.</summary>
+    Private Sub SetBoundValueType(ByVal Column As DataGridViewColumn)
+      If Column.ValueType IsNot Nothing OrElse DataSource Is Nothing Then Exit Sub
+      Dim Field As System.ComponentModel.PropertyDescriptor = ListBindingHelper.GetListItemProperties(ListBindingHelper.GetList(DataSource, DataMember)).Find(If(Column.DataPropertyName, ""), True)
+      If Field IsNot Nothing Then Column.ValueType = Field.PropertyType
     End Sub
 
     ''' <summary>

@@ -111,16 +111,8 @@ Public Class WageSettingsTests
     Return Lines
   End Function
 
-  ''' <summary>
-  ''' Clicks an Excel button; the Excel stand-in writes the sheet as a .csv and names it on the console. Returns its
-  ''' lines. The export takes only columns with a ValueType, which .NET sets on binding and Mono leaves empty: it is
-  ''' set here from the bound field, as .NET does.
-  ''' </summary>
-  Private Shared Function ExcelCsv(ByVal Grid As DataGridView, ByVal ExcelButton As ToolStripButton) As String()
-    Dim Fields As DataColumnCollection = CType(Grid.DataSource, DataView).Table.Columns
-    For Each Column As DataGridViewColumn In Grid.Columns
-      If Fields.Contains(Column.DataPropertyName) Then Column.ValueType = Fields(Column.DataPropertyName).DataType
-    Next
+  ''' <summary>Clicks an Excel button; the Excel stand-in writes the sheet as a .csv and names it on the console. Returns its lines.</summary>
+  Private Shared Function ExcelCsv(ByVal ExcelButton As ToolStripButton) As String()
     Dim Output As New StringWriter, Before As TextWriter = Console.Out
     Console.SetOut(Output)
     Try
@@ -527,7 +519,7 @@ Public Class WageSettingsTests
     Import(Conv, 43)
     Dim Frm As frmCoworkerList = Embed(New frmCoworkerList With {.Converter = Conv})
     Assert.Equal("42/1001 42/1002 43/1001 43/1002", Listed(Frm.DataGridview1))
-    Dim Csv As String() = ExcelCsv(Frm.DataGridview1, Frm.btnExcel)
+    Dim Csv As String() = ExcelCsv(Frm.btnExcel)
     Assert.Equal(2, Csv.Count(Function(Line) Line.Contains("Müller")))
     Assert.Equal(2, Csv.Count(Function(Line) Line.Contains("Schäfer")))
   End Sub
@@ -566,7 +558,7 @@ Public Class WageSettingsTests
     Dim Lines As List(Of String) = PrintOut(Frm, Frm.btnPrint)
     Assert.Contains("Umfang             : Nur Mitarbeiter Pers.-Nr.-Store:1001, Pers.-Nr. Lohn: 5001", Lines)
     Assert.Equal(31, Lines.Where(Function(l) l = "Name, Vorname      : Müller, Anna").Count())
-    Assert.Equal(31, ExcelCsv(Frm.DataGridView1, Frm.btnExcel).Count(Function(Line) Line.Contains("Müller")))
+    Assert.Equal(31, ExcelCsv(Frm.btnExcel).Count(Function(Line) Line.Contains("Müller")))
   End Sub
 
 #End Region
