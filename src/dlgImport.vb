@@ -133,13 +133,14 @@ Partial Friend Class dlgImport
 
 
     ''' <summary>
-    ''' AutoCheck is off for both data-type buttons, so the click toggles the button itself and then
-    ''' sets the other one to the opposite state. This keeps at most one checked while both are
-    ''' enabled, and a disabled partner is left untouched.
+    ''' AutoCheck is off for both data-type buttons, so the click checks the button itself (set, not
+    ''' toggled: Mono's RadioButton toggles itself on a click even so) and then sets the other one
+    ''' to the opposite state. This keeps at most one checked while both are enabled, and a
+    ''' disabled partner is left untouched.
     ''' </summary>
     Private Sub rdBtnZalbeViaData_Click(sender As Object, e As System.EventArgs) Handles rdBtnZalbeViaData.Click
         If Me.rdBtnZalbeViaData.Enabled = True Then
-            Me.rdBtnZalbeViaData.Checked = Not Me.rdBtnZalbeViaData.Checked
+            Me.rdBtnZalbeViaData.Checked = True
         End If
         If Me.rdBtnStoreData.Enabled = True Then
             Me.rdBtnStoreData.Checked = Not Me.rdBtnZalbeViaData.Checked
@@ -148,7 +149,7 @@ Partial Friend Class dlgImport
 
     Private Sub rdBtnStoreData_Click(sender As System.Object, e As System.EventArgs) Handles rdBtnStoreData.Click
         If Me.rdBtnStoreData.Enabled = True Then
-            Me.rdBtnStoreData.Checked = Not Me.rdBtnStoreData.Checked
+            Me.rdBtnStoreData.Checked = True
         End If
 
         If Me.rdBtnZalbeViaData.Enabled = True Then

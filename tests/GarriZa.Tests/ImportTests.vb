@@ -93,15 +93,14 @@ Public Class ImportTests
     Return Conv
   End Function
 
-  ''' <summary>The import dialog as Main opens it, with "Kassen- und Lohndaten" and the test period chosen.</summary>
+  ''' <summary>The import dialog as Main opens it, "ZalbeVia Eingangsrechnungen" remembered; "Kassen- und Lohndaten" clicked and the test period chosen.</summary>
   Private Function OpenImport(ByVal Conv As Converter) As dlgImport
+    Conv.GeneralProperties.LastImportedZalbeVia = True
     Dim Dlg As New dlgImport
     Dlg.Converter = Conv
     Dlg.Show()
     Application.DoEvents()
-    ' What a click on "Kassen- und Lohndaten" does (AutoCheck is off; Mono's RadioButton would toggle it once more on PerformClick).
-    Dlg.rdBtnStoreData.Checked = True
-    Dlg.rdBtnZalbeViaData.Checked = False
+    Dlg.rdBtnStoreData.PerformClick()
     Dlg.cbxJahr.SelectedItem = Year
     Dlg.cbxMonat.SelectedIndex = Month - 1
     Return Dlg

@@ -177,8 +177,7 @@ Public Class ZalbeViaTests
     Dim Dlg As New dlgImport
     Dlg.Converter = Conv
     Dlg.Show()
-    Dlg.rdBtnStoreData.Checked = False
-    Dlg.rdBtnZalbeViaData.Checked = True
+    Dlg.rdBtnZalbeViaData.PerformClick()
     Dlg.rdBtNEinzelabruf.Checked = True
     Dlg.cbxJahr.SelectedItem = 2024
     Dlg.cbxMonat.SelectedIndex = 2
