@@ -4,7 +4,7 @@ Partial Friend Class dlgImport
 
     ''' <summary>
     ''' WithEvents connects FFWINVersionChanged to the handler at the end of this class once a
-    ''' provider is assigned.
+    ''' provider is assigned; dlgImport_FormClosing disconnects it again.
     ''' </summary>
     Private WithEvents MyToshibaTecDataProvider As ToshibaTecDataProvider = Nothing
     Private OldYear As Integer = 0
@@ -228,11 +228,12 @@ Partial Friend Class dlgImport
     End Sub
 
     ''' <summary>
-    ''' Undoes the MyStore.DoEvents = False set by a global call, whichever way the dialog is
-    ''' closed.
+    ''' Undoes the MyStore.DoEvents = False set by a global call and leaves the provider's events,
+    ''' whichever way the dialog is closed.
     ''' </summary>
     Private Sub dlgImport_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         MyStore.DoEvents = True
+        MyToshibaTecDataProvider = Nothing
     End Sub
 
     Private Sub ImportSingleCall()

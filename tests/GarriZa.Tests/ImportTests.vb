@@ -183,6 +183,20 @@ Public Class ImportTests
     Assert.Equal(Year, Conv.Store.ToshibaTec.DataProvider.ImportLog.PeriodYear)
   End Sub
 
+  ' A dialog closed with "Abbrechen" no longer hears the store's data provider: the next dialog's import, which
+  ' changes the FFWIN version, reports it (before, the closed dialog's handler failed with 502538).
+  <Fact>
+  Public Sub SingleCall_AfterACancelledDialog_ReportsTheVersionChange()
+    Dim Conv As Converter = StartStores(42)
+    StoreFiles.WriteZip(Host.StoreFolder(42), 42, Year, Month)
+    OpenImport(Conv).Button_Cancel.PerformClick()
+    Dim Dlg As dlgImport = OpenImport(Conv)
+    Dlg.Button_OK.PerformClick()
+
+    Assert.Equal({502817, 502815}, TestEnv.ShownNumbers())
+    Assert.Equal("2.8.1", Conv.Store.Properties.FFWINVersion)
+  End Sub
+
   ' The archive (manual ZIP) doesn't make up a month: no day totals, so no FFWIN version (502537); no timesheet (120);
   ' no personnel files (137); day 1's totals cut short, found only after P, N, L, R and K were read (247); no zip (116).
   ' Nothing of the month may stay in the store's tables.
