@@ -1839,7 +1839,7 @@ Friend Class ZalbeVia
                                             Case ZalbeVia.BookAmountTypeNetID
                                                 AmountBrut = CDec(InvoiceAccount.Item("AmountNet"))
                                         End Select
-                                        TranscodeDestAccount = CInt(TranscodeRow.Item("TaxKeyAccount"))
+                                        TranscodeDestAccount = If(TranscodeRow.Item("TaxKeyAccount").ToString.Trim.Length > 0, CInt(TranscodeRow.Item("TaxKeyAccount")), 0)
                                         DestAccount = CInt(TranscodeRow.Item("AccountNew").ToString)
                                         ' The cost center and cost unit of the transcoding
                                         ' win. Empty values fall back to the store's own

@@ -273,6 +273,26 @@ Public Class ZalbeViaTests
     Host.Close()
   End Sub
 
+  ' A transcode with an empty tax key (as TransCodeAlways adds it where GetVATKey knows none) books without a key (0).
+  <Fact>
+  Public Sub BookingScreen_TranscodeWithEmptyTaxKey_BooksWithoutKey()
+    StartStore()
+    Conv.StoresZalbeViaAccountingTranscodes.Single(Function(r) r.AccountOrigin = 3400).TaxKeyAccount = ""
+    WriteInvoice("RG4711.pdf")
+    Assert.True(ImportInvoices(), ShownText())
+    Dim Host As New Form
+    Dim Screen As New frmStoreAccountingData(Converter.AccountingDataTypes.ZalbeViaData)
+    Screen.Converter = Conv
+    Host.Controls.Add(Screen)
+    Host.Show()
+    Screen.Show()
+    Application.DoEvents()
+
+    Assert.Equal(3, Screen.DataGridview1.Rows.Count)
+    Assert.Equal(0, CInt(Bookings().Single(Function(r) CInt(r("ContraAccount")) = 3410)("TaxKeyContraAccount")))
+    Host.Close()
+  End Sub
+
   ' The booking's menu "ZalbeVia-Rechnung": frmStoreZalbeViaInvoiceData.ShowInvoice opens the invoice view on the
   ' booking's invoice (one of two) with its original account assignment.
   <Fact>
