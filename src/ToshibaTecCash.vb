@@ -2936,7 +2936,7 @@ Friend Class ToshibaTecCash
             ' assignment.
             MyStore = MyConverter.Store
             Dim AccountingExportConverter As New AccountingExportConverter(MyConverter)
-            If Me.CashAccountingData.Count = 0 Then
+            If Me.CashAccountingData Is Nothing OrElse Me.CashAccountingData.Count = 0 Then
                 ReturnValue = False
                 If fShowErrMsg Then
                     MyConverter.Messenger.Message(380).Show()

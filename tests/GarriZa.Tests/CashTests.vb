@@ -232,6 +232,17 @@ Public Class CashTests
     Assert.EndsWith("(39 Buchungen)", Messenger.Shown.Last().Value)
   End Sub
 
+  ' Export before any booking was created (the screen's offer declined): the refusal 380, no file.
+  <Fact>
+  Public Sub Export_BeforeAnyBooking_IsRefused()
+    Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV)
+    Dim Frm As frmStoreAccountingData = OpenBookingScreen()
+    Frm.btnExport.PerformClick()
+
+    Assert.Equal({380}, TestEnv.ShownNumbers())
+    Assert.Empty(Directory.GetFiles(ExportFolder))
+  End Sub
+
   ' What the export needs, changed after the bookings were made: the store's export folder, else the general one, the
   ' mandate, the Datev adviser number and account length; without it the export stops with the caller's message.
   <Theory>
