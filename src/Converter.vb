@@ -1979,9 +1979,8 @@ Friend Class Converter
 			tabStorePropertiesRow.CostCenterCircleNo = 0
 			tabStorePropertiesRow.AcceptChanges()
 
+			Me.Store.ClearForAccountingSystemChange()
 		Next
-
-		Me.Store.ClearForAccountingSystemChange()
 
 	End Sub
 

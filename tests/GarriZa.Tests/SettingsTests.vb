@@ -124,6 +124,28 @@ Public Class GeneralSettingsTests
     Assert.Equal("", Conv.StoresProperties.Select("StoreNo=42")(0)("StoreCostCenter"))
   End Sub
 
+  ''' <summary>A confirmed change (463) clears the cash templates and the account length of every store, not only one.</summary>
+  <Fact>
+  Public Sub AccountingSystemChange_Confirmed_ClearsEveryStoresCashTemplatesAndAccountLength()
+    For Each StoreNo As Integer In {42, 43}
+      Conv.Store.SelectStore(StoreNo)
+      Conv.Store.AccountingProperties.ImpersonalAccountsLength = 4
+      Conv.Store.AccountingProperties.AcceptChanges()
+      Dim Template As NorroDex.tabStoreCashAccountingTemplatesRow = Conv.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
+      Template.StoreID = Conv.Store.StoreID
+      Template.CashAccountingFieldID = CInt(Conv.StoresCashAccountingFields.Select("StoreID=" & Conv.Store.StoreID)(0)("CashAccountingFieldID"))
+      Template.Account = 1000 : Template.ContraAccount = 8400 : Template.Text = "Umsatz"
+      Conv.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(Template)
+    Next
+    Conv.StoresCashAccountingTemplates.AcceptChanges()
+    Dim Frm As frmMainProperties = Open()
+    Pick(Frm.cbxAccSystem, CInt(Converter.AccountingSystemIDs.AccSystemSBS))
+
+    Assert.Equal({463, 464}, TestEnv.ShownNumbers())
+    Assert.Empty(Conv.StoresCashAccountingTemplates)
+    Assert.Equal({0, 0}, Conv.StoresAccountingProperties.Select(Function(r) r.ImpersonalAccountsLength).ToArray())
+  End Sub
+
   ''' <summary>Cancel on 463, and a switch back to "&lt;Kein&gt;" (asked nothing), both keep Datev and the cost centres.</summary>
   <Theory>
   <InlineData(1, 463)>
