@@ -723,7 +723,11 @@ Public Class frmMainProperties
             MyGeneralProperties.AcceptChanges()
             MyGeneralProperties.Table.AcceptChanges()
             MyConverter.ChangeAccountingSytem()
+            ' Under Mono the converter's AcceptChanges of all tables clears the lists' selection, and
+            ' the Shown call below returns at once while DoEvents is False, so the entries are set again.
             cbxAccSystem.SelectedValue = MyGeneralProperties.AccountingSystemID
+            cbxWageSystem.SelectedValue = MyGeneralProperties.WageSystemID
+            cbxDataSupport.SelectedValue = MyGeneralProperties.DataSupportTypeID
             ' Re-reads the options row from the converter after the switch, so later edits go to
             ' the row it holds.
             MyGeneralProperties = MyConverter.GeneralProperties

@@ -105,9 +105,11 @@ Friend Class frmStoreProperties
 #Region "Functions"
 
     ''' <summary>
-    ''' WinForms refuses a second binding to the same property, so the old binding goes first.
+    ''' WinForms refuses a second binding to the same property, so the old binding goes first. Mono's
+    ''' Clear leaves it attached to the control, so it is told to write nothing more to its store's row.
     ''' </summary>
     Private Sub BindField(ByVal Control As System.Windows.Forms.Control, ByVal PropertyName As String, ByVal DataMember As String)
+        For Each OldBinding As Binding In Control.DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
         Control.DataBindings.Clear()
         Control.DataBindings.Add(PropertyName, MyStoreProperties, DataMember)
     End Sub

@@ -98,6 +98,31 @@ Public Class MainTests
     Assert.Equal("Abrechnungszeitraum 3/2024", Frm.lblCurrentPeriod.Text.Trim)
   End Sub
 
+  ''' <summary>Store settings entered for two stores, each picked in the store box and each field left: every store keeps its own entries.</summary>
+  <Fact>
+  Public Sub StoreSettings_SwitchingTheStore_EachStoreKeepsItsEntries()
+    TestEnv.AnswerAll()
+    TestEnv.NewDataFolder()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131, 132))
+    PickFunction(Frm, Frm.MyConverter.Licence.FuncStoreProperties)
+    Dim Entries As New Dictionary(Of Integer, String()) From {{131, {"Burger Köln", "0221 131", "K131"}}, {132, {"Burger Bonn Markt", "0228 132", "K132"}}}
+    For Each StoreNo As Integer In {131, 132, 131}
+      Frm.cbxStores.SelectedIndex = Frm.cbxStores.FindString(StoreNo.ToString)
+      Dim Page As frmStoreProperties = Assert.IsType(Of frmStoreProperties)(Assert.Single(PanelForms(Frm)))
+      For i As Integer = 0 To 2
+        Dim Box As Control = {Page.txtStoreName, Page.txtStoreTelephone, Page.txtStoreCostUnit}(i)
+        Box.Text = Entries(StoreNo)(i)
+        Dim e As New System.ComponentModel.CancelEventArgs
+        GetType(Control).GetMethod("OnValidating", Hidden).Invoke(Box, {e})
+        GetType(Control).GetMethod("OnValidated", Hidden).Invoke(Box, {EventArgs.Empty})
+      Next
+    Next
+    For Each StoreNo As Integer In Entries.Keys
+      Dim Row As DataRow = Frm.MyConverter.StoresProperties.Select("StoreNo = " & StoreNo)(0)
+      Assert.Equal(Entries(StoreNo), {Row("StoreName"), Row("StoreTelephone"), Row("StoreCostUnit")})
+    Next
+  End Sub
+
   <Fact>
   Public Sub PickFunction_EveryLicensedFunctionOpensItsForm()
     TestEnv.Start(42).Close()

@@ -154,6 +154,18 @@ Public Class GeneralSettingsTests
     Assert.Equal(ExpectedSystemID, CInt(Frm.cbxWageSystem.SelectedValue))
   End Sub
 
+  ''' <summary>After a confirmed change of the accounting system every list still shows the entry the options hold.</summary>
+  <Fact>
+  Public Sub AccountingSystemChange_ListsKeepShowingTheirEntry()
+    Dim Frm As frmMainProperties = Open(WageSystemID:=1)
+    Pick(Frm.cbxAccSystem, CInt(Converter.AccountingSystemIDs.AccSystemSBS))
+    Dim Lists As ComboBox() = {Frm.cbxAccSystem, Frm.cbxAccExportFormatID, Frm.cbxWageSystem, Frm.cbxDataSupport}
+    With Conv.GeneralProperties
+      Assert.Equal(New Object() {.AccountingSystemID, .AccountingExportFormatID, .WageSystemID, .DataSupportTypeID}, Lists.Select(Function(c) c.SelectedValue))
+    End With
+    Assert.DoesNotContain("System.Data.DataRowView", Lists.Select(Function(c) c.Text))
+  End Sub
+
   ''' <summary>
   ''' The store data import path: required (15), an existing folder (16), with SBS-Windows-Lohn at most 139
   ''' characters (17). A valid path is written to the options.
