@@ -105,31 +105,80 @@ Namespace ixnoviaUniversal
     ''' <summary>Set while the current cell moves: the moves Mono makes meanwhile (new row, binding) validate nothing.</summary>
     Private Moving As Boolean
 
+    ''' <summary>The bound list's manager; Nothing while the grid is unbound.</summary>
+    Private ReadOnly Property Manager As CurrencyManager
+      Get
+        If DataSource Is Nothing OrElse BindingContext Is Nothing Then Return Nothing
+        Return CType(BindingContext(DataSource, If(DataMember, "")), CurrencyManager)
+      End Get
+    End Property
+
     ''' <summary>
     ''' Leaving a row first ends the cell edit, then raises RowValidating (a cancel keeps the current cell) and
-    ''' RowValidated, as .NET does and Mono doesn't; with CausesValidation off (as the forms set it to delete a row)
-    ''' the row is left unvalidated.
+    ''' RowValidated and commits the row to the list, as .NET does and Mono doesn't; a new row left untouched is
+    ''' dropped instead; with CausesValidation off (as the forms set it to delete a row) the row is left unvalidated.
+    ''' The commit comes before the move, so a sorted list reorders (Mono then builds the rows anew) before the
+    ''' target row is looked up: the move goes to the item that was clicked. Entering the new row adds the list's
+    ''' new item once, as .NET does (Mono adds it twice and ends the first with its defaults).
     ''' </summary>
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
       If Moving Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
       Dim LeftCell = CurrentCellAddress
+      Dim List As CurrencyManager = Manager
       Moving = True
       Try
         If LeftCell.Y <> -1 AndAlso rowIndex <> LeftCell.Y Then
+          Dim ToNewRow As Boolean = IsNewItemRow(rowIndex, List)
+          Dim Target As Object = If(List IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex < List.Count, List.List(rowIndex), Nothing)
           If Not EndEdit() Then Return False
-          If CausesValidation AndAlso rowIndex <> -1 Then
-            Dim Args As New DataGridViewCellCancelEventArgs(LeftCell.X, LeftCell.Y)
-            OnRowValidating(Args)
-            If Args.Cancel Then Return False
-            OnRowValidated(New DataGridViewCellEventArgs(LeftCell.X, LeftCell.Y))
+          Dim LeftItem As DataRowView = If(List IsNot Nothing AndAlso List.Position >= 0, TryCast(List.Current, DataRowView), Nothing)
+          If LeftItem IsNot Nothing AndAlso LeftItem.IsNew AndAlso Not RowChanged AndAlso rowIndex <> -1 Then
+            List.CancelCurrentEdit()
+          ElseIf rowIndex <> -1 Then
+            If CausesValidation Then
+              Dim Args As New DataGridViewCellCancelEventArgs(LeftCell.X, LeftCell.Y)
+              OnRowValidating(Args)
+              If Args.Cancel Then Return False
+              OnRowValidated(New DataGridViewCellEventArgs(LeftCell.X, LeftCell.Y))
+            End If
+            If List IsNot Nothing Then List.EndCurrentEdit()
           End If
           RowChanged = False
+          If ToNewRow Then
+            rowIndex = NewRowIndex
+          ElseIf Target IsNot Nothing Then
+            rowIndex = List.List.IndexOf(Target)
+          End If
+        End If
+        If IsNewItemRow(rowIndex, List) Then
+          List.AddNew()
+          rowIndex = List.Position
         End If
         Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
       Finally
         Moving = False
       End Try
     End Function
+
+    ''' <summary>
+    ''' A cell edit writes into an edit of its list item, committed when the row is left, as on .NET; Mono writes the
+    ''' value straight into the item, so a sorted list reorders (and Mono builds the rows anew) under the edit.
+    ''' </summary>
+    Protected Overrides Sub OnCellBeginEdit(ByVal e As DataGridViewCellCancelEventArgs)
+      MyBase.OnCellBeginEdit(e)
+      Dim Item As System.ComponentModel.IEditableObject = TryCast(Rows(e.RowIndex).DataBoundItem, System.ComponentModel.IEditableObject)
+      If Not e.Cancel AndAlso Item IsNot Nothing Then Item.BeginEdit()
+    End Sub
+
+    ''' <summary>Whether the row is a bound grid's new row, past the list's items (Mono calls the last row the new row also while it builds the rows).</summary>
+    Private Function IsNewItemRow(ByVal RowIndex As Integer, ByVal List As CurrencyManager) As Boolean
+      Return List IsNot Nothing AndAlso RowIndex <> -1 AndAlso RowIndex = NewRowIndex AndAlso RowIndex >= List.Count
+    End Function
+
+    ''' <summary>A bound grid's new item is added by SetCurrentCellAddressCore, not by Mono's AddNew here.</summary>
+    Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
+      If Manager Is Nothing Then MyBase.OnUserAddedRow(e)
+    End Sub
 
     ''' <summary>
     ''' A combo column over a DataSource gets cells that show, offer and save its entries as .NET's do; a text box
@@ -161,7 +210,30 @@ Namespace ixnoviaUniversal
       For Each Column As DataGridViewColumn In Columns
         SetBoundValueType(Column)
       Next
+      Dim List As CurrencyManager = Manager
+      If List IsNot Nothing Then
+        RemoveHandler List.ListChanged, AddressOf List_ListChanged
+        AddHandler List.ListChanged, AddressOf List_ListChanged
+      End If
       MyBase.OnDataBindingComplete(e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono adds a row for each ItemAdded, also for the one a list raises when its new item is committed (its count
+    ''' stays): the rows are then built anew. Runs after Mono's handler, which subscribed first.
+    ''' </summary>
+    Private Sub List_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs)
+      Dim List As CurrencyManager = Manager
+      If sender IsNot List OrElse e.ListChangedType <> System.ComponentModel.ListChangedType.ItemAdded Then Exit Sub
+      If Rows.Count > List.Count + If(AllowUserToAddRows, 1, 0) Then
+        Dim WasMoving As Boolean = Moving
+        Moving = True
+        Try
+          List.Refresh()
+        Finally
+          Moving = WasMoving
+        End Try
+      End If
     End Sub
 
     ''' <summary>A column without a ValueType whose DataPropertyName names a field of the bound list (in any case) gets the field's type, as on .NET.</summary>
