@@ -114,12 +114,9 @@ Namespace ixnoviaUniversal
     End Property
 
     ''' <summary>
-    ''' Leaving a row first ends the cell edit, then raises RowValidating (a cancel keeps the current cell) and
-    ''' RowValidated and commits the row to the list, as .NET does and Mono doesn't; a new row left untouched is
-    ''' dropped instead; with CausesValidation off (as the forms set it to delete a row) the row is left unvalidated.
-    ''' The commit comes before the move, so a sorted list reorders (Mono then builds the rows anew) before the
-    ''' target row is looked up: the move goes to the item that was clicked. Entering the new row adds the list's
-    ''' new item once, as .NET does (Mono adds it twice and ends the first with its defaults).
+    ''' Leaving a row first ends the cell edit, then leaves the row (LeaveRow); with CausesValidation off (as the forms
+    ''' set it to delete a row) the row is left unvalidated. A sorted list reorders as the row is committed (Mono then
+    ''' builds the rows anew), so the move goes to the item that was clicked.
     ''' </summary>
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
       If Moving Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
@@ -128,37 +125,74 @@ Namespace ixnoviaUniversal
       Moving = True
       Try
         If LeftCell.Y <> -1 AndAlso rowIndex <> LeftCell.Y Then
-          Dim ToNewRow As Boolean = IsNewItemRow(rowIndex, List)
           Dim Target As Object = If(List IsNot Nothing AndAlso rowIndex >= 0 AndAlso rowIndex < List.Count, List.List(rowIndex), Nothing)
-          If Not EndEdit() Then Return False
-          Dim LeftItem As DataRowView = If(List IsNot Nothing AndAlso List.Position >= 0, TryCast(List.Current, DataRowView), Nothing)
-          If LeftItem IsNot Nothing AndAlso LeftItem.IsNew AndAlso Not RowChanged AndAlso rowIndex <> -1 Then
-            List.CancelCurrentEdit()
-          ElseIf rowIndex <> -1 Then
-            If CausesValidation Then
-              Dim Args As New DataGridViewCellCancelEventArgs(LeftCell.X, LeftCell.Y)
-              OnRowValidating(Args)
-              If Args.Cancel Then Return False
-              OnRowValidated(New DataGridViewCellEventArgs(LeftCell.X, LeftCell.Y))
-            End If
-            If List IsNot Nothing Then List.EndCurrentEdit()
-          End If
-          RowChanged = False
-          If ToNewRow Then
-            rowIndex = NewRowIndex
+          If rowIndex = -1 Then
+            If Not EndEdit() Then Return False
+            RowChanged = False
+          ElseIf Not LeaveRow(List, CausesValidation) Then
+            Return False
           ElseIf Target IsNot Nothing Then
             rowIndex = List.List.IndexOf(Target)
+          ElseIf List IsNot Nothing Then
+            rowIndex = NewRowIndex
           End If
         End If
-        If IsNewItemRow(rowIndex, List) Then
-          List.AddNew()
-          rowIndex = List.Position
-        End If
+        ' Mono sets the list's position to the row moved to, which the list holds at its last item for the new row,
+        ' and the grid then follows that item: for the new row the list is set there first.
+        If List IsNot Nothing AndAlso rowIndex >= List.Count AndAlso List.Count > 0 AndAlso List.Position <> List.Count - 1 Then List.Position = List.Count - 1
         Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
       Finally
         Moving = False
       End Try
     End Function
+
+    ''' <summary>
+    ''' Leaves the current row as .NET does and Mono doesn't: ends the cell edit, then drops a new item left untouched,
+    ''' or raises RowValidating (False on a cancel, the row stays) and RowValidated and commits the row to the list.
+    ''' </summary>
+    Private Function LeaveRow(ByVal List As CurrencyManager, ByVal Validate As Boolean) As Boolean
+      Dim LeftCell = CurrentCellAddress
+      If Not EndEdit() Then Return False
+      Dim Item As DataRowView = If(List IsNot Nothing AndAlso List.Position >= 0, TryCast(List.Current, DataRowView), Nothing)
+      If Item IsNot Nothing AndAlso Item.IsNew AndAlso Not RowChanged Then
+        List.CancelCurrentEdit()
+      Else
+        If Validate Then
+          Dim Args As New DataGridViewCellCancelEventArgs(LeftCell.X, LeftCell.Y)
+          OnRowValidating(Args)
+          If Args.Cancel Then Return False
+          OnRowValidated(New DataGridViewCellEventArgs(LeftCell.X, LeftCell.Y))
+        End If
+        If List IsNot Nothing Then
+          List.EndCurrentEdit()
+          ' Mono's manager takes the committed new item's ItemAdded for one more item: its position goes back to the item.
+          If Item IsNot Nothing AndAlso List.List.IndexOf(Item) >= 0 AndAlso List.Position <> List.List.IndexOf(Item) Then List.Position = List.List.IndexOf(Item)
+        End If
+      End If
+      RowChanged = False
+      Return True
+    End Function
+
+    ''' <summary>
+    ''' Leaving the grid leaves its row too, as on .NET (so a form commits a row by moving the focus); a cancelled row
+    ''' check keeps the focus. A modal dialog that is being closed validates nothing on .NET (Mono validates it).
+    ''' </summary>
+    Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+      Dim Owner As Form = FindForm()
+      Dim Closing As Boolean = Owner IsNot Nothing AndAlso Owner.Modal AndAlso Owner.DialogResult <> DialogResult.None
+      If Not Moving AndAlso Not Closing AndAlso CurrentCellAddress.Y <> -1 Then
+        Moving = True
+        Try
+          If Not LeaveRow(Manager, True) Then
+            e.Cancel = True
+            Exit Sub
+          End If
+        Finally
+          Moving = False
+        End Try
+      End If
+      MyBase.OnValidating(e)
+    End Sub
 
     ''' <summary>
     ''' A cell edit writes into an edit of its list item, committed when the row is left, as on .NET; Mono writes the
@@ -170,12 +204,26 @@ Namespace ixnoviaUniversal
       If Not e.Cancel AndAlso Item IsNot Nothing Then Item.BeginEdit()
     End Sub
 
-    ''' <summary>Whether the row is a bound grid's new row, past the list's items (Mono calls the last row the new row also while it builds the rows).</summary>
-    Private Function IsNewItemRow(ByVal RowIndex As Integer, ByVal List As CurrencyManager) As Boolean
-      Return List IsNot Nothing AndAlso RowIndex <> -1 AndAlso RowIndex = NewRowIndex AndAlso RowIndex >= List.Count
+    ''' <summary>
+    ''' An edit begun in a bound grid's new row first adds the list's new item in the new row's place, as .NET does once
+    ''' the new row is edited; till then the new row stays the new row (IsNewRow), as the forms expect.
+    ''' </summary>
+    Public Overrides Function BeginEdit(ByVal selectAll As Boolean) As Boolean
+      Dim List As CurrencyManager = Manager
+      Dim Cell = CurrentCellAddress
+      If Not Moving AndAlso List IsNot Nothing AndAlso Cell.Y <> -1 AndAlso Cell.Y = NewRowIndex AndAlso Cell.Y >= List.Count Then
+        Moving = True
+        Try
+          List.AddNew()
+          MyBase.SetCurrentCellAddressCore(Cell.X, List.Position, True, False, False)
+        Finally
+          Moving = False
+        End Try
+      End If
+      Return MyBase.BeginEdit(selectAll)
     End Function
 
-    ''' <summary>A bound grid's new item is added by SetCurrentCellAddressCore, not by Mono's AddNew here.</summary>
+    ''' <summary>A bound grid's new item is added by BeginEdit; Mono's AddNew here runs twice and ends the first item with its defaults.</summary>
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
       If Manager Is Nothing Then MyBase.OnUserAddedRow(e)
     End Sub
