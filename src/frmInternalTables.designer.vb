@@ -24,7 +24,7 @@ Partial Class frmInternalTables
     Private Sub InitializeComponent()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
         Me.cbxTables = New System.Windows.Forms.ToolStripComboBox()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DataGridView1 = New ixnoviaUniversal.DataGridview()
         Me.btnExcel = New System.Windows.Forms.ToolStripButton()
         Me.ToolStrip1.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -81,6 +81,6 @@ Partial Class frmInternalTables
     End Sub
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents cbxTables As System.Windows.Forms.ToolStripComboBox
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridView1 As ixnoviaUniversal.DataGridview
     Friend WithEvents btnExcel As System.Windows.Forms.ToolStripButton
 End Class

@@ -340,6 +340,29 @@ Namespace ixnoviaUniversal
 
     End Class
 
+    ''' <summary>Removing a bound row removes its item from the list, as on .NET (Mono removes only the grid row).</summary>
+    Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+      Return New RowCollection(Me)
+    End Function
+
+    Private Class RowCollection
+      Inherits DataGridViewRowCollection
+
+      Public Sub New(ByVal Grid As DataGridview)
+        MyBase.New(Grid)
+      End Sub
+
+      Public Overrides Sub Remove(ByVal dataGridViewRow As DataGridViewRow)
+        Dim List As CurrencyManager = CType(DataGridView, DataGridview).Manager
+        If List IsNot Nothing AndAlso dataGridViewRow.Index >= 0 AndAlso dataGridViewRow.Index < List.Count Then
+          List.RemoveAt(dataGridViewRow.Index)
+        Else
+          MyBase.Remove(dataGridViewRow)
+        End If
+      End Sub
+
+    End Class
+
     ''' <summary>Ends the pending cell edit and commits it to the bound row.</summary>
     Public Sub AcceptChanges()
       EndEdit()
