@@ -16,15 +16,14 @@ Namespace ixnoviaUniversal
   Public Class DataGridview
     Inherits System.Windows.Forms.DataGridView
 
-    ''' <summary>When True, one click on an editable combo cell starts the edit and drops its list down.</summary>
+    ''' <summary>When True, one click on an editable combo cell starts the edit and drops its list down (the cell the mouse made current: a sorted list may have moved the rows meanwhile).</summary>
     Public Property OpenCombosOnCellMouseClick As Boolean = False
 
     Protected Overrides Sub OnCellMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
       MyBase.OnCellMouseClick(e)
       If OpenCombosOnCellMouseClick AndAlso e.Button = MouseButtons.Left AndAlso e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
         Dim Cell As DataGridViewCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
-        If TypeOf Cell Is DataGridViewComboBoxCell AndAlso Not Cell.ReadOnly Then
-          CurrentCell = Cell
+        If TypeOf Cell Is DataGridViewComboBoxCell AndAlso Not Cell.ReadOnly AndAlso Cell Is CurrentCell Then
           If BeginEdit(False) AndAlso TypeOf EditingControl Is ComboBox Then
             CType(EditingControl, ComboBox).DroppedDown = True
           End If

@@ -9,7 +9,7 @@ Public Class CashTests
 
   Private Const StoreNo As Integer = 42
   Private ReadOnly Conv As Converter = TestEnv.Start(StoreNo)
-  Private ReadOnly Host As New Form With {.Width = 1000, .Height = 700}
+  Private ReadOnly Host As New Form With {.Width = 2000, .Height = 900}
   Private ReadOnly Work As String = Path.Combine(Path.GetTempPath(), "GarriZaCash_" & Guid.NewGuid().ToString("N"))
   Private ReadOnly ExportFolder As String = Path.Combine(Work, "Export")
 
@@ -57,29 +57,37 @@ Public Class CashTests
     Props.txtCashAccount.DataBindings("Text").WriteValue()
     Props.chkUseDatevCSVFile.Checked = UseDatevCSVFile
     Props.chkUseDatevCSVFile.DataBindings("Checked").WriteValue()
-    ' the grid's rows and the names its field column offers, written as the grid writes them (Mono's grid fails on AddNew)
-    Dim Templates As DataView = CType(Props.DataGridview1.DataSource, DataView)
-    Dim Fields As DataView = CType(CType(Props.DataGridview1.Columns("CashAccountingFieldID"), DataGridViewComboBoxColumn).DataSource, DataView)
-    Host.Controls.Remove(Props)
-    Props.Dispose()
-    Dim FieldID = Function(Name As String) CInt(Fields.Cast(Of DataRowView).Single(Function(f) f("CashAccountingFieldName").ToString = Name)("CashAccountingFieldID"))
-    Dim SetTemplate = Sub(Template As DataRowView, Item As String())
-                        Template("Account") = CInt(Item(1)) : Template("ContraAccount") = CInt(Item(2)) : Template("Text") = Item(3)
-                        If Item.Length > 4 Then Template(Item(4)) = If(Item.Length > 5, CObj(Item(5)), True)
-                        Template.EndEdit()
+    ' the templates typed into the grid as the user does: the accounts of the rows the store lists, then new rows (a
+    ' new row is the last one showing its field)
+    Dim Grid As System.Windows.Forms.DataGridView = Props.DataGridview1
+    Messenger.Shown.Clear()
+    Dim RowOf = Function(Name As String) Grid.Rows.Cast(Of DataGridViewRow).Last(Function(r) Not r.IsNewRow AndAlso r.Cells("CashAccountingFieldID").EditedFormattedValue.ToString = Name).Index
+    Dim SetTemplate = Sub(Item As String())
+                        GridUser.Enter(Grid, RowOf(Item(0)), "Account", Item(1))
+                        GridUser.Enter(Grid, RowOf(Item(0)), "ContraAccount", Item(2))
+                        GridUser.Enter(Grid, RowOf(Item(0)), "Text", Item(3))
+                        If Item.Length > 5 Then
+                          GridUser.Enter(Grid, RowOf(Item(0)), Item(4), Item(5))
+                        ElseIf Item.Length > 4 Then
+                          GridUser.Click(Grid, RowOf(Item(0)), Item(4))
+                        End If
                       End Sub
     If FFWINVersion = "2.8.1" Then
       For Each Item In {({"E/A - Vorschuss", "0", "1590", "Vorschuss"}), ({"E/A - Lohn", "0", "1755", "Lohn"}), ({"E/A - Bürobedarf", "0", "4980", "Bürobedarf"}),
                         ({"ZM - EC-Karte", "1361", "0", "EC-Karte"}), ({"ZM - Kreditkarte", "1362", "0", "Kreditkarte"})}
-        SetTemplate(Templates.Cast(Of DataRowView).Single(Function(t) CInt(t("CashAccountingFieldID")) = FieldID(Item(0))), Item)
+        SetTemplate(Item)
       Next
     End If
     For Each Item In {({"Umsatz brutto im Haus pro Tag", "0", "8400", "Umsatz #TAG#"}), ({"Gesamte Einzahlung Bank pro Tag", "1360", "0", "Bank", "CompressToMonth"}),
                       ({"Kassendifferenz pro Tag", "0", "4900", "Kassendifferenz #TAG#"})}.Concat(If(MoreTemplates, {}))
-      Dim Template As DataRowView = Templates.AddNew()
-      Template("CashAccountingFieldID") = FieldID(Item(0))
-      SetTemplate(Template, Item)
+      GridUser.Click(Grid, Grid.NewRowIndex, "CashAccountingFieldID")
+      GridUser.Pick(Grid, Item(0))
+      SetTemplate(Item)
     Next
+    GridUser.Click(Grid, Grid.NewRowIndex, "Text")
+    Assert.Empty(TestEnv.ShownNumbers())
+    Host.Controls.Remove(Props)
+    Props.Dispose()
   End Sub
 
   ''' <summary>"Kasse - buchen" embedded in the host as Main does (its offer to create the bookings declined), then every question answered Yes but the one to open the protocol.</summary>
@@ -183,7 +191,7 @@ Public Class CashTests
   <Fact>
   Public Sub CreateBookings_AnLEntryMatchingATemplatesKeyword_IsBookedThereOnly()
     Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV,
-            MoreTemplates:={({"E/A - Bürobedarf", "0", "4985", "Reinigung", "KeyWords", "%Reinigung%"})})
+            MoreTemplates:={({"E/A - Bürobedarf", "0", "4985", "Reinigung", "Keywords", "%Reinigung%"})})
     Dim Frm As frmStoreAccountingData = OpenBookingScreen()
     Frm.btnReloadData.PerformClick()
 
@@ -282,18 +290,18 @@ Public Class CashTests
     Dim BookingID As Integer = CInt(CType(Row.DataBoundItem, DataRowView)("AccountingDataID"))
     Frm.DataGridview1.CurrentCell = Row.Cells("Amount")
 
-    ' the modal dialog gets its part in its grid's table, 300.00 to the contra account 8300, then OK (Mono's grid shows
-    ' a row added to its table only without the new-row line)
+    ' the modal dialog gets its part typed into its grid's new row, 300.00 to the contra account 8300, Enter, then OK
     Dim Driver As New Timer With {.Interval = 100}
     AddHandler Driver.Tick, Sub()
                               Dim Dlg As dlgAccountingSplit = Application.OpenForms.OfType(Of dlgAccountingSplit).FirstOrDefault()
                               If Dlg Is Nothing OrElse Not Dlg.Visible Then Exit Sub
                               Driver.Stop()
-                              Dim Parts As DataTable = CType(Dlg.DataGridView1.DataSource, DataTable)
-                              Dim Part As DataRow = Parts.NewRow()
-                              Part("SplitAmount") = 300 : Part("Account") = 8300 : Part("BookingText") = "Umsatz außer Haus"
-                              Dlg.DataGridView1.AllowUserToAddRows = False
-                              Parts.Rows.Add(Part)
+                              Dim Grid As System.Windows.Forms.DataGridView = Dlg.DataGridView1
+                              GridUser.Enter(Grid, Grid.NewRowIndex, "SplitAmount", "300")
+                              GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "Account", "8300")
+                              GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "BookingText")
+                              GridUser.Type(Grid, "Umsatz außer Haus")
+                              GridUser.Press(Grid, Keys.Enter)
                               Dlg.OK_Button.PerformClick()
                             End Sub
     Driver.Start()

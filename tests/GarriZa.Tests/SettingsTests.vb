@@ -494,6 +494,74 @@ Public Class CashSettingsTests
     Assert.Equal(Messages(Expected), TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>Store 42: a template for each {field name, contra account, text}, as the grid leaves them.</summary>
+  Private Sub AddTemplates(ByVal ParamArray Items As String()())
+    Dim ID As Integer = StoreID(42)
+    For Each Item In Items
+      Dim Template As NorroDex.tabStoreCashAccountingTemplatesRow = Conv.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
+      Template.StoreID = ID
+      Template.CashAccountingFieldID = Conv.StoresCashAccountingFields.Single(Function(f) f.StoreID = ID AndAlso Conv.Store.ToshibaTec.Cash.GetCashAccountingFieldName(f.CashAccountingFieldID) = Item(0)).CashAccountingFieldID
+      Template.ContraAccount = CInt(Item(1)) : Template.Account = 0 : Template.Text = Item(2)
+      Conv.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(Template)
+    Next
+    Conv.StoresCashAccountingTemplates.AcceptChanges()
+  End Sub
+
+  Private Function Templates() As String()
+    Return Conv.StoresCashAccountingTemplates.Where(Function(t) t.RowState <> DataRowState.Deleted AndAlso t.StoreID = StoreID(42)).
+      Select(Function(t) Conv.Store.ToshibaTec.Cash.GetCashAccountingFieldName(t.CashAccountingFieldID) & "/" & t.ContraAccount & "/" & t.Text).OrderBy(Function(s) s).ToArray()
+  End Function
+
+  ''' <summary>
+  ''' Two templates entered in the new row of the empty grid by mouse and keys (field picked from its list, contra
+  ''' account and text typed, the row left for the new row): each adds one template holding its entries.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_EnteredInTheNewRow_EachAddsOneTemplate()
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    For Each Item In {({"Kassendifferenz pro Tag", "4900", "Differenz"}), ({"Umsatz brutto im Haus pro Tag", "8400", "Umsatz"})}
+      GridUser.Click(Grid, Grid.NewRowIndex, "CashAccountingFieldID")
+      GridUser.Pick(Grid, Item(0))
+      GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "ContraAccount", Item(1))
+      GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "Text", Item(2))
+    Next
+    GridUser.Click(Grid, 0, "Text")
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz", "Umsatz brutto im Haus pro Tag/8400/Umsatz"}, Templates())
+    Assert.Equal(3, Grid.Rows.Count)
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>
+  ''' The grid is sorted by contra account: a contra account typed into the first template moves it last when its row is
+  ''' left, and the text typed into the row clicked then still reaches the template that row showed.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_EditedInTheSortedGrid_EachEntryStaysInItsTemplate()
+    AddTemplates({"Umsatz brutto im Haus pro Tag", "8400", "Umsatz"}, {"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    GridUser.Click(Grid, 0, "ContraAccount")
+    GridUser.Type(Grid, "9000")
+    GridUser.Click(Grid, 1, "Text")
+    GridUser.Type(Grid, "Kasse")
+    GridUser.Click(Grid, 1, "ContraAccount")
+    Assert.Equal({"Kassendifferenz pro Tag/9000/Differenz", "Umsatz brutto im Haus pro Tag/8400/Kasse"}, Templates())
+    Assert.Equal({"Kasse", "Differenz"}, Grid.Rows.Cast(Of DataGridViewRow).Take(2).Select(Function(r) r.Cells("Text").Value.ToString))
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  <Fact>
+  Public Sub CashTemplate_DeleteButton_RemovesTheCurrentTemplate()
+    AddTemplates({"Umsatz brutto im Haus pro Tag", "8400", "Umsatz"}, {"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    GridUser.Click(Frm.DataGridview1, 1, "Text")
+    Frm.btnDeleteTemplate.PerformClick()
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz"}, Templates())
+    Assert.Equal(2, Frm.DataGridview1.Rows.Count)
+  End Sub
+
   ''' <summary>A cash field picked for a template reaches it; a field without detail positions clears the template's "Auflösen in Einzelposten".</summary>
   <Fact>
   Public Sub CashTemplate_PickedFieldWithoutDetailPositions_ClearsThem()

@@ -1,0 +1,50 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' A user at a grid, through the grid's own mouse and key handling: a click is the grid's mouse down, up and click at
+''' the cell's centre (its row scrolled into view; its column must be shown); typing begins the edit as a keystroke does (BeginEdit) and types into
+''' the editing control; a key goes to the grid's dialog key handling, as the message loop hands on Tab, Enter and Esc.
+''' </summary>
+Friend NotInheritable Class GridUser
+
+  Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+  Friend Shared Sub Click(ByVal Grid As DataGridView, ByVal RowIndex As Integer, ByVal Column As String)
+    Dim ColumnIndex As Integer = Grid.Columns(Column).Index
+    If Grid.GetCellDisplayRectangle(ColumnIndex, RowIndex, False).Width = 0 Then Grid.FirstDisplayedScrollingRowIndex = RowIndex
+    Dim Cell As Rectangle = Grid.GetCellDisplayRectangle(ColumnIndex, RowIndex, False)
+    Dim e As New MouseEventArgs(MouseButtons.Left, 1, Cell.X + Cell.Width \ 2, Cell.Y + Cell.Height \ 2, 0)
+    For Each Handler As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+      GetType(DataGridView).GetMethod(Handler, Hidden).Invoke(Grid, {e})
+    Next
+    Application.DoEvents()
+  End Sub
+
+  Friend Shared Sub Type(ByVal Grid As DataGridView, ByVal Text As String)
+    If Not Grid.IsCurrentCellInEditMode Then Grid.BeginEdit(True)
+    Grid.EditingControl.Text = Text
+  End Sub
+
+  ''' <summary>Picks the entry shown as Entry in the current combo cell's list.</summary>
+  Friend Shared Sub Pick(ByVal Grid As DataGridView, ByVal Entry As String)
+    If Not Grid.IsCurrentCellInEditMode Then Grid.BeginEdit(True)
+    Dim List As ComboBox = TryCast(Grid.EditingControl, ComboBox)
+    If List Is Nothing Then Throw New InvalidOperationException("No list at " & Grid.CurrentCellAddress.ToString & ": " & If(Grid.EditingControl, New Control).GetType().Name & " new row " & Grid.NewRowIndex & " shown " & String.Join(",", TestEnv.ShownNumbers()))
+    List.SelectedIndex = List.FindStringExact(Entry)
+  End Sub
+
+  Friend Shared Sub Press(ByVal Grid As DataGridView, ByVal Key As Keys)
+    GetType(DataGridView).GetMethod("ProcessDialogKey", Hidden).Invoke(Grid, {Key})
+    Application.DoEvents()
+  End Sub
+
+  ''' <summary>Clicks the cell and types Text, then Tab.</summary>
+  Friend Shared Sub Enter(ByVal Grid As DataGridView, ByVal RowIndex As Integer, ByVal Column As String, ByVal Text As String)
+    Click(Grid, RowIndex, Column)
+    Type(Grid, Text)
+    Press(Grid, Keys.Tab)
+  End Sub
+
+End Class
