@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' A user at a grid, through the grid's own mouse and key handling: a click is the grid's mouse down, up and click at
+''' A user at a grid, through the grid's own mouse and key handling: a click is the grid's mouse down, click and up at
 ''' the cell's centre (its row scrolled into view; its column must be shown); typing begins the edit as a keystroke does (BeginEdit) and types into
 ''' the editing control; a key goes to the grid's dialog key handling, as the message loop hands on Tab, Enter and Esc.
 ''' </summary>
@@ -16,8 +16,8 @@ Friend NotInheritable Class GridUser
     If Grid.GetCellDisplayRectangle(ColumnIndex, RowIndex, False).Width = 0 Then Grid.FirstDisplayedScrollingRowIndex = RowIndex
     Dim Cell As Rectangle = Grid.GetCellDisplayRectangle(ColumnIndex, RowIndex, False)
     Dim e As New MouseEventArgs(MouseButtons.Left, 1, Cell.X + Cell.Width \ 2, Cell.Y + Cell.Height \ 2, 0)
-    For Each Handler As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-      GetType(DataGridView).GetMethod(Handler, Hidden).Invoke(Grid, {e})
+    For Each Handler As String In {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"}
+      GetType(DataGridView).GetMethod(Handler, Hidden, Nothing, {If(Handler = "OnClick", GetType(EventArgs), GetType(MouseEventArgs))}, Nothing).Invoke(Grid, {If(Handler = "OnClick", EventArgs.Empty, e)})
     Next
     Application.DoEvents()
   End Sub

@@ -278,6 +278,27 @@ Public Class MainTests
     Assert.Equal(6, Seen.Count)
   End Sub
 
+  ''' <summary>A row typed into the new row of a raw table ("Tabellen Datenbank") reaches that table.</summary>
+  <Fact>
+  Public Sub InternalTables_RowEnteredInTheNewRow_ReachesTheTable()
+    Dim Conv As Converter = TestEnv.Start(42)
+    Dim Table As DataTable = Nothing
+    Using Frm As New frmInternalFunctions
+      Frm.Converter = Conv
+      Frm.Show()
+      Steps.Add(Of frmInternalTables)(Sub(f)
+                                        Dim Grid As System.Windows.Forms.DataGridView = f.DataGridView1
+                                        Table = CType(Grid.DataSource, DataTable)
+                                        GridUser.Enter(Grid, Grid.NewRowIndex, Grid.Columns(0).Name, "77")
+                                        GridUser.Click(Grid, 0, Grid.Columns(0).Name)
+                                        f.Close()
+                                      End Sub)
+      Frm.btnTablesDataBase.PerformClick()
+    End Using
+    Conv.Close()
+    Assert.Single(Table.Select(Table.Columns(0).ColumnName & "=77"))
+  End Sub
+
   ''' <summary>
   ''' Drives modal dialogs from a timer: each step waits until a visible modal form of its type is open (one tick more,
   ''' so its Shown handler has run), then acts on it. A modal form no step expects is closed and noted.

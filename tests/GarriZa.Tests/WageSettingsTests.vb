@@ -227,6 +227,34 @@ Public Class WageSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>
+  ''' A template typed into the new row by mouse and keys (name, wage type), then its work symbol ticked in the mapping
+  ''' dialog the row's button opens (the focus leaves the grid first, so the row is saved and gets its number): the
+  ''' template and its mapping are kept, one row each.
+  ''' </summary>
+  <Fact>
+  Public Sub WageTemplate_EnteredInTheNewRow_IsKeptWithItsWorkSymbol()
+    Dim Conv As Converter = StartLodas()
+    Dim Frm As frmStoreWageProperties = Embed(New frmStoreWageProperties With {.Converter = Conv})
+    Frm.Parent.Width = 2000
+    Dim Grid As DataGridView = Frm.DataGridview1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "ShowAs", "Stunden")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "LANo", "100")
+    Using OnDialog(Of frmStoreWageTemplate_P_FileFieldsMapping)(
+      Sub(Dlg)
+        Dlg.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("FieldShortName").Value.ToString = "A").Cells("Mapped").Value = True
+        Dlg.OK_Button.PerformClick()
+      End Sub)
+      GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "WageTemplatePFileFieldMappID")
+    End Using
+    GridUser.Click(Grid, Grid.NewRowIndex, "ShowAs")
+    Dim Template As NorroDex.tabStoreWageTemplatesRow = Conv.StoresWageTemplates.Single(Function(t) t.RowState <> DataRowState.Deleted)
+    Assert.Equal({"Stunden", "100"}, {Template.ShowAs, Template.LANo.ToString})
+    Assert.Equal({1}, Conv.StoresWageTemplate_P_FileFieldMappings.Select("WageTemplateID=" & Template.WageTemplateID).Select(Function(r) CInt(r("P_FileFieldID"))))
+    Assert.Equal(2, Grid.Rows.Count)
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
   <Fact>
   Public Sub WageSettings_PickedWageType_ReachesTheDatabase()
     Dim Conv As Converter = StartLodas()
@@ -386,6 +414,23 @@ Public Class WageSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>Two mappings typed into the new row, the second with the lower number: both are kept, listed in order.</summary>
+  <Fact>
+  Public Sub PersMapping_EnteredInTheNewRow_AreKeptInOrder()
+    Dim Conv As Converter = StartLodas()
+    Dim Frm As frmStorePersMapping = Embed(New frmStorePersMapping With {.Converter = Conv})
+    Dim Grid As DataGridView = Frm.DataGridView1
+    For Each Item In {({"1002", "5002", "Schäfer"}), ({"1001", "5001", "Müller"})}
+      GridUser.Enter(Grid, Grid.NewRowIndex, "PersNoImport", Item(0))
+      GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "PersNoExport", Item(1))
+      GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "Name", Item(2))
+    Next
+    GridUser.Click(Grid, 0, "Name")
+    Assert.Equal({"1001/5001/Müller", "1002/5002/Schäfer"}, Conv.StoresPersonalMappings.Select("", "PersNoImport").Select(Function(r) r("PersNoImport").ToString & "/" & r("PersNoExport").ToString & "/" & r("Name").ToString))
+    Assert.Equal({"1001", "1002", ""}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) If(r.Cells("PersNoImport").FormattedValue, "").ToString))
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
   ' An import or export number used twice is refused in its cell; a row left without an export number (and not
   ' ignored) is refused on leaving it.
   <Theory>
@@ -456,6 +501,23 @@ Public Class WageSettingsTests
     Assert.Equal(3401, Transcode.AccountNew)
     Assert.True(Conv.Store.ZalbeVia.AreAccountTranscodingsValid())
     Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>A transcode typed into the new row below two others: it is added, and the others keep their accounts.</summary>
+  <Fact>
+  Public Sub ZalbeViaSettings_TranscodeEnteredInTheNewRow_IsAdded()
+    Dim Conv As Converter = StartLodas()
+    Conv.Store.ZalbeVia.SetAccountTranscoding(3400, True, 19.0)
+    Conv.Store.ZalbeVia.SetAccountTranscoding(4900, False, 7.0)
+    Dim Frm As frmStoreZalbeViaAccountingProperties = Embed(New frmStoreZalbeViaAccountingProperties With {.Converter = Conv})
+    Dim Grid As DataGridView = Frm.DataGridview1
+    GridUser.Click(Grid, 1, "AccountNew")
+    GridUser.Click(Grid, Grid.NewRowIndex, "AccountOrigin")
+    GridUser.Type(Grid, "5000")
+    GridUser.Press(Grid, Keys.Tab)
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "AccountNew", "5010")
+    GridUser.Click(Grid, 0, "AccountNew")
+    Assert.Equal({"3400/0", "4900/0", "5000/5010"}, Conv.StoresZalbeViaAccountingTranscodes.Select("", "AccountOrigin").Select(Function(r) r("AccountOrigin").ToString & "/" & r("AccountNew").ToString))
   End Sub
 
   ' Creditor number and clearing account must be numbers from 1 on; a given folder must exist.
