@@ -1,7 +1,11 @@
 ' Replaces ixnoviaUniversal.DataGridview and dekodiUniversal.DataGridview, the maker's grid (the same grid under
 ' two names): a working replacement. A DataGridView that opens a combo cell's list on one click, can commit
 ' the pending edit to the bound row, and does under Mono what .NET's grid does and Mono's doesn't: it reports
-' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row is left, CellValidating
+' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row or the grid is left and
+' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
+' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
+' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
+' keeps one row per item, removes the item of a removed row (Mono removes only the row), CellValidating
 ' once (also when a cell check ends the edit itself) and CellValidated after the value is written, its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
