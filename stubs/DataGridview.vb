@@ -5,7 +5,8 @@
 ' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
 ' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
 ' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
-' keeps one row per item, removes the item of a removed row (Mono removes only the row), CellValidating
+' keeps one row per item, removes the item of a removed row (Mono removes only the row), keeps the settings of the
+' columns it generated when its handle is created (Mono makes them anew), CellValidating
 ' once (also when a cell check ends the edit itself) and CellValidated after the value is written, its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
@@ -285,6 +286,22 @@ Namespace ixnoviaUniversal
           Moving = WasMoving
         End Try
       End If
+    End Sub
+
+    ''' <summary>
+    ''' Mono builds the columns it generated anew when the handle is created (as when a dialog that bound its grid in
+    ''' its constructor is shown), which drops what the form set on them; .NET keeps them. Their settings are carried
+    ''' over to the new columns.
+    ''' </summary>
+    Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+      Dim Before As List(Of DataGridViewColumn) = Columns.Cast(Of DataGridViewColumn).ToList()
+      MyBase.OnHandleCreated(e)
+      For Each Old As DataGridViewColumn In Before.Where(Function(c) Not Columns.Contains(c))
+        Dim Column As DataGridViewColumn = Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.DataPropertyName = Old.DataPropertyName AndAlso Not Before.Contains(c))
+        If Column Is Nothing Then Continue For
+        Column.HeaderText = Old.HeaderText : Column.Visible = Old.Visible : Column.MinimumWidth = Old.MinimumWidth : Column.Width = Old.Width
+        Column.DefaultCellStyle = Old.DefaultCellStyle : Column.HeaderCell.Style = Old.HeaderCell.Style
+      Next
     End Sub
 
     ''' <summary>A column without a ValueType whose DataPropertyName names a field of the bound list (in any case) gets the field's type, as on .NET.</summary>

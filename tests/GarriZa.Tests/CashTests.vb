@@ -291,12 +291,14 @@ Public Class CashTests
     Frm.DataGridview1.CurrentCell = Row.Cells("Amount")
 
     ' the modal dialog gets its part typed into its grid's new row, 300.00 to the contra account 8300, Enter, then OK
+    Dim Header As String = Nothing
     Dim Driver As New Timer With {.Interval = 100}
     AddHandler Driver.Tick, Sub()
                               Dim Dlg As dlgAccountingSplit = Application.OpenForms.OfType(Of dlgAccountingSplit).FirstOrDefault()
                               If Dlg Is Nothing OrElse Not Dlg.Visible Then Exit Sub
                               Driver.Stop()
                               Dim Grid As System.Windows.Forms.DataGridView = Dlg.DataGridView1
+                              Header = Grid.Columns("SplitAmount").HeaderText
                               GridUser.Enter(Grid, Grid.NewRowIndex, "SplitAmount", "300")
                               GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "Account", "8300")
                               GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "BookingText")
@@ -308,6 +310,7 @@ Public Class CashTests
     Frm.btnSplit.PerformClick()
     Driver.Dispose()
 
+    Assert.Equal("Aufteilungsbetrag", Header)
     Dim Rows As DataRow() = Bookings()
     Assert.Equal(Total, Rows.Sum(Function(r) CDec(r("Amount"))))
     Assert.Equal(1500D, CDec(Rows.Single(Function(r) CInt(r("AccountingDataID")) = BookingID)("Amount")))
