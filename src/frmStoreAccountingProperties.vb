@@ -68,17 +68,21 @@ Friend Class frmStoreAccountingProperties
 
             With txtMandantenNr
                 ' WinForms refuses a second binding to the same property, so old bindings go
-                ' before binding the newly selected store's row.
+                ' before binding the newly selected store's row. Mono's Clear leaves them attached, so
+                ' they are told to write nothing more to the store left.
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyAccountingProperties, "MandateNo")
             End With
 
             With txtImpersonalAccountsLength
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyAccountingProperties, "ImpersonalAccountsLength")
             End With
 
             With txtAccountProlongation
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyAccountingProperties, "AccountProlongation")
             End With
@@ -121,6 +125,7 @@ Friend Class frmStoreAccountingProperties
             ' The data source and ValueMember are set before binding, so SelectedValue maps the
             ' stored month number 1 to 12 to its list entry.
             With cbxFinancialYearBeginMonth
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataSource = MonthList
                 .DisplayMember = "MonthName"
                 .ValueMember = "Month"

@@ -214,7 +214,9 @@ Friend Class frmStoreCashAccountingProperties
                 lblUseDatevCSVFile.Visible = False
             End If
 
+            ' Mono's Clear leaves an old binding attached, so it is told to write nothing more to the store left.
             With txtExportDataPath
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyCashAccountingProperties, "ExportPath")
                 MyToolTip.SetToolTip(txtExportDataPath, "Verzeichnis, in das die Buchungsdaten exportiert werden sollen. " & _
@@ -223,11 +225,13 @@ Friend Class frmStoreCashAccountingProperties
             End With
 
             With txtCashAccount
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyCashAccountingProperties, "CashAccountNo")
             End With
 
             With chkUseDatevCSVFile
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Checked", MyCashAccountingProperties, "UseDatevCSVFile")
                 MyToolTip.SetToolTip(chkUseDatevCSVFile, "Exportiert die Buchungen im Datev-CSV-Format für den Import nach Datev-Unternehmen-Online")

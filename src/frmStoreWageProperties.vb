@@ -267,13 +267,16 @@ Public Class frmStoreWageProperties
 
             ' Shown runs repeatedly, and adding a second binding for the same property of a
             ' control throws ArgumentException. Each binding is therefore removed before it is
-            ' added again.
+            ' added again. Mono's Clear leaves it attached, so it is told to write nothing more to
+            ' the store left.
             With txtMandantenNr
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()   ' eine vorhandene Bindung lösen
                 .DataBindings.Add("Text", MyWageProperties, "MandateNo")
             End With
 
             With txtExportDataPath
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()   ' eine vorhandene Bindung lösen
                 .DataBindings.Add("Text", MyWageProperties, "ExportPath")
                 MyTooltip.SetToolTip(txtExportDataPath, "Pfad, in den die Lohnbuchungen des Stores exportiert werden sollen." & vbCrLf _
@@ -282,6 +285,7 @@ Public Class frmStoreWageProperties
             End With
 
             With cbxPersNoMappingMode
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()   ' eine vorhandene Bindung lösen
                 ' The list and its members are set before SelectedValue is bound, so the stored
                 ' PersNoMappingModeID is matched against an existing list of items.
@@ -294,16 +298,19 @@ Public Class frmStoreWageProperties
             End With
 
             With chkPersMapDelete
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Checked", MyWageProperties, "PersMappTableDelete")
             End With
 
             With chkPayNightOnHoliday
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Checked", MyWageProperties, "PayNightOnHoliday")
             End With
 
             With chkBookAlways
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Checked", MyWageProperties, "BookAlways")
             End With
@@ -312,6 +319,7 @@ Public Class frmStoreWageProperties
             chkCashDifferenceViaPettyCash.Visible = False
             LabelCashDifferencesViaPettyCash.Visible = False
             With chkCashDifferenceViaPettyCash.DataBindings
+                For Each OldBinding As Binding In chkCashDifferenceViaPettyCash.DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .Clear()
                 ' Writes to the row on each click instead of waiting for the checkbox to be
                 ' validated, so the row holds the new state right away.
@@ -325,6 +333,7 @@ Public Class frmStoreWageProperties
             ' Kassendifferenzen über Petty-Cash buchen wird erst ab Version 2.8.1 unterstützt
             With txtCashDifference
                 ' Bound even when hidden, so the stored amount is kept.
+                For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyWageProperties, "CashDifferenceTriggerAmount")
             End With

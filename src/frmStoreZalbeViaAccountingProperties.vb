@@ -218,9 +218,11 @@ Friend Class frmStoreZalbeViaAccountingProperties
     End Sub
 
     ''' <summary>
-    ''' WinForms refuses a second binding to the same property, so the old binding goes first.
+    ''' WinForms refuses a second binding to the same property, so the old binding goes first. Mono's
+    ''' Clear leaves it attached to the control, so it is told to write nothing more to its store's row.
     ''' </summary>
     Private Sub BindField(ByVal Control As Control, ByVal PropertyName As String, ByVal DataMember As String)
+        For Each OldBinding As Binding In Control.DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
         Control.DataBindings.Clear()
         Control.DataBindings.Add(PropertyName, MyAccountingProperties, DataMember)
     End Sub

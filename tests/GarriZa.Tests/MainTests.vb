@@ -123,6 +123,40 @@ Public Class MainTests
     Next
   End Sub
 
+  ''' <summary>The same in the ZalbeVia, wage, Fibu and cash settings: a number typed for each of two stores, picked in the store box in turn, stays with its store.</summary>
+  <Fact>
+  Public Sub StoreFunctionSettings_SwitchingTheStore_EachStoreKeepsItsEntry()
+    TestEnv.Start(131, 132).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131, 132))
+    Frm.MyConverter.GeneralProperties.WageSystemID = 2         ' Datev Lodas
+    Frm.MyConverter.GeneralProperties.AccountingSystemID = 2   ' Datev Kanzlei-Rewe
+    Dim Lic As Licence = Frm.MyConverter.Licence
+    Dim Pages As New Dictionary(Of String, String()) From {
+      {Lic.FuncQSProperties, {"txtCreditorNo", "tabStoreZalbeViaAccountingProperties", "CreditorNo"}},
+      {Lic.FuncWageProperties, {"txtMandantenNr", "tabStoreWageProperties", "MandateNo"}},
+      {Lic.FuncAccountingProperties, {"txtMandantenNr", "tabStoreAccountingProperties", "MandateNo"}},
+      {Lic.FuncCashProperties, {"txtCashAccount", "tabStoreCashAccountingProperties", "CashAccountNo"}}}
+    Dim Faults As New List(Of String)
+    For Each Page In Pages
+      Frm.cbxStores.SelectedIndex = Frm.cbxStores.FindString("131")
+      PickFunction(Frm, Page.Key)
+      For Each StoreNo As Integer In {131, 132, 131}
+        Frm.cbxStores.SelectedIndex = Frm.cbxStores.FindString(StoreNo.ToString)
+        Dim Box As Control = Assert.Single(PanelForms(Frm)).Controls.Find(Page.Value(0), True)(0)
+        Box.Text = (1000 + StoreNo).ToString
+        GetType(Control).GetMethod("OnValidating", Hidden).Invoke(Box, {New System.ComponentModel.CancelEventArgs})
+        GetType(Control).GetMethod("OnValidated", Hidden).Invoke(Box, {EventArgs.Empty})
+      Next
+      For Each StoreNo As Integer In {131, 132}
+        Dim StoreID As Object = Frm.MyConverter.StoresProperties.Select("StoreNo = " & StoreNo)(0)("StoreID")
+        Dim Got As Object = Frm.MyConverter.Dataset.Tables(Page.Value(1)).Select("StoreID = " & StoreID.ToString)(0)(Page.Value(2))
+        If Got.ToString <> (1000 + StoreNo).ToString Then Faults.Add(Page.Key & " " & StoreNo & ": " & Got.ToString)
+      Next
+    Next
+    Assert.True(Faults.Count = 0, String.Join(vbLf, Faults))
+  End Sub
+
   <Fact>
   Public Sub PickFunction_EveryLicensedFunctionOpensItsForm()
     TestEnv.Start(42).Close()
