@@ -1970,6 +1970,10 @@ Friend Class Converter
 			Me.GeneralProperties.AcceptChanges()
 			Me.GeneralProperties.Table.AcceptChanges()
 		End If
+		' Store events are off while the stores are walked, as in the import's global call: each commit
+		' would have Main reselect the shown store. That store is selected again afterwards.
+		Dim ShownStoreNo As Integer = Me.Store.StoreNo
+		Me.Store.DoEvents = False
 		For Each tabStorePropertiesRow As NorroDex.tabStorePropertiesRow In Me.StoresProperties
 			Me.Store.SelectStore(tabStorePropertiesRow.StoreNo)
 
@@ -1981,6 +1985,8 @@ Friend Class Converter
 
 			Me.Store.ClearForAccountingSystemChange()
 		Next
+		Me.Store.DoEvents = True
+		Me.Store.SelectStore(ShownStoreNo)
 
 	End Sub
 

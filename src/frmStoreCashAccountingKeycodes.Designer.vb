@@ -120,6 +120,7 @@ Partial Class frmStoreCashAccountingKeycodes
         Me.Controls.Add(Me.DataGridview1)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Controls.Add(Me.ToolStrip1)
+        Me.TableLayoutPanel1.BringToFront()
         Me.KeyPreview = True
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -157,6 +157,51 @@ Public Class MainTests
     Assert.True(Faults.Count = 0, String.Join(vbLf, Faults))
   End Sub
 
+  ''' <summary>
+  ''' Two stores with an imported month, a cash template and an account length; store 131 shown; in the general settings
+  ''' another accounting system confirmed (463): every store's cash data and account length are cleared, 131 stays shown.
+  ''' </summary>
+  <Fact>
+  Public Sub AccountingSystemChange_ClearsEveryStore_AndTheShownStoreStaysSelected()
+    TestEnv.Start(131, 132).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131, 132))
+    Dim Conv As Converter = Frm.MyConverter
+    Dim Import As String = Path.Combine(Path.GetTempPath(), "GarriZaTest_" & Guid.NewGuid().ToString("N"))
+    With Conv.GeneralProperties
+      .AccountingSystemID = Converter.AccountingSystemIDs.AccSystemDatev
+      .DataSupportTypeID = 1
+      .GeneralStoreDataImportPath = Import
+    End With
+    Conv.ImportMode = Converter.ImportModes.SingleCall
+    For Each StoreNo As Integer In {132, 131}
+      Frm.cbxStores.SelectedIndex = Frm.cbxStores.FindString(StoreNo.ToString)
+      Conv.Store.Properties.PeriodYear = 2024 : Conv.Store.Properties.PeriodMonth = 3
+      Conv.Store.AccountingProperties.ImpersonalAccountsLength = 4
+      StoreFiles.WriteZip(Import, StoreNo, 2024, 3)
+      Assert.True(Conv.Store.ToshibaTec.DataProvider.ReadStoreFile(2024, 3).TransferComplete)
+      Dim Template As NorroDex.tabStoreCashAccountingTemplatesRow = Conv.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
+      Template.StoreID = Conv.Store.StoreID
+      Template.CashAccountingFieldID = CInt(Conv.StoresCashAccountingFields.Select("StoreID=" & Conv.Store.StoreID)(0)("CashAccountingFieldID"))
+      Template.Account = 1000 : Template.ContraAccount = 8400 : Template.Text = "Umsatz"
+      Conv.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(Template)
+    Next
+    Conv.Dataset.AcceptChanges()
+    Assert.Equal(2, Conv.Dataset.Tables("tabStore_D_T_File").Select().Select(Function(r) r("StoreID")).Distinct().Count())
+    PickFunction(Frm, Conv.Licence.FuncGeneralProperties)
+    Dim Page As frmMainProperties = Assert.IsType(Of frmMainProperties)(Assert.Single(PanelForms(Frm)))
+    Messenger.Answer = Function(No) MsgBoxResult.Ok
+    Page.cbxAccSystem.SelectedValue = CInt(Converter.AccountingSystemIDs.AccSystemSBS)
+    GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Hidden).Invoke(Page.cbxAccSystem, {EventArgs.Empty})
+
+    Assert.Contains(463, TestEnv.ShownNumbers())
+    Assert.Empty(Conv.StoresCashAccountingTemplates)
+    Assert.Empty(Conv.Dataset.Tables("tabStore_D_T_File").Select())
+    Assert.Equal({0, 0}, Conv.StoresAccountingProperties.Select(Function(r) r.ImpersonalAccountsLength).ToArray())
+    Assert.Equal(131, Conv.Store.StoreNo)
+    Assert.StartsWith("131", Frm.cbxStores.Text)
+  End Sub
+
   <Fact>
   Public Sub PickFunction_EveryLicensedFunctionOpensItsForm()
     TestEnv.Start(42).Close()

@@ -124,28 +124,6 @@ Public Class GeneralSettingsTests
     Assert.Equal("", Conv.StoresProperties.Select("StoreNo=42")(0)("StoreCostCenter"))
   End Sub
 
-  ''' <summary>A confirmed change (463) clears the cash templates and the account length of every store, not only one.</summary>
-  <Fact>
-  Public Sub AccountingSystemChange_Confirmed_ClearsEveryStoresCashTemplatesAndAccountLength()
-    For Each StoreNo As Integer In {42, 43}
-      Conv.Store.SelectStore(StoreNo)
-      Conv.Store.AccountingProperties.ImpersonalAccountsLength = 4
-      Conv.Store.AccountingProperties.AcceptChanges()
-      Dim Template As NorroDex.tabStoreCashAccountingTemplatesRow = Conv.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
-      Template.StoreID = Conv.Store.StoreID
-      Template.CashAccountingFieldID = CInt(Conv.StoresCashAccountingFields.Select("StoreID=" & Conv.Store.StoreID)(0)("CashAccountingFieldID"))
-      Template.Account = 1000 : Template.ContraAccount = 8400 : Template.Text = "Umsatz"
-      Conv.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(Template)
-    Next
-    Conv.StoresCashAccountingTemplates.AcceptChanges()
-    Dim Frm As frmMainProperties = Open()
-    Pick(Frm.cbxAccSystem, CInt(Converter.AccountingSystemIDs.AccSystemSBS))
-
-    Assert.Equal({463, 464}, TestEnv.ShownNumbers())
-    Assert.Empty(Conv.StoresCashAccountingTemplates)
-    Assert.Equal({0, 0}, Conv.StoresAccountingProperties.Select(Function(r) r.ImpersonalAccountsLength).ToArray())
-  End Sub
-
   ''' <summary>Cancel on 463, and a switch back to "&lt;Kein&gt;" (asked nothing), both keep Datev and the cost centres.</summary>
   <Theory>
   <InlineData(1, 463)>
@@ -605,7 +583,7 @@ Public Class CashSettingsTests
     End If
   End Sub
 
-  ''' <summary>A function key's account typed into the grid is kept with OK; a blank one clears the key's account 1 to 0.</summary>
+  ''' <summary>A function key's account typed into the grid is kept with OK (clicked where the user sees it); a blank one clears the key's account 1 to 0.</summary>
   <Theory>
   <InlineData("4711", 4711)>
   <InlineData(" ", 0)>
@@ -617,6 +595,13 @@ Public Class CashSettingsTests
     Using Tmr As Timer = WhenShown(Of frmStoreCashAccountingKeycodes)(
       Sub(Dlg)
         TypeIntoCell(Dlg.DataGridview1, "F5", "Account", Text)
+        ' the control the user's click at the OK button's place reaches
+        Dim Spot As Drawing.Point = Dlg.OK_Button.PointToScreen(New Drawing.Point(Dlg.OK_Button.Width \ 2, Dlg.OK_Button.Height \ 2))
+        Dim Found As Control = Dlg
+        Do While Found.GetChildAtPoint(Found.PointToClient(Spot)) IsNot Nothing
+          Found = Found.GetChildAtPoint(Found.PointToClient(Spot))
+        Loop
+        Assert.Same(Dlg.OK_Button, Found)
         Dlg.OK_Button.PerformClick()
       End Sub)
       Frm.btnKeyCodes.PerformClick()
