@@ -120,10 +120,11 @@ Namespace ixnoviaUniversal
     ''' <summary>
     ''' Leaving a row first ends the cell edit, then leaves the row (LeaveRow); with CausesValidation off (as the forms
     ''' set it to delete a row) the row is left unvalidated. A sorted list reorders as the row is committed (Mono then
-    ''' builds the rows anew), so the move goes to the item that was clicked.
+    ''' builds the rows anew), so the move goes to the item that was clicked. A click on the current cell moves nothing:
+    ''' the edit Mono begins for it is begun as any other (in the new row it adds the item).
     ''' </summary>
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
-      If Moving Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+      If Moving OrElse (throughMouseClick AndAlso CurrentCellAddress.X = columnIndex AndAlso CurrentCellAddress.Y = rowIndex) Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
       Dim LeftCell = CurrentCellAddress
       Dim List As CurrencyManager = Manager
       Moving = True

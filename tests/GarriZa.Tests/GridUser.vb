@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' A user at a grid, through the grid's own mouse and key handling: a click is the grid's mouse down, click and up at
 ''' the cell's centre (its row scrolled into view; its column must be shown); typing begins the edit as a keystroke does (BeginEdit) and types into
-''' the editing control; a key goes to the grid's dialog key handling, as the message loop hands on Tab, Enter and Esc.
+''' the editing control; a key goes to the grid's dialog key handling, as the message loop hands on Tab, Enter and Esc,
+''' other keys to its key down.
 ''' </summary>
 Friend NotInheritable Class GridUser
 
@@ -36,7 +37,11 @@ Friend NotInheritable Class GridUser
   End Sub
 
   Friend Shared Sub Press(ByVal Grid As DataGridView, ByVal Key As Keys)
-    GetType(DataGridView).GetMethod("ProcessDialogKey", Hidden).Invoke(Grid, {Key})
+    If Key = Keys.Tab OrElse Key = Keys.Enter OrElse Key = Keys.Escape Then
+      GetType(DataGridView).GetMethod("ProcessDialogKey", Hidden).Invoke(Grid, {Key})
+    Else
+      GetType(DataGridView).GetMethod("OnKeyDown", Hidden).Invoke(Grid, {New KeyEventArgs(Key)})
+    End If
     Application.DoEvents()
   End Sub
 

@@ -533,6 +533,26 @@ Public Class CashSettingsTests
   End Sub
 
   ''' <summary>
+  ''' A template entered in the new row whose Kassen-Feld cell was current (Home) when it was clicked: the edit the click
+  ''' begins adds the template, which keeps the picked field and the typed cells.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_NewRowsCurrentFieldClicked_AddsTheTemplate()
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    GridUser.Click(Grid, Grid.NewRowIndex, "Text")
+    GridUser.Press(Grid, Keys.Home)
+    GridUser.Click(Grid, Grid.NewRowIndex, "CashAccountingFieldID")
+    GridUser.Pick(Grid, "Kassendifferenz pro Tag")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "ContraAccount", "4900")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "Text", "Differenz")
+    GridUser.Press(Grid, Keys.Enter)
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz"}, Templates())
+    Assert.Equal(2, Grid.Rows.Count)
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>
   ''' The grid is sorted by contra account: a contra account typed into the first template moves it last when its row is
   ''' left, and the text typed into the row clicked then still reaches the template that row showed.
   ''' </summary>
