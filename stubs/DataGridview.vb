@@ -7,7 +7,10 @@
 ' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
 ' keeps one row per item, removes the item of a removed row (Mono removes only the row), keeps the settings of the
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
-' once (also when a cell check ends the edit itself) and CellValidated after the value is written, its text box
+' once (also when a cell check ends the edit itself)
+' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
+' hands it to the grid, where the forms end the edit), ends an unchanged edit with the value it had (Mono parses the
+' shown text, and a blank fails), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
 ' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
@@ -91,6 +94,15 @@ Namespace ixnoviaUniversal
       Finally
         CellChecking = False
       End Try
+    End Sub
+
+    ''' <summary>
+    ''' The wheel over a combo cell's dropped-down list is the list's, as on .NET: Mono hands it from the focused editing
+    ''' control on to the grid too, where the forms end the edit.
+    ''' </summary>
+    Protected Overrides Sub OnMouseWheel(ByVal e As MouseEventArgs)
+      If TypeOf EditingControl Is ComboBox AndAlso CType(EditingControl, ComboBox).DroppedDown Then Exit Sub
+      MyBase.OnMouseWheel(e)
     End Sub
 
     ''' <summary>
@@ -315,12 +327,14 @@ Namespace ixnoviaUniversal
     ''' <summary>
     ''' A text box cell whose parse of the edited value first raises the grid's CellParsing, as .NET's does: the value a
     ''' handler applies, else its own parse. DesiredType is the column's ValueType, as .NET's cells take it (Mono's
-    ''' cells keep Object).
+    ''' cells keep Object). An edit ended unchanged gives the cell's value, as .NET writes none (Mono parses the shown
+    ''' text, a blank number fails and the failed commit commits the new row's item).
     ''' </summary>
     Private Class TextCell
       Inherits DataGridViewTextBoxCell
 
       Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+        If IsInEditMode AndAlso Not CType(DataGridView, DataGridview).IsCurrentCellDirty Then Return Value
         Dim e As New DataGridViewCellParsingEventArgs(RowIndex, ColumnIndex, formattedValue, If(OwningColumn.ValueType, ValueType), cellStyle)
         CType(DataGridView, DataGridview).OnCellParsing(e)
         If e.ParsingApplied Then Return e.Value
@@ -331,7 +345,8 @@ Namespace ixnoviaUniversal
 
     ''' <summary>
     ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value, starts
-    ''' the list on that entry and saves the ValueMember of the entry picked.
+    ''' the list on that entry and saves the ValueMember of the entry picked; an edit ended unchanged gives the cell's
+    ''' value, as the text box cell's does.
     ''' </summary>
     Private Class EntryCell
       Inherits DataGridViewComboBoxCell
@@ -350,6 +365,7 @@ Namespace ixnoviaUniversal
       End Function
 
       Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+        If IsInEditMode AndAlso Not CType(DataGridView, DataGridview).IsCurrentCellDirty Then Return Value
         Return If(Lookup(DisplayMember, formattedValue, ValueMember), MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
       End Function
 

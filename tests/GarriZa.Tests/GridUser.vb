@@ -45,6 +45,19 @@ Friend NotInheritable Class GridUser
     Application.DoEvents()
   End Sub
 
+  ''' <summary>
+  ''' Turns the wheel one notch towards the user over the current cell's open editing control, as Mono routes it: to the
+  ''' focused control, whose default handling hands it to its parent, the grid, before its own handler has it.
+  ''' </summary>
+  Friend Shared Sub Wheel(ByVal Grid As DataGridView)
+    Dim Editor As Control = Grid.EditingControl
+    Dim e As New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)
+    For Each Target As Control In {Grid, Editor}
+      GetType(Control).GetMethod("OnMouseWheel", Hidden).Invoke(Target, {e})
+    Next
+    Application.DoEvents()
+  End Sub
+
   ''' <summary>Clicks the cell and types Text, then Tab.</summary>
   Friend Shared Sub Enter(ByVal Grid As DataGridView, ByVal RowIndex As Integer, ByVal Column As String, ByVal Text As String)
     Click(Grid, RowIndex, Column)

@@ -553,6 +553,25 @@ Public Class CashSettingsTests
   End Sub
 
   ''' <summary>
+  ''' The wheel turned over the new row's open Kassen-Feld list belongs to the list and ends no edit; edits of the new
+  ''' template ended untouched (the list's by a click into the contra account, the contra account's, begun with F2, by a
+  ''' click into the text) add no template.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_WheelOverTheNewRowsOpenList_EndsNoEdit()
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    GridUser.Click(Grid, Grid.NewRowIndex, "CashAccountingFieldID")
+    GridUser.Wheel(Grid)
+    Assert.True(Grid.IsCurrentCellInEditMode)
+    GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "ContraAccount")
+    GridUser.Press(Grid, Keys.F2)
+    GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "Text")
+    Assert.Empty(Templates())
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>
   ''' The grid is sorted by contra account: a contra account typed into the first template moves it last when its row is
   ''' left, and the text typed into the row clicked then still reaches the template that row showed.
   ''' </summary>
