@@ -7,7 +7,7 @@
 ' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
 ' keeps one row per item, removes the item of a removed row (Mono removes only the row), keeps the settings of the
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
-' once (also when a cell check ends the edit itself)
+' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
 ' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
 ' hands it to the grid, where the forms end the edit), ends an unchanged edit with the value it had (Mono parses the
 ' shown text, and a blank fails), its text box
@@ -82,8 +82,27 @@ Namespace ixnoviaUniversal
     Private Parsed As Object
 
     ''' <summary>
+    ''' Set when a cell check cancelled the commit of an open edit of a bound grid: Mono's EndEdit then calls the
+    ''' manager's EndCurrentEdit, which commits the new row's item while the check fails (.NET's commits nothing), so
+    ''' that read of the BindingContext, the next one, finds none.
+    ''' </summary>
+    Private CheckFailed As Boolean
+
+    Public Overrides Property BindingContext As BindingContext
+      Get
+        If Not CheckFailed Then Return MyBase.BindingContext
+        CheckFailed = False
+        Return Nothing
+      End Get
+      Set(ByVal value As BindingContext)
+        MyBase.BindingContext = value
+      End Set
+    End Property
+
+    ''' <summary>
     ''' The forms' cell checks end the edit from CellValidating; Mono raises CellValidating again for that, without
-    ''' end. As on .NET, the nested end of the edit commits without a second CellValidating.
+    ''' end. As on .NET, the nested end of the edit commits without a second CellValidating. A check that cancels an
+    ''' open edit keeps the list's item in its edit (CheckFailed).
     ''' </summary>
     Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
       Parsed = e.FormattedValue
@@ -94,6 +113,7 @@ Namespace ixnoviaUniversal
       Finally
         CellChecking = False
       End Try
+      CheckFailed = e.Cancel AndAlso IsCurrentCellInEditMode AndAlso DataSource IsNot Nothing
     End Sub
 
     ''' <summary>

@@ -431,6 +431,35 @@ Public Class WageSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>
+  ''' An export number already mapped, typed into the new row, is refused once (140) and its cell stays in edit in the
+  ''' new row with nothing committed; corrected, the row is added once when left.
+  ''' </summary>
+  <Fact>
+  Public Sub PersMapping_UsedExportNumberInTheNewRow_IsRefusedOnce_TheCorrectedRowIsAdded()
+    Dim Conv As Converter = StartLodas()
+    Dim Frm As frmStorePersMapping = Embed(New frmStorePersMapping With {.Converter = Conv})
+    Dim Grid As DataGridView = Frm.DataGridView1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "PersNoImport", "2001")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "PersNoExport", "201")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "Name", "Fischer")
+    GridUser.Type(Grid, "Dora")
+    GridUser.Press(Grid, Keys.Enter)
+    GridUser.Enter(Grid, Grid.NewRowIndex, "PersNoImport", "2002")
+    GridUser.Type(Grid, "201")
+    GridUser.Press(Grid, Keys.Tab)
+    Assert.Equal({140}, TestEnv.ShownNumbers())
+    Assert.True(Grid.IsCurrentCellInEditMode)
+    Assert.Equal({1, 1}, {Grid.CurrentCell.RowIndex, Grid.CurrentCell.ColumnIndex})
+    Assert.Equal(1, Conv.StoresPersonalMappings.Rows.Count)
+    GridUser.Type(Grid, "202")
+    GridUser.Press(Grid, Keys.Tab)
+    GridUser.Type(Grid, "Weber")
+    GridUser.Press(Grid, Keys.Enter)
+    Assert.Equal({"2001/201/Fischer", "2002/202/Weber"}, Conv.StoresPersonalMappings.Select("", "PersNoImport").Select(Function(r) r("PersNoImport").ToString & "/" & r("PersNoExport").ToString & "/" & r("Name").ToString))
+    Assert.Equal(3, Grid.Rows.Count)
+  End Sub
+
   ' An import or export number used twice is refused in its cell; a row left without an export number (and not
   ' ignored) is refused on leaving it.
   <Theory>
