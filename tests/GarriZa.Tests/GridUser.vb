@@ -5,7 +5,8 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' A user at a grid, through the grid's own mouse and key handling: a click is the grid's mouse down, click and up at
 ''' the cell's centre (its row scrolled into view; its column must be shown); typing begins the edit as a keystroke does (BeginEdit) and types into
-''' the editing control; a key goes to the grid's dialog key handling, as the message loop hands on Tab, Enter and Esc.
+''' the editing control; a key goes to the grid's dialog key handling, as the message loop hands on Tab, Enter and Esc,
+''' other keys to its key down.
 ''' </summary>
 Friend NotInheritable Class GridUser
 
@@ -36,7 +37,24 @@ Friend NotInheritable Class GridUser
   End Sub
 
   Friend Shared Sub Press(ByVal Grid As DataGridView, ByVal Key As Keys)
-    GetType(DataGridView).GetMethod("ProcessDialogKey", Hidden).Invoke(Grid, {Key})
+    If Key = Keys.Tab OrElse Key = Keys.Enter OrElse Key = Keys.Escape Then
+      GetType(DataGridView).GetMethod("ProcessDialogKey", Hidden).Invoke(Grid, {Key})
+    Else
+      GetType(DataGridView).GetMethod("OnKeyDown", Hidden).Invoke(Grid, {New KeyEventArgs(Key)})
+    End If
+    Application.DoEvents()
+  End Sub
+
+  ''' <summary>
+  ''' Turns the wheel one notch towards the user over the current cell's open editing control, as Mono routes it: to the
+  ''' focused control, whose default handling hands it to its parent, the grid, before its own handler has it.
+  ''' </summary>
+  Friend Shared Sub Wheel(ByVal Grid As DataGridView)
+    Dim Editor As Control = Grid.EditingControl
+    Dim e As New MouseEventArgs(MouseButtons.None, 0, 0, 0, -120)
+    For Each Target As Control In {Grid, Editor}
+      GetType(Control).GetMethod("OnMouseWheel", Hidden).Invoke(Target, {e})
+    Next
     Application.DoEvents()
   End Sub
 
