@@ -269,6 +269,15 @@ Public Class Main
     MyConverter.SaveDataBase(fEmergencyExit)
     cbxFunctions.Focus()
   End Sub
+  ''' <summary>
+  ''' Closing validates on .NET only the focused control not yet validated; Mono validates every child here, the
+  ''' embedded form's untouched fields too. The focus goes to the function box first, as Beenden does, which validates
+  ''' the field left.
+  ''' </summary>
+  Public Overrides Function ValidateChildren() As Boolean
+    cbxFunctions.Focus()
+    Return cbxFunctions.Focused
+  End Function
 #End Region
 
 #Region "GUI update"

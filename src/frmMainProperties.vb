@@ -467,6 +467,15 @@ Public Class frmMainProperties
         MyConverter.Store.SelectStore(MyConverter.Store.StoreNo)
     End Sub
 
+    ''' <summary>
+    ''' Closing validates on .NET only the focused control not yet validated: none once the focus has gone to Main's
+    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too. The "@"
+    ''' handler's call, made from a field, still checks them all.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Not ContainsFocus OrElse MyBase.ValidateChildren()
+    End Function
+
     Private Sub MainProperties_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Validated
         ' Commits the row whenever the form passes validation.
         MyGeneralProperties.AcceptChanges()

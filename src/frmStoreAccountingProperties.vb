@@ -168,6 +168,14 @@ Friend Class frmStoreAccountingProperties
         MyAccountingProperties.Table.AcceptChanges()
     End Sub
 
+    ''' <summary>
+    ''' Closing validates on .NET only the focused control not yet validated: none once the focus has gone to Main's
+    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Not ContainsFocus OrElse MyBase.ValidateChildren()
+    End Function
+
 #Region "Functions"
 
     ''' <summary>

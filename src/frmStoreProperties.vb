@@ -69,6 +69,14 @@ Friend Class frmStoreProperties
     End Sub
 
     ''' <summary>
+    ''' Closing validates on .NET only the focused control not yet validated: none once the focus has gone to Main's
+    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Not ContainsFocus OrElse MyBase.ValidateChildren()
+    End Function
+
+    ''' <summary>
     ''' Store.GetCostCenter reads the row, so the entry is written to it first. The check shows its
     ''' own message, and focus stays in the field until the entry passes.
     ''' </summary>

@@ -1033,6 +1033,14 @@ Public Class frmStoreWageProperties
     End Sub
 
     ''' <summary>
+    ''' Closing validates on .NET only the focused control not yet validated: none once the focus has gone to Main's
+    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Not ContainsFocus OrElse MyBase.ValidateChildren()
+    End Function
+
+    ''' <summary>
     ''' Only a dirty current cell is checked. A non-zero error ID keeps the focus in the cell.
     ''' </summary>
     Private Sub DataGridView1_CellValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs) Handles DataGridview1.CellValidating

@@ -123,6 +123,14 @@ Friend Class frmStoreZalbeViaAccountingProperties
     End Sub
 
     ''' <summary>
+    ''' Closing validates on .NET only the focused control not yet validated: none once the focus has gone to Main's
+    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too.
+    ''' </summary>
+    Public Overrides Function ValidateChildren() As Boolean
+        Return Not ContainsFocus OrElse MyBase.ValidateChildren()
+    End Function
+
+    ''' <summary>
     ''' Rebuilds the bindings and grid columns for the current store. This is also called when the
     ''' store changes and after transcodes are copied. It does nothing while saving or closing.
     ''' </summary>

@@ -123,7 +123,10 @@ Public Class MainTests
     Next
   End Sub
 
-  ''' <summary>The same in the ZalbeVia, wage, Fibu and cash settings: a number typed for each of two stores, picked in the store box in turn, stays with its store.</summary>
+  ''' <summary>
+  ''' The same in the ZalbeVia, wage, Fibu and cash settings: a number typed for each of two stores, picked in the store box in
+  ''' turn, stays with its store; the store switch, another function and Beenden show no message of the fields left untouched.
+  ''' </summary>
   <Fact>
   Public Sub StoreFunctionSettings_SwitchingTheStore_EachStoreKeepsItsEntry()
     TestEnv.Start(131, 132).Close()
@@ -133,10 +136,10 @@ Public Class MainTests
     Frm.MyConverter.GeneralProperties.AccountingSystemID = 2   ' Datev Kanzlei-Rewe
     Dim Lic As Licence = Frm.MyConverter.Licence
     Dim Pages As New Dictionary(Of String, String()) From {
-      {Lic.FuncQSProperties, {"txtCreditorNo", "tabStoreZalbeViaAccountingProperties", "CreditorNo"}},
       {Lic.FuncWageProperties, {"txtMandantenNr", "tabStoreWageProperties", "MandateNo"}},
       {Lic.FuncAccountingProperties, {"txtMandantenNr", "tabStoreAccountingProperties", "MandateNo"}},
-      {Lic.FuncCashProperties, {"txtCashAccount", "tabStoreCashAccountingProperties", "CashAccountNo"}}}
+      {Lic.FuncCashProperties, {"txtCashAccount", "tabStoreCashAccountingProperties", "CashAccountNo"}},
+      {Lic.FuncQSProperties, {"txtCreditorNo", "tabStoreZalbeViaAccountingProperties", "CreditorNo"}}}
     Dim Faults As New List(Of String)
     For Each Page In Pages
       Frm.cbxStores.SelectedIndex = Frm.cbxStores.FindString("131")
@@ -147,6 +150,7 @@ Public Class MainTests
         Box.Text = (1000 + StoreNo).ToString
         GetType(Control).GetMethod("OnValidating", Hidden).Invoke(Box, {New System.ComponentModel.CancelEventArgs})
         GetType(Control).GetMethod("OnValidated", Hidden).Invoke(Box, {EventArgs.Empty})
+        Frm.cbxStores.Focus()
       Next
       For Each StoreNo As Integer In {131, 132}
         Dim StoreID As Object = Frm.MyConverter.StoresProperties.Select("StoreNo = " & StoreNo)(0)("StoreID")
@@ -155,6 +159,9 @@ Public Class MainTests
       Next
     Next
     Assert.True(Faults.Count = 0, String.Join(vbLf, Faults))
+    Frm.btnQuit.PerformClick()
+    Assert.True(Frm.IsDisposed)
+    Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
   ''' <summary>
