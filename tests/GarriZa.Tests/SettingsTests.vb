@@ -270,6 +270,34 @@ Public Class GeneralSettingsTests
     Assert.Equal({19}, Conv.StoresWageTemplate_P_FileFieldMappings.Select().Select(Function(r) CInt(r("P_FileFieldID"))).ToArray())
   End Sub
 
+  ''' <summary>
+  ''' "@" typed on the page, 502601 answered Yes and a folder chosen: the data folders are made in it and their paths set,
+  ''' and every field is checked again, the emptied adviser number with its message.
+  ''' </summary>
+  <Fact>
+  Public Sub AtKey_FolderChosen_MakesTheDataFoldersThere_AndChecksEveryField()
+    Dim Frm As frmMainProperties = Open()
+    Frm.txtDatevBeraterNo.Text = ""
+    Messenger.Answer = Function(No) If(No = 502601, MsgBoxResult.Yes, MsgBoxResult.Ok)
+    Dim Folder As String = Path.Combine(Path.GetTempPath(), "GarriZaTest_" & Guid.NewGuid().ToString("N"))
+    Directory.CreateDirectory(Folder)
+    Using Tmr As New Timer With {.Interval = 50}
+      AddHandler Tmr.Tick, Sub()
+                             Dim Dlg As Form = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.Controls.OfType(Of TreeView)().Any())
+                             If Dlg Is Nothing Then Return
+                             Tmr.Stop()
+                             Dim Tree As TreeView = Dlg.Controls.OfType(Of TreeView)().First()
+                             CType(Tree.GetType().GetField("parentDialog", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Tree), FolderBrowserDialog).SelectedPath = Folder
+                             Dlg.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub
+      Tmr.Start()
+      Fire(Frm, "KeyPress", New KeyPressEventArgs("@"c))
+    End Using
+    Assert.Equal(Folder & "\Export Fibu", Conv.GeneralProperties.GeneralAccountExportPath)
+    Assert.True(Directory.Exists(Path.Combine(Folder, "Import ZalbeVia")))
+    Assert.Equal({502601, 22}, TestEnv.ShownNumbers())
+  End Sub
+
 End Class
 
 ''' <summary>Debian's sshd on 127.0.0.1:2223 (sftp-server.sh), user gzsftp / Geheim-42, for the SFTP test button.</summary>
