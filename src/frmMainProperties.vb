@@ -469,11 +469,11 @@ Public Class frmMainProperties
 
     ''' <summary>
     ''' Closing validates on .NET only the focused control not yet validated: none once the focus has gone to Main's
-    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too. With the
-    ''' focus in the form or nowhere in the window (the "@" handler's call after its dialogs) all are still checked.
+    ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too. The "@"
+    ''' handler's own call (made with the focus gone, after its dialogs) is not Mono's close (WmClose): it checks all.
     ''' </summary>
     Public Overrides Function ValidateChildren() As Boolean
-        Return (TopLevelControl.ContainsFocus AndAlso Not ContainsFocus) OrElse MyBase.ValidateChildren()
+        Return (Not ContainsFocus AndAlso New StackFrame(1).GetMethod().Name = "WmClose") OrElse MyBase.ValidateChildren()
     End Function
 
     Private Sub MainProperties_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Validated

@@ -196,7 +196,7 @@ Friend Class frmStoreCashAccountingProperties
     ''' lists or buttons, which validated the field left. Mono validates every field here, untouched ones too.
     ''' </summary>
     Public Overrides Function ValidateChildren() As Boolean
-        Return (TopLevelControl.ContainsFocus AndAlso Not ContainsFocus) OrElse MyBase.ValidateChildren()
+        Return Not ContainsFocus OrElse MyBase.ValidateChildren()
     End Function
 
     ''' <summary>
