@@ -5,7 +5,9 @@
 ' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
 ' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
 ' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
-' keeps one row per item, removes the item of a removed row (Mono removes only the row), keeps the settings of the
+' keeps one row per item, removes the item of a removed row (Mono removes only the row) and then keeps the current
+' cell's address and the list's position on the current cell's row (Mono keeps the old ones, and a Tab after the
+' last template was deleted ended the program), keeps the settings of the
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
 ' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
 ' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
@@ -419,6 +421,18 @@ Namespace ixnoviaUniversal
       End Sub
 
     End Class
+
+    ''' <summary>
+    ''' Mono keeps the current cell's old address, and the list its old position, when a row above the current cell or
+    ''' its own row is removed: both are set to the cell's row, as on .NET.
+    ''' </summary>
+    Protected Overrides Sub OnRowsRemoved(ByVal e As DataGridViewRowsRemovedEventArgs)
+      If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex <> CurrentCellAddress.Y Then
+        MyBase.SetCurrentCellAddressCore(CurrentCell.ColumnIndex, CurrentCell.RowIndex, False, False, False)
+        If Manager IsNot Nothing AndAlso CurrentCell.RowIndex < Manager.Count Then Manager.Position = CurrentCell.RowIndex
+      End If
+      MyBase.OnRowsRemoved(e)
+    End Sub
 
     ''' <summary>Ends the pending cell edit and commits it to the bound row.</summary>
     Public Sub AcceptChanges()

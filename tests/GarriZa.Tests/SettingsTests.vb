@@ -579,6 +579,49 @@ Public Class CashSettingsTests
     Assert.Equal(2, Frm.DataGridview1.Rows.Count)
   End Sub
 
+  ''' <summary>
+  ''' The last template above the new row deleted, the next one typed into the new row (text, Tab, field picked) and
+  ''' the row left: the grid keeps a valid current cell, and the template is added.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_LastDeleted_NextIsTypedIntoTheNewRow()
+    AddTemplates({"Umsatz brutto im Haus pro Tag", "8400", "Umsatz"}, {"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Dim Grid As System.Windows.Forms.DataGridView = Frm.DataGridview1
+    GridUser.Click(Grid, 1, "Text")
+    Frm.btnDeleteTemplate.PerformClick()
+    GridUser.Enter(Grid, Grid.NewRowIndex, "Text", "Trinkgeld")
+    GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "CashAccountingFieldID")
+    GridUser.Pick(Grid, "Umsatz brutto im Haus pro Tag")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "ContraAccount", "1590")
+    GridUser.Click(Grid, 0, "Text")
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz", "Umsatz brutto im Haus pro Tag/1590/Trinkgeld"}, Templates())
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ''' <summary>
+  ''' A new template typed as a duplicate of another, its row refused (502495) and deleted: the row goes with its item,
+  ''' the grid keeps a valid current cell (Tab moves on) and the other rows can be clicked again.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_RefusedDuplicateDeleted_GoesWithItsRow()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Dim Grid As System.Windows.Forms.DataGridView = Frm.DataGridview1
+    GridUser.Click(Grid, Grid.NewRowIndex, "CashAccountingFieldID")
+    GridUser.Pick(Grid, "Kassendifferenz pro Tag")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "ContraAccount", "4900")
+    GridUser.Click(Grid, 0, "Text")
+    Frm.btnDeleteTemplate.PerformClick()
+    GridUser.Press(Grid, Keys.Tab)
+    GridUser.Click(Grid, 0, "Text")
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz"}, Templates())
+    Assert.Equal(2, Grid.Rows.Count)
+    Assert.Equal({502495}, TestEnv.ShownNumbers())
+  End Sub
+
   ''' <summary>A cash field picked for a template reaches it; a field without detail positions clears the template's "Auflösen in Einzelposten".</summary>
   <Fact>
   Public Sub CashTemplate_PickedFieldWithoutDetailPositions_ClearsThem()
