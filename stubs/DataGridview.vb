@@ -12,7 +12,8 @@
 ' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
 ' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
 ' hands it to the grid, where the forms end the edit), ends an unchanged edit with the value it had (Mono parses the
-' shown text, and a blank fails), its text box
+' shown text, and a blank fails), keeps the focus on Esc and cancels the new row's item on an Esc outside an edit
+' (Mono drops the focus with the editing control and leaves the half row), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
 ' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
@@ -260,6 +261,23 @@ Namespace ixnoviaUniversal
         End Try
       End If
       Return MyBase.BeginEdit(selectAll)
+    End Function
+
+    ''' <summary>
+    ''' Esc keeps the focus in the grid (Mono's cancelled edit takes it away with the editing control), and Esc outside an
+    ''' edit cancels the new row's item, as on .NET (Mono does nothing: the half row stays).
+    ''' </summary>
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+      Dim Item As DataRowView = If(e.KeyData <> Keys.Escape OrElse CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
+      If e.KeyData <> Keys.Escape OrElse (Not IsCurrentCellInEditMode AndAlso (Item Is Nothing OrElse Not Item.IsNew)) Then Return MyBase.ProcessDataGridViewKey(e)
+      If IsCurrentCellInEditMode Then
+        CancelEdit()
+      Else
+        RowChanged = False
+        Item.CancelEdit()
+      End If
+      Focus()
+      Return True
     End Function
 
     ''' <summary>A bound grid's new item is added by BeginEdit; Mono's AddNew here runs twice and ends the first item with its defaults.</summary>

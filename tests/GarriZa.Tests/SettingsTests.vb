@@ -622,6 +622,25 @@ Public Class CashSettingsTests
     Assert.Equal({502495}, TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>
+  ''' Esc twice in the new row after a written cell and a typed one: the first ends the edit, the second cancels the new
+  ''' template, so only the new row is left and leaving it commits nothing.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_EscTwiceInTheNewRow_CancelsTheNewTemplate()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "ContraAccount", "8400")
+    GridUser.Type(Grid, "1")
+    GridUser.Press(Grid, Keys.Escape)
+    GridUser.Press(Grid, Keys.Escape)
+    Assert.Equal(2, Grid.Rows.Count)
+    GridUser.Click(Grid, 0, "Text")
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz"}, Templates())
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
   ''' <summary>A cash field picked for a template reaches it; a field without detail positions clears the template's "Auflösen in Einzelposten".</summary>
   <Fact>
   Public Sub CashTemplate_PickedFieldWithoutDetailPositions_ClearsThem()
