@@ -16,10 +16,11 @@
 ' (Mono drops the focus with the editing control and leaves the half row), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
-' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
-' its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column bound
-' through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns it
-' generates itself; the Excel export writes only columns with a ValueType).
+' columns over a DataSource show, offer and save the entries' values and show no text for a value no entry has
+' (Mono's show the raw value, so a new store's Kassen-Feld -1 passed the forms' check and failed the commit, start
+' the list on its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column
+' bound through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns
+' it generates itself; the Excel export writes only columns with a ValueType).
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
 
 Namespace ixnoviaUniversal
@@ -384,7 +385,8 @@ Namespace ixnoviaUniversal
     End Class
 
     ''' <summary>
-    ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value, starts
+    ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value (no text if no
+    ''' entry has it, as .NET's cell shows none), starts
     ''' the list on that entry and saves the ValueMember of the entry picked; an edit ended unchanged gives the cell's
     ''' value, as the text box cell's does.
     ''' </summary>
@@ -401,7 +403,7 @@ Namespace ixnoviaUniversal
       End Function
 
       Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As System.ComponentModel.TypeConverter, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
-        Return If(Lookup(ValueMember, value, DisplayMember), MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context))
+        Return If(Lookup(ValueMember, value, DisplayMember), "")
       End Function
 
       Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object

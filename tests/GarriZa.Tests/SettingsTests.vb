@@ -641,6 +641,24 @@ Public Class CashSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>
+  ''' In a store created in this session a new template's Kassen-Feld is -1, which no entry has: the cell shows nothing,
+  ''' so a template left without a picked field is refused (264), and the field picked then lets it through.
+  ''' </summary>
+  <Fact>
+  Public Sub CashTemplates_NewStoresTemplateWithoutField_IsRefusedUntilOneIsPicked()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "ContraAccount", "8400")
+    GridUser.Click(Grid, 0, "Text")
+    Assert.Equal({264}, TestEnv.ShownNumbers())
+    GridUser.Click(Grid, 1, "CashAccountingFieldID")
+    GridUser.Pick(Grid, "Umsatz brutto im Haus pro Tag")
+    GridUser.Click(Grid, 0, "Text")
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz", "Umsatz brutto im Haus pro Tag/8400/"}, Templates())
+  End Sub
+
   ''' <summary>A cash field picked for a template reaches it; a field without detail positions clears the template's "Auflösen in Einzelposten".</summary>
   <Fact>
   Public Sub CashTemplate_PickedFieldWithoutDetailPositions_ClearsThem()
