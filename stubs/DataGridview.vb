@@ -11,9 +11,9 @@
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
 ' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
 ' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
-' hands it to the grid, where the forms end the edit), ends an unchanged edit with the value it had (Mono parses the
-' shown text, and a blank fails), keeps the focus on Esc and cancels the new row's item on an Esc outside an edit
-' (Mono drops the focus with the editing control and leaves the half row), its text box
+' hands it to the grid, where the forms end the edit, or to the grid alone), ends an unchanged edit with the value it
+' had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and cancels the new row's item on an Esc
+' outside an edit (Mono drops the focus with the editing control and leaves the half row), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
 ' columns over a DataSource show, offer and save the entries' values and show no text for a value no entry has
@@ -122,10 +122,14 @@ Namespace ixnoviaUniversal
 
     ''' <summary>
     ''' The wheel over a combo cell's dropped-down list is the list's, as on .NET: Mono hands it from the focused editing
-    ''' control on to the grid too, where the forms end the edit.
+    ''' control on to the grid too, where the forms end the edit, and to the grid alone while the grid has the focus (the
+    ''' list opened by a click): then the grid hands it to the list.
     ''' </summary>
     Protected Overrides Sub OnMouseWheel(ByVal e As MouseEventArgs)
-      If TypeOf EditingControl Is ComboBox AndAlso CType(EditingControl, ComboBox).DroppedDown Then Exit Sub
+      If TypeOf EditingControl Is ComboBox AndAlso CType(EditingControl, ComboBox).DroppedDown Then
+        If Not EditingControl.Focused Then GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(EditingControl, {e})
+        Exit Sub
+      End If
       MyBase.OnMouseWheel(e)
     End Sub
 
