@@ -5,18 +5,22 @@
 ' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
 ' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
 ' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
-' keeps one row per item, removes the item of a removed row (Mono removes only the row), keeps the settings of the
+' keeps one row per item, removes the item of a removed row (Mono removes only the row) and then keeps the current
+' cell's address and the list's position on the current cell's row (Mono keeps the old ones, and a Tab after the
+' last template was deleted ended the program), keeps the settings of the
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
 ' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
 ' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
-' hands it to the grid, where the forms end the edit), ends an unchanged edit with the value it had (Mono parses the
-' shown text, and a blank fails), its text box
+' hands it to the grid, where the forms end the edit, or to the grid alone), ends an unchanged edit with the value it
+' had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and cancels the new row's item on an Esc
+' outside an edit (Mono drops the focus with the editing control and leaves the half row), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
-' columns over a DataSource show, offer and save the entries' values (Mono's show the raw value, start the list on
-' its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column bound
-' through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns it
-' generates itself; the Excel export writes only columns with a ValueType).
+' columns over a DataSource show, offer and save the entries' values and show no text for a value no entry has
+' (Mono's show the raw value, so a new store's Kassen-Feld -1 passed the forms' check and failed the commit, start
+' the list on its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column
+' bound through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns
+' it generates itself; the Excel export writes only columns with a ValueType).
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
 
 Namespace ixnoviaUniversal
@@ -118,10 +122,14 @@ Namespace ixnoviaUniversal
 
     ''' <summary>
     ''' The wheel over a combo cell's dropped-down list is the list's, as on .NET: Mono hands it from the focused editing
-    ''' control on to the grid too, where the forms end the edit.
+    ''' control on to the grid too, where the forms end the edit, and to the grid alone while the grid has the focus (the
+    ''' list opened by a click): then the grid hands it to the list.
     ''' </summary>
     Protected Overrides Sub OnMouseWheel(ByVal e As MouseEventArgs)
-      If TypeOf EditingControl Is ComboBox AndAlso CType(EditingControl, ComboBox).DroppedDown Then Exit Sub
+      If TypeOf EditingControl Is ComboBox AndAlso CType(EditingControl, ComboBox).DroppedDown Then
+        If Not EditingControl.Focused Then GetType(Control).GetMethod("OnMouseWheel", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(EditingControl, {e})
+        Exit Sub
+      End If
       MyBase.OnMouseWheel(e)
     End Sub
 
@@ -260,6 +268,23 @@ Namespace ixnoviaUniversal
       Return MyBase.BeginEdit(selectAll)
     End Function
 
+    ''' <summary>
+    ''' Esc keeps the focus in the grid (Mono's cancelled edit takes it away with the editing control), and Esc outside an
+    ''' edit cancels the new row's item, as on .NET (Mono does nothing: the half row stays).
+    ''' </summary>
+    Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+      Dim Item As DataRowView = If(e.KeyData <> Keys.Escape OrElse CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
+      If e.KeyData <> Keys.Escape OrElse (Not IsCurrentCellInEditMode AndAlso (Item Is Nothing OrElse Not Item.IsNew)) Then Return MyBase.ProcessDataGridViewKey(e)
+      If IsCurrentCellInEditMode Then
+        CancelEdit()
+      Else
+        RowChanged = False
+        Item.CancelEdit()
+      End If
+      Focus()
+      Return True
+    End Function
+
     ''' <summary>A bound grid's new item is added by BeginEdit; Mono's AddNew here runs twice and ends the first item with its defaults.</summary>
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)
       If Manager Is Nothing Then MyBase.OnUserAddedRow(e)
@@ -364,7 +389,8 @@ Namespace ixnoviaUniversal
     End Class
 
     ''' <summary>
-    ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value, starts
+    ''' A combo cell over a DataSource: shows the DisplayMember of the entry whose ValueMember is the value (no text if no
+    ''' entry has it, as .NET's cell shows none), starts
     ''' the list on that entry and saves the ValueMember of the entry picked; an edit ended unchanged gives the cell's
     ''' value, as the text box cell's does.
     ''' </summary>
@@ -381,7 +407,7 @@ Namespace ixnoviaUniversal
       End Function
 
       Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As System.ComponentModel.TypeConverter, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
-        Return If(Lookup(ValueMember, value, DisplayMember), MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context))
+        Return If(Lookup(ValueMember, value, DisplayMember), "")
       End Function
 
       Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
@@ -419,6 +445,18 @@ Namespace ixnoviaUniversal
       End Sub
 
     End Class
+
+    ''' <summary>
+    ''' Mono keeps the current cell's old address, and the list its old position, when a row above the current cell or
+    ''' its own row is removed: both are set to the cell's row, as on .NET.
+    ''' </summary>
+    Protected Overrides Sub OnRowsRemoved(ByVal e As DataGridViewRowsRemovedEventArgs)
+      If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex <> CurrentCellAddress.Y Then
+        MyBase.SetCurrentCellAddressCore(CurrentCell.ColumnIndex, CurrentCell.RowIndex, False, False, False)
+        If Manager IsNot Nothing AndAlso CurrentCell.RowIndex < Manager.Count Then Manager.Position = CurrentCell.RowIndex
+      End If
+      MyBase.OnRowsRemoved(e)
+    End Sub
 
     ''' <summary>Ends the pending cell edit and commits it to the bound row.</summary>
     Public Sub AcceptChanges()
