@@ -12,8 +12,9 @@
 ' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
 ' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
 ' hands it to the grid, where the forms end the edit, or to the grid alone), ends an unchanged edit with the value it
-' had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and cancels the new row's item on an Esc
-' outside an edit (Mono drops the focus with the editing control and leaves the half row), its text box
+' had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and on a cancelled edit and cancels
+' the new row's item on an Esc outside an edit (Mono drops the focus with the editing control and leaves the half
+' row), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
 ' columns over a DataSource show, offer and save the entries' values and show no text for a value no entry has
@@ -266,6 +267,13 @@ Namespace ixnoviaUniversal
         End Try
       End If
       Return MyBase.BeginEdit(selectAll)
+    End Function
+
+    ''' <summary>A cancelled edit leaves the focus in the grid, as on .NET (Mono's takes it away with the editing control: after a delete button's cancel the keys went nowhere).</summary>
+    Public Shadows Function CancelEdit() As Boolean
+      Dim HadFocus As Boolean = EditingControl IsNot Nothing AndAlso EditingControl.ContainsFocus
+      CancelEdit = MyBase.CancelEdit()
+      If HadFocus Then Focus()
     End Function
 
     ''' <summary>

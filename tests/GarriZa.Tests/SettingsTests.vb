@@ -650,6 +650,21 @@ Public Class CashSettingsTests
     Assert.Equal({502495}, TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>A template deleted while one of its cells is in edit: its row and item go, and the grid keeps the focus for the next keys.</summary>
+  <Fact>
+  Public Sub CashTemplates_DeletedInEdit_GoesWithItsRow_TheGridKeepsTheFocus()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"}, {"Umsatz brutto im Haus pro Tag", "8400", "Umsatz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    Dim Grid As System.Windows.Forms.DataGridView = Frm.DataGridview1
+    GridUser.Click(Grid, 0, "Text")
+    GridUser.Type(Grid, "Kasse")
+    Frm.btnDeleteTemplate.PerformClick()
+    Assert.True(Grid.Focused)
+    Assert.Equal(2, Grid.Rows.Count)
+    Assert.Equal({"Umsatz brutto im Haus pro Tag/8400/Umsatz"}, Templates())
+  End Sub
+
   ''' <summary>
   ''' Esc twice in the new row after a written cell and a typed one: the first ends the edit, the second cancels the new
   ''' template, so only the new row is left and leaving it commits nothing.
