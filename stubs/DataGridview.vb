@@ -4,7 +4,9 @@
 ' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row or the grid is left and
 ' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
 ' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
-' it when it is left untouched (Mono adds it twice, ends the first with its defaults and loses the rows' order),
+' it when it is left untouched, before Mono's keys and clicks aim below it (Mono adds it twice, ends the first with
+' its defaults and loses the rows' order; its moves aimed past the dropped row's end), lets no form's handler move to
+' another row while it moves (the row went unchecked),
 ' keeps one row per item, removes the item of a removed row (Mono removes only the row) and then keeps the current
 ' cell's address and the list's position on the current cell's row (Mono keeps the old ones, and a Tab after the
 ' last template was deleted ended the program), keeps the settings of the
@@ -162,9 +164,13 @@ Namespace ixnoviaUniversal
     ''' Leaving a row first ends the cell edit, then leaves the row (LeaveRow); with CausesValidation off (as the forms
     ''' set it to delete a row) the row is left unvalidated. A sorted list reorders as the row is committed (Mono then
     ''' builds the rows anew), so the move goes to the item that was clicked. A click on the current cell moves nothing:
-    ''' the edit Mono begins for it is begun as any other (in the new row it adds the item).
+    ''' the edit Mono begins for it is begun as any other (in the new row it adds the item). While a move runs, only
+    ''' the moves by which Mono follows the list or the new row go through: another row asked for meanwhile (a form's
+    ''' GotFocus restoring its cell as the focus comes back from the editing control) is refused, as it would leave
+    ''' the row unchecked and commit its new item.
     ''' </summary>
     Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+      If Moving AndAlso rowIndex <> -1 AndAlso rowIndex <> CurrentCellAddress.Y AndAlso rowIndex <> NewRowIndex AndAlso Manager IsNot Nothing AndAlso rowIndex <> Manager.Position Then Return False
       If Moving OrElse (throughMouseClick AndAlso CurrentCellAddress.X = columnIndex AndAlso CurrentCellAddress.Y = rowIndex) Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
       Dim LeftCell = CurrentCellAddress
       Dim List As CurrencyManager = Manager
@@ -281,6 +287,7 @@ Namespace ixnoviaUniversal
     ''' edit cancels the new row's item, as on .NET (Mono does nothing: the half row stays).
     ''' </summary>
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+      If {Keys.Enter, Keys.Down, Keys.Tab, Keys.Next}.Contains(e.KeyCode) Then DropUntouchedItem(CurrentCellAddress.Y + 1)
       Dim Item As DataRowView = If(e.KeyData <> Keys.Escape OrElse CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
       If e.KeyData <> Keys.Escape OrElse (Not IsCurrentCellInEditMode AndAlso (Item Is Nothing OrElse Not Item.IsNew)) Then Return MyBase.ProcessDataGridViewKey(e)
       If IsCurrentCellInEditMode Then
@@ -292,6 +299,22 @@ Namespace ixnoviaUniversal
       Focus()
       Return True
     End Function
+
+    ''' <summary>A click below the current row first drops its untouched new item (DropUntouchedItem).</summary>
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+      DropUntouchedItem(HitTest(e.X, e.Y).RowIndex)
+      MyBase.OnMouseDown(e)
+    End Sub
+
+    ''' <summary>
+    ''' Before the current row is left for a row below it, a new item left untouched there is dropped with its row: .NET
+    ''' has no row for it, and Mono's key and mouse handling go on with the row they aimed at, which the item's row
+    ''' removed later in the move would shift past the last row. So they find the new row in the item's place.
+    ''' </summary>
+    Private Sub DropUntouchedItem(ByVal RowIndex As Integer)
+      Dim Item As DataRowView = If(CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
+      If RowIndex > CurrentCellAddress.Y AndAlso Item IsNot Nothing AndAlso Item.IsNew AndAlso Not IsCurrentRowDirty AndAlso EndEdit() Then Item.CancelEdit()
+    End Sub
 
     ''' <summary>A bound grid's new item is added by BeginEdit; Mono's AddNew here runs twice and ends the first item with its defaults.</summary>
     Protected Overrides Sub OnUserAddedRow(ByVal e As DataGridViewRowEventArgs)

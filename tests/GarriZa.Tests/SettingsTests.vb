@@ -684,6 +684,21 @@ Public Class CashSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>Enter in the new row whose edit was begun with nothing typed: the untouched new template is dropped, the new row stays current, nothing is added.</summary>
+  <Fact>
+  Public Sub CashTemplates_EnterInTheUntouchedNewRow_AddsNothing()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    For Each Click In {1, 2}
+      GridUser.Click(Grid, 1, "Text")
+    Next
+    GridUser.Press(Grid, Keys.Enter)
+    Assert.Equal({2, 1}, {Grid.Rows.Count, Grid.CurrentCellAddress.Y})
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz"}, Templates())
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
   ''' <summary>
   ''' In a store created in this session a new template's Kassen-Feld is -1, which no entry has: the cell shows nothing,
   ''' so a template left without a picked field is refused (264), and the field picked then lets it through.

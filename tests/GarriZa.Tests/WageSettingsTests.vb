@@ -255,6 +255,34 @@ Public Class WageSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>
+  ''' After the work-symbol dialog of the first template, a second one typed into the new row without a wage type: the Tab
+  ''' moves on in its row, and leaving the row is refused by the row check (53), so it isn't committed.
+  ''' </summary>
+  <Fact>
+  Public Sub WageTemplate_SecondWithoutWageTypeAfterTheDialog_IsRefusedByTheRowCheck()
+    Dim Conv As Converter = StartLodas()
+    Dim Frm As frmStoreWageProperties = Embed(New frmStoreWageProperties With {.Converter = Conv})
+    Frm.Parent.Width = 2000
+    Dim Grid As DataGridView = Frm.DataGridview1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "ShowAs", "Stunden")
+    GridUser.Enter(Grid, Grid.CurrentCell.RowIndex, "LANo", "100")
+    Using OnDialog(Of frmStoreWageTemplate_P_FileFieldsMapping)(
+      Sub(Dlg)
+        Dlg.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("FieldShortName").Value.ToString = "A").Cells("Mapped").Value = True
+        Dlg.OK_Button.PerformClick()
+      End Sub)
+      GridUser.Click(Grid, Grid.CurrentCell.RowIndex, "WageTemplatePFileFieldMappID")
+    End Using
+    Messenger.Shown.Clear()
+    GridUser.Click(Grid, 1, "ShowAs")
+    GridUser.Enter(Grid, 1, "ShowAs", "Krank")
+    GridUser.Click(Grid, 0, "ShowAs")
+    Assert.Equal(1, Grid.CurrentCellAddress.Y)
+    Assert.Equal({"Stunden"}, Conv.StoresWageTemplates.Where(Function(t) t.RowState <> DataRowState.Deleted).Select(Function(t) t.ShowAs))
+    Assert.Equal({53}, TestEnv.ShownNumbers())
+  End Sub
+
   <Fact>
   Public Sub WageSettings_PickedWageType_ReachesTheDatabase()
     Dim Conv As Converter = StartLodas()
