@@ -4,21 +4,23 @@
 ' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row or the grid is left and
 ' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
 ' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
-' it when it is left untouched, before Mono's keys and clicks aim below it (Mono adds it twice, ends the first with
-' its defaults and loses the rows' order; its moves aimed past the dropped row's end), lets no form's handler move to
+' it when it is left untouched, before Mono's keys and clicks aim below it, keeping the new row current (Mono adds it
+' twice, ends the first with its defaults and loses the rows' order; its moves aimed past the dropped row's end, and
+' in an empty grid left no current cell), lets no form's handler move to
 ' another row while it moves (the row went unchecked),
 ' keeps one row per item, removes the item of a removed row (Mono removes only the row) and then keeps the current
 ' cell's address and the list's position on the current cell's row (Mono keeps the old ones, and a Tab after the
 ' last template was deleted ended the program), keeps the settings of the
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
-' once (also when a cell check ends the edit itself; a failed check commits no item, Mono's commits the new row's)
-' and CellValidated after the value is written, leaves the wheel over a combo's dropped-down list to the list (Mono
-' hands it to the grid, where the forms end the edit, or to the grid alone), ends an unchanged edit with the value it
-' had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and on a cancelled edit and cancels
+' once (also when a cell check ends the edit itself; a failed check, or a DataError as a value fails to parse or a check
+' throws, commits no item, Mono's commits the new row's) and CellValidated after the value is written, leaves the
+' wheel over a combo's dropped-down list to the list (Mono hands it to the grid, where the forms end the edit, or to
+' the grid alone), ends an unchanged edit with the value it had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and on a cancelled edit and cancels
 ' the new row's item on an Esc outside an edit (Mono drops the focus with the editing control and leaves the half
 ' row), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
-' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and its combo
+' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and hand a text that
+' doesn't parse to CellValidating, as .NET's grid checks the text before it parses (Mono's check never ran), its combo
 ' columns over a DataSource show, offer and save the entries' values and show no text for a value no entry has
 ' (Mono's show the raw value, so a new store's Kassen-Feld -1 passed the forms' check and failed the commit, start
 ' the list on its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column
@@ -123,6 +125,12 @@ Namespace ixnoviaUniversal
       CheckFailed = e.Cancel AndAlso IsCurrentCellInEditMode AndAlso DataSource IsNot Nothing
     End Sub
 
+    ''' <summary>A DataError raised as an open edit is committed refuses the commit, as a failed cell check does (CheckFailed).</summary>
+    Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
+      MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
+      CheckFailed = e.Context = DataGridViewDataErrorContexts.Commit AndAlso IsCurrentCellInEditMode AndAlso DataSource IsNot Nothing
+    End Sub
+
     ''' <summary>
     ''' The wheel over a combo cell's dropped-down list is the list's, as on .NET: Mono hands it from the focused editing
     ''' control on to the grid too, where the forms end the edit, and to the grid alone while the grid has the focus (the
@@ -143,8 +151,8 @@ Namespace ixnoviaUniversal
     ''' </summary>
     Protected Overrides Sub OnCellValidated(ByVal e As DataGridViewCellEventArgs)
       If IsCurrentCellDirty Then
-        RowChanged = True
         CurrentCell.Value = Parsed
+        RowChanged = True
       End If
       MyBase.OnCellValidated(e)
     End Sub
@@ -313,7 +321,12 @@ Namespace ixnoviaUniversal
     ''' </summary>
     Private Sub DropUntouchedItem(ByVal RowIndex As Integer)
       Dim Item As DataRowView = If(CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
-      If RowIndex > CurrentCellAddress.Y AndAlso Item IsNot Nothing AndAlso Item.IsNew AndAlso Not IsCurrentRowDirty AndAlso EndEdit() Then Item.CancelEdit()
+      Dim Column As Integer = CurrentCellAddress.X
+      If RowIndex > CurrentCellAddress.Y AndAlso Item IsNot Nothing AndAlso Item.IsNew AndAlso Not IsCurrentRowDirty AndAlso EndEdit() Then
+        Item.CancelEdit()
+        ' The list emptied so sets no current cell: the new row stays current.
+        If CurrentCellAddress.Y = -1 Then MyBase.SetCurrentCellAddressCore(Column, NewRowIndex, True, False, False)
+      End If
     End Sub
 
     ''' <summary>A bound grid's new item is added by BeginEdit; Mono's AddNew here runs twice and ends the first item with its defaults.</summary>
@@ -414,7 +427,11 @@ Namespace ixnoviaUniversal
         Dim e As New DataGridViewCellParsingEventArgs(RowIndex, ColumnIndex, formattedValue, If(OwningColumn.ValueType, ValueType), cellStyle)
         CType(DataGridView, DataGridview).OnCellParsing(e)
         If e.ParsingApplied Then Return e.Value
-        Return MyBase.ParseFormattedValue(e.Value, e.InheritedCellStyle, formattedValueTypeConverter, valueTypeConverter)
+        Try
+          Return MyBase.ParseFormattedValue(e.Value, e.InheritedCellStyle, formattedValueTypeConverter, valueTypeConverter)
+        Catch ex As Exception
+          Return formattedValue
+        End Try
       End Function
 
     End Class

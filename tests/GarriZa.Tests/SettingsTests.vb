@@ -699,6 +699,18 @@ Public Class CashSettingsTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>Keywords typed into the new row before a Kassen-Feld is picked: the check that reads the field fails, so the edit is refused and nothing is committed.</summary>
+  <Fact>
+  Public Sub CashTemplates_KeywordsBeforeAField_CommitNothing()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Host.Size = New Drawing.Size(1600, 800)
+    Dim Grid As System.Windows.Forms.DataGridView = Open().DataGridview1
+    GridUser.Enter(Grid, 1, "Keywords", "ABC")
+    GridUser.Press(Grid, Keys.Tab)
+    Assert.Equal({True, True}, {Grid.IsCurrentCellInEditMode, Grid.Rows.Count = 3})
+    Assert.Equal({"Kassendifferenz pro Tag/4900/Differenz"}, Templates())
+  End Sub
+
   ''' <summary>
   ''' In a store created in this session a new template's Kassen-Feld is -1, which no entry has: the cell shows nothing,
   ''' so a template left without a picked field is refused (264), and the field picked then lets it through.

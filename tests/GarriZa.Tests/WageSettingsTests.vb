@@ -283,6 +283,31 @@ Public Class WageSettingsTests
     Assert.Equal({53}, TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>
+  ''' Enter in the untouched new row of the empty grid keeps the new row current; letters in the LA-Nr. of the template
+  ''' typed there are refused by the cell check (49) and commit nothing; corrected, they pass.
+  ''' </summary>
+  <Fact>
+  Public Sub WageTemplate_LettersInTheWageTypeNumber_AreRefusedByTheCellCheck()
+    Dim Conv As Converter = StartLodas()
+    Dim Frm As frmStoreWageProperties = Embed(New frmStoreWageProperties With {.Converter = Conv})
+    Frm.Parent.Width = 2000
+    Dim Grid As DataGridView = Frm.DataGridview1
+    GridUser.Click(Grid, 0, "ShowAs")
+    GridUser.Click(Grid, 0, "ShowAs")
+    GridUser.Press(Grid, Keys.Enter)
+    Assert.Equal(0, Grid.CurrentCellAddress.Y)
+    GridUser.Type(Grid, "Test")
+    GridUser.Press(Grid, Keys.Tab)
+    GridUser.Enter(Grid, 0, "LANo", "x5")
+    Assert.Equal({49}, TestEnv.ShownNumbers())
+    Assert.True(Grid.IsCurrentCellInEditMode)
+    Assert.Empty(Conv.StoresWageTemplates.Where(Function(t) t.RowState <> DataRowState.Deleted))
+    GridUser.Type(Grid, "5")
+    GridUser.Press(Grid, Keys.Tab)
+    Assert.Equal({"Test", "5", "49"}, {Grid.Rows(0).Cells("ShowAs").Value.ToString, Grid.Rows(0).Cells("LANo").Value.ToString, String.Join(",", TestEnv.ShownNumbers())})
+  End Sub
+
   <Fact>
   Public Sub WageSettings_PickedWageType_ReachesTheDatabase()
     Dim Conv As Converter = StartLodas()
@@ -488,10 +513,11 @@ Public Class WageSettingsTests
     Assert.Equal(3, Grid.Rows.Count)
   End Sub
 
-  ' An import or export number used twice is refused in its cell; a row left without an export number (and not
-  ' ignored) is refused on leaving it.
+  ' An import or export number used twice, or letters in a number, are refused in the cell; a row left without an
+  ' export number (and not ignored) is refused on leaving it.
   <Theory>
   <InlineData("PersNoExport", "5002", 140)>
+  <InlineData("PersNoExport", "x12", 128)>
   <InlineData("PersNoImport", "1002", 139)>
   <InlineData("Name", "Neu", 130)>
   Public Sub PersMapping_RefusedEntries_KeepTheRow(ByVal Column As String, ByVal Typed As String, ByVal MessageNo As Integer)
