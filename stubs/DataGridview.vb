@@ -17,7 +17,8 @@
 ' wheel over a combo's dropped-down list to the list (Mono hands it to the grid, where the forms end the edit, or to
 ' the grid alone), ends an unchanged edit with the value it had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and on a cancelled edit and cancels
 ' the new row's item on an Esc outside an edit (Mono drops the focus with the editing control and leaves the half
-' row), its text box
+' row), is neither left nor validated when its window, activated again, selects its active control anew (Mono leaves
+' and checks it, and a refused cell's message came back on each activation), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and hand a text that
 ' doesn't parse to CellValidating, as .NET's grid checks the text before it parses (Mono's check never ran), its combo
@@ -238,6 +239,7 @@ Namespace ixnoviaUniversal
     ''' check keeps the focus. A modal dialog that is being closed validates nothing on .NET (Mono validates it).
     ''' </summary>
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+      If Reselected Then Exit Sub
       Dim Owner As Form = FindForm()
       Dim Closing As Boolean = Owner IsNot Nothing AndAlso Owner.Modal AndAlso Owner.DialogResult <> DialogResult.None
       If Not Moving AndAlso Not Closing AndAlso CurrentCellAddress.Y <> -1 Then
@@ -388,6 +390,37 @@ Namespace ixnoviaUniversal
           Moving = WasMoving
         End Try
       End If
+    End Sub
+
+    ''' <summary>
+    ''' Set when Mono leaves the grid while each container above it keeps the grid (or its editing control) active: a
+    ''' window activated again, after a message box or dialog, selects its active control anew, and Mono leaves and
+    ''' validates the controls below it although the focus comes back (a refused cell's message showed again on each
+    ''' activation). As on .NET that is no leave: the grid is neither left nor validated, and the focus goes back to it.
+    ''' </summary>
+    Private Reselected As Boolean
+
+    Protected Overrides Sub OnLeave(ByVal e As EventArgs)
+      Reselected = True
+      Dim Child As Control = Me
+      Do While Child.Parent IsNot Nothing
+        Dim Active As Control = If(TypeOf Child.Parent Is ContainerControl, CType(Child.Parent, ContainerControl).ActiveControl, Nothing)
+        If Active IsNot Nothing AndAlso Active IsNot Child AndAlso Not Child.Contains(Active) Then Reselected = False
+        Child = Child.Parent
+      Loop
+      Reselected = Reselected AndAlso IsHandleCreated
+      If Reselected Then
+        BeginInvoke(New MethodInvoker(AddressOf Refocus))
+      Else
+        MyBase.OnLeave(e)
+      End If
+    End Sub
+
+    Private Sub Refocus()
+      Reselected = False
+      If IsDisposed OrElse Not Visible Then Exit Sub
+      FindForm().ActiveControl = Me
+      If EditingControl IsNot Nothing Then EditingControl.Focus() Else Focus()
     End Sub
 
     ''' <summary>

@@ -513,6 +513,24 @@ Public Class WageSettingsTests
     Assert.Equal(3, Grid.Rows.Count)
   End Sub
 
+  ''' <summary>
+  ''' Letters typed into the new row's export number are refused once (128): selecting the window's active control anew,
+  ''' as Mono does when the window is activated again after the message box, doesn't check the cell again.
+  ''' </summary>
+  <Fact>
+  Public Sub PersMapping_RefusedCell_IsNotCheckedAgainWhenTheWindowIsActivatedAgain()
+    Dim Conv As Converter = StartLodas()
+    Dim Frm As frmStorePersMapping = Embed(New frmStorePersMapping With {.Converter = Conv})
+    Dim Grid As DataGridView = Frm.DataGridView1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "PersNoImport", "2003")
+    GridUser.Type(Grid, "x12")
+    GridUser.Press(Grid, Keys.Tab)
+    GetType(Form).GetMethod("SelectActiveControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm.Parent, Nothing)
+    Application.DoEvents()
+    Assert.Equal({128}, TestEnv.ShownNumbers())
+    Assert.True(Grid.IsCurrentCellInEditMode)
+  End Sub
+
   ' An import or export number used twice, or letters in a number, are refused in the cell; a row left without an
   ' export number (and not ignored) is refused on leaving it.
   <Theory>
