@@ -304,7 +304,7 @@ Namespace ixnoviaUniversal
         CancelEdit()
       Else
         RowChanged = False
-        Item.CancelEdit()
+        CancelNewItem(Item)
       End If
       Focus()
       Return True
@@ -323,12 +323,14 @@ Namespace ixnoviaUniversal
     ''' </summary>
     Private Sub DropUntouchedItem(ByVal RowIndex As Integer)
       Dim Item As DataRowView = If(CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
+      If RowIndex > CurrentCellAddress.Y AndAlso Item IsNot Nothing AndAlso Item.IsNew AndAlso Not IsCurrentRowDirty AndAlso EndEdit() Then CancelNewItem(Item)
+    End Sub
+
+    ''' <summary>Cancels the new row's item; in a grid left empty the new row stays current (Mono's emptied list sets no current cell).</summary>
+    Private Sub CancelNewItem(ByVal Item As DataRowView)
       Dim Column As Integer = CurrentCellAddress.X
-      If RowIndex > CurrentCellAddress.Y AndAlso Item IsNot Nothing AndAlso Item.IsNew AndAlso Not IsCurrentRowDirty AndAlso EndEdit() Then
-        Item.CancelEdit()
-        ' The list emptied so sets no current cell: the new row stays current.
-        If CurrentCellAddress.Y = -1 Then MyBase.SetCurrentCellAddressCore(Column, NewRowIndex, True, False, False)
-      End If
+      Item.CancelEdit()
+      If CurrentCellAddress.Y = -1 Then MyBase.SetCurrentCellAddressCore(Column, NewRowIndex, True, False, False)
     End Sub
 
     ''' <summary>A bound grid's new item is added by BeginEdit; Mono's AddNew here runs twice and ends the first item with its defaults.</summary>

@@ -284,7 +284,7 @@ Public Class WageSettingsTests
   End Sub
 
   ''' <summary>
-  ''' Enter in the untouched new row of the empty grid keeps the new row current; letters in the LA-Nr. of the template
+  ''' Esc or Enter in the untouched new row of the empty grid keeps the new row current; letters in the LA-Nr. of the template
   ''' typed there are refused by the cell check (49) and commit nothing; corrected, they pass.
   ''' </summary>
   <Fact>
@@ -293,10 +293,13 @@ Public Class WageSettingsTests
     Dim Frm As frmStoreWageProperties = Embed(New frmStoreWageProperties With {.Converter = Conv})
     Frm.Parent.Width = 2000
     Dim Grid As DataGridView = Frm.DataGridview1
-    GridUser.Click(Grid, 0, "ShowAs")
-    GridUser.Click(Grid, 0, "ShowAs")
-    GridUser.Press(Grid, Keys.Enter)
-    Assert.Equal(0, Grid.CurrentCellAddress.Y)
+    For Each Key In {Keys.Escape, Keys.Enter}
+      GridUser.Click(Grid, 0, "ShowAs")
+      GridUser.Click(Grid, 0, "ShowAs")
+      GridUser.Press(Grid, Key)
+      GridUser.Press(Grid, Key)
+      Assert.Equal(0, Grid.CurrentCellAddress.Y)
+    Next
     GridUser.Type(Grid, "Test")
     GridUser.Press(Grid, Keys.Tab)
     GridUser.Enter(Grid, 0, "LANo", "x5")
