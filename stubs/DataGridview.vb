@@ -15,9 +15,9 @@
 ' once (also when a cell check ends the edit itself; a failed check, or a DataError as a value fails to parse or a check
 ' throws, commits no item, Mono's commits the new row's) and CellValidated after the value is written, leaves the
 ' wheel over a combo's dropped-down list to the list (Mono hands it to the grid, where the forms end the edit, or to
-' the grid alone), ends an unchanged edit with the value it had (Mono parses the shown text, and a blank fails), keeps the focus on Esc and on a cancelled edit and cancels
-' the new row's item on an Esc outside an edit (Mono drops the focus with the editing control and leaves the half
-' row), is neither left nor validated when its window, activated again, selects its active control anew (Mono leaves
+' the grid alone), ends an unchanged edit with the value it had (Mono parses the shown text, and a blank fails), keeps
+' the focus on Esc and on a cancelled edit and cancels the new row's item on an Esc outside an edit (Mono drops the
+' focus with the editing control and leaves the half row), is neither left nor validated when its window, activated again, selects its active control anew (Mono leaves
 ' and checks it, and a refused cell's message came back on each activation), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and hand a text that
