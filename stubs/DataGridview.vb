@@ -3,7 +3,9 @@
 ' the pending edit to the bound row, and does under Mono what .NET's grid does and Mono's doesn't: it reports
 ' IsCurrentCellDirty and IsCurrentRowDirty, raises RowValidating / RowValidated when a row or the grid is left and
 ' commits the row to the bound list then (cell edits go into an edit of the item, so a sorted list reorders only
-' then, and the move goes to the item clicked), adds the list's new item once when the new row is edited and drops
+' then, and the move goes to the item clicked; a commit that throws, as a key the table has, raises DataError, shown
+' without a handler in .NET's dialog with the exception, and keeps the row: Mono's exception ended the program),
+' adds the list's new item once when the new row is edited and drops
 ' it when it is left untouched, before Mono's keys and clicks aim below it, keeping the new row current (Mono adds it
 ' twice, ends the first with its defaults and loses the rows' order; its moves aimed past the dropped row's end, and
 ' in an empty grid left no current cell), lets no form's handler move to
@@ -126,9 +128,16 @@ Namespace ixnoviaUniversal
       CheckFailed = e.Cancel AndAlso IsCurrentCellInEditMode AndAlso DataSource IsNot Nothing
     End Sub
 
-    ''' <summary>A DataError raised as an open edit is committed refuses the commit, as a failed cell check does (CheckFailed).</summary>
+    ''' <summary>
+    ''' A DataError raised as an open edit is committed refuses the commit, as a failed cell check does (CheckFailed).
+    ''' Without a handler .NET's default dialog shows the exception (Mono's shows only the name of the event's type).
+    ''' </summary>
     Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
-      MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
+      If displayErrorDialogIfNoHandler AndAlso Events(GetType(System.Windows.Forms.DataGridView).GetField("DataErrorEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)) Is Nothing Then
+        MessageBox.Show("The following exception occurred in the DataGridView:" & vbCrLf & vbCrLf & e.Exception.ToString() & vbCrLf & vbCrLf & "To replace this default dialog please handle the DataError event.", "DataGridView Default Error Dialog", MessageBoxButtons.OK, MessageBoxIcon.Error)
+      Else
+        MyBase.OnDataError(displayErrorDialogIfNoHandler, e)
+      End If
       CheckFailed = e.Context = DataGridViewDataErrorContexts.Commit AndAlso IsCurrentCellInEditMode AndAlso DataSource IsNot Nothing
     End Sub
 
@@ -209,7 +218,9 @@ Namespace ixnoviaUniversal
 
     ''' <summary>
     ''' Leaves the current row as .NET does and Mono doesn't: ends the cell edit, then drops a new item left untouched,
-    ''' or raises RowValidating (False on a cancel, the row stays) and RowValidated and commits the row to the list.
+    ''' or raises RowValidating (False on a cancel, the row stays) and RowValidated and commits the row to the list; a
+    ''' commit that throws (a key the table has) raises DataError and the row stays for correction (Mono's exception
+    ''' ended the program).
     ''' </summary>
     Private Function LeaveRow(ByVal List As CurrencyManager, ByVal Validate As Boolean) As Boolean
       Dim LeftCell = CurrentCellAddress
@@ -225,7 +236,14 @@ Namespace ixnoviaUniversal
           OnRowValidated(New DataGridViewCellEventArgs(LeftCell.X, LeftCell.Y))
         End If
         If List IsNot Nothing Then
-          List.EndCurrentEdit()
+          Try
+            List.EndCurrentEdit()
+          Catch ex As Exception
+            Dim Failure As New DataGridViewDataErrorEventArgs(ex, LeftCell.X, LeftCell.Y, DataGridViewDataErrorContexts.Commit)
+            OnDataError(True, Failure)
+            If Failure.ThrowException Then Throw Failure.Exception
+            Return False
+          End Try
           ' Mono's manager takes the committed new item's ItemAdded for one more item: its position goes back to the item.
           If Item IsNot Nothing AndAlso List.List.IndexOf(Item) >= 0 AndAlso List.Position <> List.List.IndexOf(Item) Then List.Position = List.List.IndexOf(Item)
         End If

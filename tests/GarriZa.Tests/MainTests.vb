@@ -364,18 +364,26 @@ Public Class MainTests
     Assert.Equal(6, Seen.Count)
   End Sub
 
-  ''' <summary>A row typed into the new row of a raw table ("Tabellen Datenbank") reaches that table.</summary>
+  ''' <summary>A row typed into the new row of a raw table ("Tabellen Datenbank") reaches that table; with a key the table has, Enter keeps it for correction.</summary>
   <Fact>
   Public Sub InternalTables_RowEnteredInTheNewRow_ReachesTheTable()
     Dim Conv As Converter = TestEnv.Start(42)
-    Dim Table As DataTable = Nothing
+    Dim Table As DataTable = Nothing, Count As Integer, Shown As String = Nothing
     Using Frm As New frmInternalFunctions
       Frm.Converter = Conv
       Frm.Show()
       Steps.Add(Of frmInternalTables)(Sub(f)
                                         Dim Grid As System.Windows.Forms.DataGridView = f.DataGridView1
                                         Table = CType(Grid.DataSource, DataTable)
-                                        GridUser.Enter(Grid, Grid.NewRowIndex, Grid.Columns(0).Name, "77")
+                                        Count = Table.Rows.Count
+                                        GridUser.Enter(Grid, Grid.NewRowIndex, Grid.Columns(0).Name, CStr(Grid.Rows(0).Cells(0).Value))
+                                        f.BeginInvoke(New MethodInvoker(Sub()
+                                                                          Dim Box As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                                                          Shown = Box.Text : Box.Close()
+                                                                        End Sub))
+                                        GridUser.Press(Grid, Keys.Enter)
+                                        Assert.Equal(Count, Table.Rows.Count)
+                                        GridUser.Enter(Grid, Grid.CurrentCellAddress.Y, Grid.Columns(0).Name, "77")
                                         GridUser.Click(Grid, 0, Grid.Columns(0).Name)
                                         f.Close()
                                       End Sub)
@@ -383,6 +391,8 @@ Public Class MainTests
     End Using
     Conv.Close()
     Assert.Single(Table.Select(Table.Columns(0).ColumnName & "=77"))
+    Assert.Equal(Count + 1, Table.Rows.Count)
+    Assert.Equal("DataGridView Default Error Dialog", Shown)
   End Sub
 
   ''' <summary>
