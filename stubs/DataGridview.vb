@@ -8,7 +8,8 @@
 ' twice, ends the first with its defaults and loses the rows' order; its moves aimed past the dropped row's end, and
 ' in an empty grid left no current cell), lets no form's handler move to
 ' another row while it moves (the row went unchecked),
-' keeps one row per item, removes the item of a removed row (Mono removes only the row) and then keeps the current
+' keeps one row per item, no longer follows its list once disposed (Mono's throws on the next removed item, and the
+' list's other grids kept its row), removes the item of a removed row (Mono removes only the row) and then keeps the current
 ' cell's address and the list's position on the current cell's row (Mono keeps the old ones, and a Tab after the
 ' last template was deleted ended the program), keeps the settings of the
 ' columns it generated when its handle is created (Mono makes them anew), CellValidating
@@ -392,6 +393,20 @@ Namespace ixnoviaUniversal
           Moving = WasMoving
         End Try
       End If
+    End Sub
+
+    ''' <summary>
+    ''' A disposed grid no longer follows its list, as on .NET: Mono's stays bound, and as its rows are gone it throws on
+    ''' the list's next removed item, which the list swallows before the list's other grids hear of it (Main binds a
+    ''' form opened anew for the store picked to the same list: the row of a cancelled new item stayed).
+    ''' </summary>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+      Dim List As CurrencyManager = If(disposing, Manager, Nothing)
+      If List IsNot Nothing Then
+        RemoveHandler List.ListChanged, CType([Delegate].CreateDelegate(GetType(System.ComponentModel.ListChangedEventHandler), Me, GetType(System.Windows.Forms.DataGridView).GetMethod("OnListChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)), System.ComponentModel.ListChangedEventHandler)
+        RemoveHandler List.ListChanged, AddressOf List_ListChanged
+      End If
+      MyBase.Dispose(disposing)
     End Sub
 
     ''' <summary>

@@ -125,7 +125,8 @@ Public Class MainTests
 
   ''' <summary>
   ''' The same in the ZalbeVia, wage, Fibu and cash settings: a number typed for each of two stores, picked in the store box in
-  ''' turn, stays with its store; the store switch, another function and Beenden show no message of the fields left untouched.
+  ''' turn, stays with its store; the store switch, another function and Beenden show no message of the fields left untouched; a transcode
+  ''' begun in the new row and cancelled with Esc leaves no row (the store's earlier forms stayed bound to its list).
   ''' </summary>
   <Fact>
   Public Sub StoreFunctionSettings_SwitchingTheStore_EachStoreKeepsItsEntry()
@@ -159,6 +160,10 @@ Public Class MainTests
       Next
     Next
     Assert.True(Faults.Count = 0, String.Join(vbLf, Faults))
+    Dim Grid = CType(Assert.Single(PanelForms(Frm)), frmStoreZalbeViaAccountingProperties).DataGridview1
+    GridUser.Enter(Grid, Grid.NewRowIndex, "AccountOrigin", "1591")
+    GridUser.Press(Grid, Keys.Escape)
+    Assert.Equal(1, Grid.Rows.Count)
     Frm.btnQuit.PerformClick()
     Assert.True(Frm.IsDisposed)
     Assert.Empty(TestEnv.ShownNumbers())
