@@ -20,8 +20,12 @@
 ' wheel over a combo's dropped-down list to the list (Mono hands it to the grid, where the forms end the edit, or to
 ' the grid alone), ends an unchanged edit with the value it had (Mono parses the shown text, and a blank fails), keeps
 ' the focus on Esc and on a cancelled edit and cancels the new row's item on an Esc outside an edit (Mono drops the
-' focus with the editing control and leaves the half row), is neither left nor validated when its window, activated again, selects its active control anew (Mono leaves
-' and checks it, and a refused cell's message came back on each activation), its text box
+' focus with the editing control and leaves the half row), ends the edit as it is validated, not as it is left, and
+' hands the edit's focus on to the control the window activates (Mono's leave checked a cell twice and dropped the
+' focus: Save and Beenden did nothing), keeps itself as its form's active control when its check refuses a leave
+' (Mono's form was left without one: a Tab ended the program), is neither left nor validated when its window,
+' activated again, selects its active control anew, if it had the focus (Mono leaves and checks it, and a refused
+' cell's message came back on each activation), its text box
 ' cells raise CellParsing as the edit is parsed, so what a form's handler makes of the text (a blank entry stored
 ' as 0) is the value written (Mono never raises it: a blank number is refused with a DataError), and hand a text that
 ' doesn't parse to CellValidating, as .NET's grid checks the text before it parses (Mono's check never ran), its combo
@@ -223,9 +227,9 @@ Namespace ixnoviaUniversal
     ''' commit that throws (a key the table has) raises DataError and the row stays for correction (Mono's exception
     ''' ended the program).
     ''' </summary>
-    Private Function LeaveRow(ByVal List As CurrencyManager, ByVal Validate As Boolean) As Boolean
+    Private Function LeaveRow(ByVal List As CurrencyManager, ByVal Validate As Boolean, Optional ByVal Context As DataGridViewDataErrorContexts = DataGridViewDataErrorContexts.Commit) As Boolean
       Dim LeftCell = CurrentCellAddress
-      If Not EndEdit() Then Return False
+      If Not EndEdit(Context) Then Return False
       Dim Item As DataRowView = If(List IsNot Nothing AndAlso List.Position >= 0, TryCast(List.Current, DataRowView), Nothing)
       If Item IsNot Nothing AndAlso Item.IsNew AndAlso Not RowChanged Then
         List.CancelCurrentEdit()
@@ -254,23 +258,29 @@ Namespace ixnoviaUniversal
     End Function
 
     ''' <summary>
-    ''' Leaving the grid leaves its row too, as on .NET (so a form commits a row by moving the focus); a cancelled row
-    ''' check keeps the focus. A modal dialog that is being closed validates nothing on .NET (Mono validates it).
+    ''' Leaving the grid ends its edit and leaves its row, as on .NET (so a form commits a row by moving the focus); a
+    ''' cancelled check keeps the focus in the grid, as its form's active control (Mono's window left the form without
+    ''' one: a Tab then ended the program). A modal dialog that is being closed validates nothing on .NET (Mono
+    ''' validates it). The focus of the ended edit's control goes on to the control the window activates (Mono drops
+    ''' it with the control: Main's Save and Beenden found their function box without it and did nothing).
     ''' </summary>
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
       If Reselected Then Exit Sub
       Dim Owner As Form = FindForm()
       Dim Closing As Boolean = Owner IsNot Nothing AndAlso Owner.Modal AndAlso Owner.DialogResult <> DialogResult.None
       If Not Moving AndAlso Not Closing AndAlso CurrentCellAddress.Y <> -1 Then
+        Dim HadFocus As Boolean = EditingControl IsNot Nothing AndAlso EditingControl.ContainsFocus
         Moving = True
         Try
-          If Not LeaveRow(Manager, True) Then
+          If Not LeaveRow(Manager, True, DataGridViewDataErrorContexts.LeaveControl) Then
             e.Cancel = True
+            BeginInvoke(New MethodInvoker(AddressOf Refocus))
             Exit Sub
           End If
         Finally
           Moving = False
         End Try
+        If HadFocus Then TopLevelControl.Focus()
       End If
       MyBase.OnValidating(e)
     End Sub
@@ -428,27 +438,42 @@ Namespace ixnoviaUniversal
     End Sub
 
     ''' <summary>
-    ''' Set when Mono leaves the grid while each container above it keeps the grid (or its editing control) active: a
-    ''' window activated again, after a message box or dialog, selects its active control anew, and Mono leaves and
-    ''' validates the controls below it although the focus comes back (a refused cell's message showed again on each
-    ''' activation). As on .NET that is no leave: the grid is neither left nor validated, and the focus goes back to it.
+    ''' Set when Mono leaves the grid, which had the focus, while each container above it keeps the grid (or its editing
+    ''' control) active: a window activated again, after a message box or dialog, selects its active control anew, and
+    ''' Mono leaves and validates the controls below it although the focus comes back (a refused cell's message showed
+    ''' again on each activation). As on .NET that is no leave: the grid is neither left nor validated, and the focus
+    ''' goes back to it. A grid that never had the focus is not given it (a text box's refused check left it active).
     ''' </summary>
     Private Reselected As Boolean
 
+    ''' <summary>Set when the grid gets the focus, cleared when it is left.</summary>
+    Private HeldFocus As Boolean
+
+    Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+      HeldFocus = True
+      MyBase.OnGotFocus(e)
+    End Sub
+
+    ''' <summary>
+    ''' As on .NET, the edit is ended as the grid is validated, not as it is left: Mono's OnLeave ends it while the form
+    ''' still has the editing control active, and the control's removal then made the form select another (a cell was
+    ''' checked twice on each leave, and the focus went astray). Only the Leave event is raised here.
+    ''' </summary>
     Protected Overrides Sub OnLeave(ByVal e As EventArgs)
-      Reselected = True
+      Reselected = HeldFocus AndAlso IsHandleCreated
       Dim Child As Control = Me
       Do While Child.Parent IsNot Nothing
         Dim Active As Control = If(TypeOf Child.Parent Is ContainerControl, CType(Child.Parent, ContainerControl).ActiveControl, Nothing)
         If Active IsNot Nothing AndAlso Active IsNot Child AndAlso Not Child.Contains(Active) Then Reselected = False
         Child = Child.Parent
       Loop
-      Reselected = Reselected AndAlso IsHandleCreated
       If Reselected Then
         BeginInvoke(New MethodInvoker(AddressOf Refocus))
-      Else
-        MyBase.OnLeave(e)
+        Exit Sub
       End If
+      HeldFocus = False
+      Dim Handler As EventHandler = CType(Events(GetType(Control).GetField("LeaveEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)), EventHandler)
+      If Handler IsNot Nothing Then Handler(Me, e)
     End Sub
 
     Private Sub Refocus()

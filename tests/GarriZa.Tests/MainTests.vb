@@ -169,6 +169,79 @@ Public Class MainTests
     Assert.Empty(TestEnv.ShownNumbers())
   End Sub
 
+  ''' <summary>Main on store 131 with the function open, Weber's mapping 2001 → 201 there; its grid focused as the user's click does.</summary>
+  Private Function OpenOnGrid(ByVal FunctionName As Func(Of Licence, String)) As Main
+    TestEnv.Start(131).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131))
+    Frm.MyConverter.GeneralProperties.WageSystemID = 2 : Frm.MyConverter.GeneralProperties.AccountingSystemID = 2
+    Dim Row As NorroDex.tabStorePersNoMappingRow = Frm.MyConverter.StoresPersonalMappings.NewtabStorePersNoMappingRow()
+    Row.StoreID = Frm.MyConverter.Store.StoreID : Row.PersNoImport = 2001 : Row.PersNoExport = 201 : Row.AlternateMandateNo = 0
+    Row.Name = "Weber" : Row.FirstName = "Anna" : Row.Ignore = False
+    Frm.MyConverter.StoresPersonalMappings.Rows.Add(Row)
+    Row.AcceptChanges()
+    PickFunction(Frm, FunctionName(Frm.MyConverter.Licence))
+    Assert.Single(PanelForms(Frm)).Controls.Find("DataGridView1", True)(0).Focus()
+    Return Frm
+  End Function
+
+  ''' <summary>
+  ''' Letters in Weber's Lohn-Pers.-Nr., left for the function box, are refused once (128); the cell keeps the focus, as its
+  ''' form's active control: corrected there, Tab moves on and the number lands.
+  ''' </summary>
+  <Fact>
+  Public Sub PersMapping_CellRefusedAsTheGridIsLeft_IsCheckedOnce_TheCorrectionMovesOnWithTab()
+    Dim Frm As Main = OpenOnGrid(Function(Lic) Lic.FuncWagePersKon)
+    Dim Grid As System.Windows.Forms.DataGridView = CType(Assert.Single(PanelForms(Frm)), frmStorePersMapping).DataGridView1
+    GridUser.Click(Grid, 0, "PersNoExport")
+    GridUser.Type(Grid, "x9")
+    Frm.cbxFunctions.Focus()
+    Application.DoEvents()
+    Assert.Equal({128}, TestEnv.ShownNumbers())
+    GridUser.Type(Grid, "204")
+    GridUser.Press(Grid, Keys.Tab)
+    Assert.Equal(204, Frm.MyConverter.StoresPersonalMappings(0).PersNoExport)
+  End Sub
+
+  ''' <summary>Save and Beenden clicked while a cell is edited: the first click commits the edit and saves, or ends the program.</summary>
+  <Fact>
+  Public Sub SaveAndQuit_ClickedDuringACellEdit_CommitAndAct()
+    Dim Frm As Main = OpenOnGrid(Function(Lic) Lic.FuncWagePersKon)
+    Dim Grid As System.Windows.Forms.DataGridView = CType(Assert.Single(PanelForms(Frm)), frmStorePersMapping).DataGridView1
+    Dim Saved As Integer = 0
+    AddHandler Frm.MyConverter.ConverterSaved, Sub() Saved += 1
+    GridUser.Click(Grid, 0, "Name")
+    GridUser.Type(Grid, "Huber")
+    Grid.EditingControl.Focus()
+    Frm.ToolStripButtonSave.PerformClick()
+    Assert.Equal({"Huber", "1"}, {Frm.MyConverter.StoresPersonalMappings(0).Name, Saved.ToString})
+    GridUser.Click(Grid, 0, "Name")
+    GridUser.Type(Grid, "Weber")
+    Grid.EditingControl.Focus()
+    Frm.btnQuit.PerformClick()
+    Assert.True(Frm.IsDisposed)
+  End Sub
+
+  ''' <summary>
+  ''' A click into the transcodes' new row while the Klärungskonto is refused (502665): the window, activated again as the
+  ''' message closes, doesn't give the grid the focus, so keys typed then make no transcode.
+  ''' </summary>
+  <Fact>
+  Public Sub ZalbeViaSettings_GridClickedWhileATextBoxIsRefused_GetsNoFocus()
+    Dim Frm As Main = OpenOnGrid(Function(Lic) Lic.FuncQSProperties)
+    Dim Page As frmStoreZalbeViaAccountingProperties = CType(Assert.Single(PanelForms(Frm)), frmStoreZalbeViaAccountingProperties)
+    Page.txtCreditorNo.Text = "70002"
+    Page.txtClearingAccount.Focus()
+    Messenger.Answer = Function(No)
+                         GetType(Form).GetMethod("SelectActiveControl", Hidden).Invoke(Frm, Nothing)
+                         Return MsgBoxResult.Ok
+                       End Function
+    Page.DataGridview1.Select()
+    Application.DoEvents()
+    Assert.Equal({502665}, TestEnv.ShownNumbers())
+    Assert.False(Page.DataGridview1.ContainsFocus)
+  End Sub
+
   ''' <summary>
   ''' Two stores with an imported month, a cash template and an account length; store 131 shown; in the general settings
   ''' another accounting system confirmed (463): every store's cash data and account length are cleared, 131 stays shown.
