@@ -339,8 +339,29 @@ Namespace ixnoviaUniversal
       Return True
     End Function
 
-    ''' <summary>A click below the current row first drops its untouched new item (DropUntouchedItem).</summary>
+    ''' <summary>The mouse buttons held as the left button's press reached the grid, while Mono handles it.</summary>
+    Private PressedButtons As MouseButtons?
+
+    Protected Overrides Sub WndProc(ByRef m As Message)
+      If m.Msg = &H201 Then PressedButtons = Control.MouseButtons ' WM_LBUTTONDOWN
+      Try
+        MyBase.WndProc(m)
+      Finally
+        If m.Msg = &H201 Then PressedButtons = Nothing
+      End Try
+    End Sub
+
+    ''' <summary>
+    ''' A click below the current row first drops its untouched new item (DropUntouchedItem). As on .NET, a press whose
+    ''' button was released while the focus moved to the grid (a message box shown by the check of the control left
+    ''' took the release) raises no MouseDown and keeps no capture (Mono set the current cell and kept the capture, so
+    ''' the next click, aimed elsewhere, reached the grid).
+    ''' </summary>
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+      If PressedButtons.HasValue AndAlso PressedButtons.Value <> Control.MouseButtons Then
+        Capture = False
+        Exit Sub
+      End If
       DropUntouchedItem(HitTest(e.X, e.Y).RowIndex)
       MyBase.OnMouseDown(e)
     End Sub

@@ -58,6 +58,31 @@ Friend NotInheritable Class GridUser
     Application.DoEvents()
   End Sub
 
+  ''' <summary>
+  ''' A click at the cell's centre as the X server sends it, through the grid's window: Mono's mouse state holds the left
+  ''' button from the press until its release, which doesn't come when something the press brought up, such as a
+  ''' message box, took it (Release).
+  ''' </summary>
+  Friend Shared Sub WindowClick(ByVal Grid As DataGridView, ByVal RowIndex As Integer, ByVal Column As String)
+    Dim Cell As Rectangle = Grid.GetCellDisplayRectangle(Grid.Columns(Column).Index, RowIndex, False)
+    Dim Point As New IntPtr((Cell.Y + Cell.Height \ 2) << 16 Or (Cell.X + Cell.Width \ 2))
+    MouseState.SetValue(Nothing, MouseButtons.Left)
+    Dim WndProc As MethodInfo = GetType(Control).GetMethod("WndProc", Hidden)
+    WndProc.Invoke(Grid, {Message.Create(Grid.Handle, &H201, New IntPtr(1), Point)})
+    If Control.MouseButtons = MouseButtons.Left Then
+      Release()
+      WndProc.Invoke(Grid, {Message.Create(Grid.Handle, &H202, IntPtr.Zero, Point)})
+    End If
+    Application.DoEvents()
+  End Sub
+
+  ''' <summary>Lets the left button go, as a message box shown during a press takes its release.</summary>
+  Friend Shared Sub Release()
+    MouseState.SetValue(Nothing, MouseButtons.None)
+  End Sub
+
+  Private Shared ReadOnly MouseState As FieldInfo = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("MouseState", BindingFlags.NonPublic Or BindingFlags.Static)
+
   ''' <summary>Clicks the cell and types Text, then Tab.</summary>
   Friend Shared Sub Enter(ByVal Grid As DataGridView, ByVal RowIndex As Integer, ByVal Column As String, ByVal Text As String)
     Click(Grid, RowIndex, Column)

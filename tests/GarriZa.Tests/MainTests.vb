@@ -223,22 +223,25 @@ Public Class MainTests
   End Sub
 
   ''' <summary>
-  ''' A click into the transcodes' new row while the Klärungskonto is refused (502665): the window, activated again as the
-  ''' message closes, doesn't give the grid the focus, so keys typed then make no transcode.
+  ''' A click into the transcodes' new row while the Klärungskonto is refused (502665), its release taken by the message:
+  ''' the grid sets no current cell and keeps no capture, and the window, activated again as the message closes, doesn't
+  ''' give it the focus, so keys typed or a click aimed elsewhere then make no transcode.
   ''' </summary>
   <Fact>
-  Public Sub ZalbeViaSettings_GridClickedWhileATextBoxIsRefused_GetsNoFocus()
+  Public Sub ZalbeViaSettings_GridClickedWhileATextBoxIsRefused_TakesNoClickNorFocus()
     Dim Frm As Main = OpenOnGrid(Function(Lic) Lic.FuncQSProperties)
     Dim Page As frmStoreZalbeViaAccountingProperties = CType(Assert.Single(PanelForms(Frm)), frmStoreZalbeViaAccountingProperties)
     Page.txtCreditorNo.Text = "70002"
     Page.txtClearingAccount.Focus()
     Messenger.Answer = Function(No)
+                         GridUser.Release()
                          GetType(Form).GetMethod("SelectActiveControl", Hidden).Invoke(Frm, Nothing)
                          Return MsgBoxResult.Ok
                        End Function
-    Page.DataGridview1.Select()
-    Application.DoEvents()
+    GridUser.WindowClick(Page.DataGridview1, 0, "AccountOrigin")
     Assert.Equal({502665}, TestEnv.ShownNumbers())
+    Assert.Equal(-1, Page.DataGridview1.CurrentCellAddress.Y)
+    Assert.False(Page.DataGridview1.Capture)
     Assert.False(Page.DataGridview1.ContainsFocus)
   End Sub
 
