@@ -244,6 +244,21 @@ Public Class Main
       End If
     Next
   End Sub
+  ''' <summary>
+  ''' As the window is activated (after a message box, too), Mono selects its active control anew through the embedded
+  ''' form, which leaves and validates the field that kept the focus: a refused check showed its message again. Made the
+  ''' window's own active control first, the field is selected again without a leave, as .NET gives it the focus back.
+  ''' </summary>
+  Protected Overrides Sub WndProc(ByRef m As Message)
+    If m.Msg = &H6 AndAlso m.WParam <> IntPtr.Zero AndAlso ActiveControl IsNot Nothing Then
+      Dim Field As Control = ActiveControl
+      While TypeOf Field Is ContainerControl AndAlso CType(Field, ContainerControl).ActiveControl IsNot Nothing
+        Field = CType(Field, ContainerControl).ActiveControl
+      End While
+      ActiveControl = Field
+    End If
+    MyBase.WndProc(m)
+  End Sub
   Private Sub Main_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
     ' Closing the main form ends the whole application, including any other open windows.
     Application.Exit()

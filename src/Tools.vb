@@ -15,6 +15,15 @@ Friend Class Tools
 		IsZero
 	End Enum
 
+	''' <summary>
+	''' Mono's binding sets Cancel from its own write as its field is validated (.NET's only sets it), which clears the
+	''' refusal of a check attached before it. Attached again after the binding, the check runs last.
+	''' </summary>
+	Friend Shared Sub CheckAfterBinding(ByVal Field As Control, ByVal Check As System.ComponentModel.CancelEventHandler)
+		RemoveHandler Field.Validating, Check
+		AddHandler Field.Validating, Check
+	End Sub
+
 	Friend Shared Function DataGridViewColumnExists(ByVal Datagrid As DataGridView, _
 																									 ByVal ColumnName As String) As Boolean
 		Dim fExists As Boolean = False

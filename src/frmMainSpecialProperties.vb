@@ -64,6 +64,7 @@ Friend Class frmMainSpecialProperties
         With txtLowWageWorkersMaxMonthWage
             .DataBindings.Clear()
             .DataBindings.Add("Text", MyConverter.GeneralProperties, "LowWageWorkersMaxMonthWage")
+            CheckAfterBinding(txtLowWageWorkersMaxMonthWage, AddressOf txtLowWageWorkersMaxMonthWage_Validating)
             .TextAlign = HorizontalAlignment.Right
         End With
 
@@ -73,6 +74,7 @@ Friend Class frmMainSpecialProperties
         Dim OverTimeTresholdHoursBinding As New System.Windows.Forms.Binding("Text", MyConverter.GeneralProperties, "OverTimeTresholdHours", True)
         OverTimeTresholdHoursBinding.FormatString = "0.00"
         txtOverTimeTresholdHours.DataBindings.Add(OverTimeTresholdHoursBinding)
+        CheckAfterBinding(txtOverTimeTresholdHours, AddressOf txtOverTimeTresholdHours_Validating)
 
         Dim CheckBoxUserZalbeViaPaginNoBinding As New System.Windows.Forms.Binding("Checked", MyConverter.GeneralProperties, "UseZalbeViaPaginNo")
         ' Writes to the settings as soon as the box is ticked, not only when focus leaves it.
@@ -85,6 +87,7 @@ Friend Class frmMainSpecialProperties
         With txtNextZalbeViaPaginNo.DataBindings
             .Clear()
             .Add("Text", MyConverter.GeneralProperties, "NextZalbeViaPaginNo")
+            CheckAfterBinding(txtNextZalbeViaPaginNo, AddressOf txtNextZalbeViaPaginNo_Validating)
         End With
 
         MyLowWorkerWageValidator = New DecimalValidator("Wage")

@@ -73,18 +73,21 @@ Friend Class frmStoreAccountingProperties
                 For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyAccountingProperties, "MandateNo")
+                CheckAfterBinding(txtMandantenNr, AddressOf txtMandantenNr_Validating)
             End With
 
             With txtImpersonalAccountsLength
                 For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyAccountingProperties, "ImpersonalAccountsLength")
+                CheckAfterBinding(txtImpersonalAccountsLength, AddressOf txtImpersonalAccountsLength_Validating)
             End With
 
             With txtAccountProlongation
                 For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyAccountingProperties, "AccountProlongation")
+                CheckAfterBinding(txtAccountProlongation, AddressOf txtAccountProlongation_Validating)
             End With
             'Z.B. Lohnkosten unterscheiden sich je Store. Andererseits 
             'bekommen Eigenentnahmen, Privat & Fremdkosten meist je Store 
@@ -131,6 +134,7 @@ Friend Class frmStoreAccountingProperties
                 .ValueMember = "Month"
                 .DataBindings.Clear()
                 .DataBindings.Add("SelectedValue", MyAccountingProperties, "FinancialYearBeginMonth")
+                CheckAfterBinding(cbxFinancialYearBeginMonth, AddressOf cbxFinancialYearBeginMonth_Validating)
             End With
 
 

@@ -236,6 +236,7 @@ Friend Class frmStoreCashAccountingProperties
                 For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyCashAccountingProperties, "CashAccountNo")
+                CheckAfterBinding(txtCashAccount, AddressOf txtCashAccount_Validating)
             End With
 
             With chkUseDatevCSVFile

@@ -51,6 +51,8 @@ Friend Class frmStoreProperties
             BindField(txtStoreTelephone, "Text", "StoreTelephone")
             BindField(txtStoreCostCenter, "Text", "StoreCostCenter")
             BindField(txtStoreCostUnit, "Text", "StoreCostUnit")
+            CheckAfterBinding(txtStoreCostCenter, AddressOf txtStoreCostCenter_Validating)
+            CheckAfterBinding(txtStoreCostUnit, AddressOf txtStoreCostUnit_Validating)
             BindField(txtCostCenterCircleNo, "Text", "CostCenterCircleNo")
             BindField(chkGlobalCallAllowed, "Checked", "GlobalCallAllowed")
             BindField(chkWithOutCash, "Checked", "WithOutCash")

@@ -273,6 +273,7 @@ Public Class frmStoreWageProperties
                 For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()   ' eine vorhandene Bindung lösen
                 .DataBindings.Add("Text", MyWageProperties, "MandateNo")
+                CheckAfterBinding(txtMandantenNr, AddressOf txtMandantenNr_Validating)
             End With
 
             With txtExportDataPath
@@ -336,6 +337,7 @@ Public Class frmStoreWageProperties
                 For Each OldBinding As Binding In .DataBindings : OldBinding.DataSourceUpdateMode = DataSourceUpdateMode.Never : Next
                 .DataBindings.Clear()
                 .DataBindings.Add("Text", MyWageProperties, "CashDifferenceTriggerAmount")
+                CheckAfterBinding(txtCashDifference, AddressOf txtCashDifference_Validating)
             End With
             ' An FFWINVersion of at least 2.8.1 is required for cash differences via petty cash.
             ' Below that, neither the flag nor the amount is shown.

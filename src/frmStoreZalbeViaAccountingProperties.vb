@@ -147,6 +147,8 @@ Friend Class frmStoreZalbeViaAccountingProperties
             BindField(txtArchivePath, "Text", "ArchivePath")
             BindField(txtCreditorNo, "Text", "CreditorNo")
             BindField(txtClearingAccount, "Text", "ClearingAccount")
+            CheckAfterBinding(txtCreditorNo, AddressOf txtAccount_Validating)
+            CheckAfterBinding(txtClearingAccount, AddressOf txtAccount_Validating)
             BindField(chkBookDifferences, "Checked", "BookDifferences")
             BindField(chkTransCodeAlways, "Checked", "TransCodeAlways")
             BindField(chkBookAlways, "Checked", "BookAlways")

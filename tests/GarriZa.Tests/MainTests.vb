@@ -246,6 +246,58 @@ Public Class MainTests
   End Sub
 
   ''' <summary>
+  ''' Fibu's Mandanten-Nr. 100000, Tab: refused once (362), the field keeps the focus as its form's active control, also
+  ''' as the window is activated again after the message; 2711 then passes, Tab moves on and the row holds it.
+  ''' </summary>
+  <Fact>
+  Public Sub AccountingSettings_RefusedMandateNo_KeepsTheFocus_TheCorrectionIsTaken()
+    TestEnv.Start(131).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131))
+    Frm.MyConverter.GeneralProperties.AccountingSystemID = Converter.AccountingSystemIDs.AccSystemDatev
+    PickFunction(Frm, Frm.MyConverter.Licence.FuncAccountingProperties)
+    Dim Page As frmStoreAccountingProperties = CType(Assert.Single(PanelForms(Frm)), frmStoreAccountingProperties)
+    Page.txtMandantenNr.Focus()
+    Page.txtMandantenNr.Text = "100000"
+    PressTab(Frm, Page.txtMandantenNr)
+    Assert.Equal({362}, TestEnv.ShownNumbers())
+    Assert.True(Page.txtMandantenNr.Focused)
+    Assert.Same(Page.txtMandantenNr, Page.ActiveControl)
+    Page.txtMandantenNr.Text = "2711"
+    PressTab(Frm, Page.txtMandantenNr)
+    Assert.Equal(2711, Frm.MyConverter.Store.AccountingProperties.MandateNo)
+  End Sub
+
+  ''' <summary>
+  ''' ZalbeVia's Kreditoren-Nr. emptied, Tab: refused (435) once, though the window selects its active control anew as it
+  ''' is activated after the message; the field keeps the focus and 70001, then Tab, is written to the row.
+  ''' </summary>
+  <Fact>
+  Public Sub ZalbeViaSettings_EmptiedCreditorNo_IsRefusedOnce_TheCorrectionIsTaken()
+    Dim Frm As Main = OpenOnGrid(Function(Lic) Lic.FuncQSProperties)
+    Dim Page As frmStoreZalbeViaAccountingProperties = CType(Assert.Single(PanelForms(Frm)), frmStoreZalbeViaAccountingProperties)
+    Page.txtCreditorNo.Focus()
+    Page.txtCreditorNo.Text = ""
+    PressTab(Frm, Page.txtCreditorNo)
+    Assert.Equal({435}, TestEnv.ShownNumbers())
+    Assert.True(Page.txtCreditorNo.Focused)
+    Page.txtCreditorNo.Text = "70001"
+    PressTab(Frm, Page.txtCreditorNo)
+    Assert.Equal(70001, Frm.MyConverter.Store.ZalbeVia.AccountingProperties.CreditorNo)
+  End Sub
+
+  ''' <summary>
+  ''' Tab in a text box, as the message loop hands it on to the dialog keys; after a message the window is activated
+  ''' again, as the box closes.
+  ''' </summary>
+  Private Sub PressTab(ByVal Frm As Main, ByVal Field As Control)
+    Dim Shown As Integer = Messenger.Shown.Count
+    GetType(Control).GetMethod("ProcessDialogKey", Hidden).Invoke(Field, {Keys.Tab})
+    If Messenger.Shown.Count > Shown Then GetType(Control).GetMethod("WndProc", Hidden).Invoke(Frm, {Message.Create(Frm.Handle, &H6, New IntPtr(1), IntPtr.Zero)})
+    Application.DoEvents()
+  End Sub
+
+  ''' <summary>
   ''' Two stores with an imported month, a cash template and an account length; store 131 shown; in the general settings
   ''' another accounting system confirmed (463): every store's cash data and account length are cleared, 131 stays shown.
   ''' </summary>
