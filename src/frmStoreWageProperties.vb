@@ -66,6 +66,15 @@ Public Class frmStoreWageProperties
     End Sub
 
     ''' <summary>
+    ''' A Tab past the last flag above the templates goes on inside the split container. Mono's form selects the split
+    ''' container anew, which goes on to select its first control although the flag's check refused the leave: the
+    ''' message showed twice.
+    ''' </summary>
+    Protected Overrides Function ProcessTabKey(ByVal forward As Boolean) As Boolean
+        Return SplitContainer1.SelectNextControl(SplitContainer1.ActiveControl, forward, True, True, True)
+    End Function
+
+    ''' <summary>
     ''' Must be set before the page is shown, since Shown reads the store, the wage system and the
     ''' lists from it. The field is declared WithEvents, so setting it also connects the save
     ''' notifications.

@@ -287,6 +287,25 @@ Public Class MainTests
   End Sub
 
   ''' <summary>
+  ''' Lohn's "Kassendifferenz über Petty-Cash buchen" ticked without its template, Tab past it (the last flag above the
+  ''' templates): refused once (502590), the flag keeps the focus.
+  ''' </summary>
+  <Fact>
+  Public Sub WageSettings_RefusedLastFlag_TabIsRefusedOnce()
+    TestEnv.Start(131).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131))
+    Frm.MyConverter.GeneralProperties.WageSystemID = 2 : Frm.MyConverter.Store.Properties.FFWINVersion = "2.8.1"
+    PickFunction(Frm, Frm.MyConverter.Licence.FuncWageProperties)
+    Dim Page As frmStoreWageProperties = CType(Assert.Single(PanelForms(Frm)), frmStoreWageProperties)
+    Page.chkCashDifferenceViaPettyCash.Focus()
+    Page.chkCashDifferenceViaPettyCash.Checked = True
+    PressTab(Frm, Page.chkCashDifferenceViaPettyCash)
+    Assert.Equal({502590}, TestEnv.ShownNumbers())
+    Assert.True(Page.chkCashDifferenceViaPettyCash.Focused)
+  End Sub
+
+  ''' <summary>
   ''' Tab in a text box, as the message loop hands it on to the dialog keys; after a message the window is activated
   ''' again, as the box closes.
   ''' </summary>
