@@ -33,7 +33,9 @@
 ' (Mono's show the raw value, so a new store's Kassen-Feld -1 passed the forms' check and failed the commit, start
 ' the list on its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column
 ' bound through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns
-' it generates itself; the Excel export writes only columns with a ValueType).
+' it generates itself; the Excel export writes only columns with a ValueType); it scrolls back to the first column as
+' its columns are cleared (Mono painted past the fewer ones built anew: the program ended), and Shift+Tab goes on past
+' a hidden column (Mono's stopped right of it).
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
 
 Namespace ixnoviaUniversal
@@ -323,10 +325,20 @@ Namespace ixnoviaUniversal
 
     ''' <summary>
     ''' Esc keeps the focus in the grid (Mono's cancelled edit takes it away with the editing control), and Esc outside an
-    ''' edit cancels the new row's item, as on .NET (Mono does nothing: the half row stays).
+    ''' edit cancels the new row's item, as on .NET (Mono does nothing: the half row stays). Shift+Tab goes on to the
+    ''' shown cell left of the current one, from a row's first to the row above's last, and out of the grid from the first
+    ''' row's first, as on .NET (Mono's aimed at a hidden column left of it, and went on from there to the right: back to
+    ''' the current cell).
     ''' </summary>
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
       If {Keys.Enter, Keys.Down, Keys.Tab, Keys.Next}.Contains(e.KeyCode) Then DropUntouchedItem(CurrentCellAddress.Y + 1)
+      If e.KeyData = (Keys.Shift Or Keys.Tab) AndAlso CurrentCell IsNot Nothing Then
+        Dim Shown As List(Of DataGridViewColumn) = Columns.Cast(Of DataGridViewColumn)().Where(Function(Column) Column.Visible).OrderBy(Function(Column) Column.DisplayIndex).ToList()
+        Dim Index As Integer = Shown.IndexOf(CurrentCell.OwningColumn)
+        If Index <= 0 AndAlso CurrentCellAddress.Y = 0 Then Return False
+        CurrentCell = If(Index > 0, CurrentRow.Cells(Shown(Index - 1).Index), Rows(CurrentCellAddress.Y - 1).Cells(Shown.Last().Index))
+        Return True
+      End If
       Dim Item As DataRowView = If(e.KeyData <> Keys.Escape OrElse CurrentRow Is Nothing, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
       If e.KeyData <> Keys.Escape OrElse (Not IsCurrentCellInEditMode AndAlso (Item Is Nothing OrElse Not Item.IsNew)) Then Return MyBase.ProcessDataGridViewKey(e)
       If IsCurrentCellInEditMode Then
@@ -581,6 +593,32 @@ Namespace ixnoviaUniversal
         MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
         Dim List As ComboBox = CType(DataGridView.EditingControl, ComboBox)
         List.SelectedIndex = List.FindStringExact(CStr(initialFormattedValue))
+      End Sub
+
+    End Class
+
+    ''' <summary>
+    ''' Clearing the columns scrolls back to the first column, as on .NET (Mono kept the index of the first column shown, set
+    ''' by the scroll bar or a move of the current cell, and read that many columns as it painted the fewer ones added anew:
+    ''' the program ended).
+    ''' </summary>
+    Protected Overrides Function CreateColumnsInstance() As DataGridViewColumnCollection
+      Return New ColumnCollection(Me)
+    End Function
+
+    Private Class ColumnCollection
+      Inherits DataGridViewColumnCollection
+
+      Public Sub New(ByVal Grid As DataGridview)
+        MyBase.New(Grid)
+      End Sub
+
+      Public Overrides Sub Clear()
+        Dim Grid As DataGridview = CType(DataGridView, DataGridview)
+        Grid.HorizontalScrollBar.Value = 0
+        Grid.HorizontalScrollingOffset = 0
+        GetType(System.Windows.Forms.DataGridView).GetField("first_col_index", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(Grid, 0)
+        MyBase.Clear()
       End Sub
 
     End Class

@@ -37,7 +37,7 @@ Friend NotInheritable Class GridUser
   End Sub
 
   Friend Shared Sub Press(ByVal Grid As DataGridView, ByVal Key As Keys)
-    If Key = Keys.Tab OrElse Key = Keys.Enter OrElse Key = Keys.Escape Then
+    If (Key And Keys.KeyCode) = Keys.Tab OrElse Key = Keys.Enter OrElse Key = Keys.Escape Then
       GetType(DataGridView).GetMethod("ProcessDialogKey", Hidden).Invoke(Grid, {Key})
     Else
       GetType(DataGridView).GetMethod("OnKeyDown", Hidden).Invoke(Grid, {New KeyEventArgs(Key)})

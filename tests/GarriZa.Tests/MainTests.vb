@@ -306,6 +306,32 @@ Public Class MainTests
   End Sub
 
   ''' <summary>
+  ''' Lohn's templates scrolled sideways by their scroll bar, then Save, which builds the grid's columns again: no error
+  ''' box (the grid painted while it had fewer columns than it was scrolled by), and the grid holds and paints its columns.
+  ''' </summary>
+  <Fact>
+  Public Sub WageSettings_GridScrolledSideways_SurvivesSave()
+    TestEnv.Start(131).Close()
+    TestEnv.AnswerAll()
+    Dim Frm As Main = OpenMain(TestEnv.MakeLicence(131))
+    Frm.MyConverter.GeneralProperties.WageSystemID = 2
+    Dim Template As DataRowView = Frm.MyConverter.Store.ToshibaTec.Wage.WageTemplates.AddNew()
+    Template("ShowAs") = "Stunden" : Template("LANo") = 100 : Template.EndEdit()
+    PickFunction(Frm, Frm.MyConverter.Licence.FuncWageProperties)
+    Dim Grid As System.Windows.Forms.DataGridView = CType(Assert.Single(PanelForms(Frm)), frmStoreWageProperties).DataGridview1
+    Dim Columns As Integer = Grid.Columns.Count
+    Dim Bar As ScrollBar = CType(GetType(System.Windows.Forms.DataGridView).GetProperty("HorizontalScrollBar", Hidden).GetValue(Grid), ScrollBar)
+    Bar.Value = Bar.Maximum \ 2
+    GetType(ScrollBar).GetMethod("OnScroll", Hidden).Invoke(Bar, {New ScrollEventArgs(ScrollEventType.LargeIncrement, Bar.Value)})
+    Steps.Add(Of Form)(Sub(Box) Box.Close())
+    Frm.ToolStripButtonSave.PerformClick()
+    Application.DoEvents()
+    Assert.Empty(Steps.Done)
+    Assert.Equal(Columns, Grid.Columns.Count)
+    Grid.DrawToBitmap(New Drawing.Bitmap(Grid.Width, Grid.Height), Grid.ClientRectangle)
+  End Sub
+
+  ''' <summary>
   ''' Tab in a text box, as the message loop hands it on to the dialog keys; after a message the window is activated
   ''' again, as the box closes.
   ''' </summary>

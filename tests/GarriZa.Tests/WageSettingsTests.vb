@@ -311,6 +311,17 @@ Public Class WageSettingsTests
     Assert.Equal({"Test", "5", "49"}, {Grid.Rows(0).Cells("ShowAs").Value.ToString, Grid.Rows(0).Cells("LANo").Value.ToString, String.Join(",", TestEnv.ShownNumbers())})
   End Sub
 
+  ''' <summary>Shift+Tab from the cell right of the Fehlzeit column, hidden for Datev, reaches the shown cell left of it.</summary>
+  <Fact>
+  Public Sub WageTemplate_ShiftTab_SkipsTheHiddenColumn()
+    Dim Conv As Converter = StartLodas()
+    AddTemplate(Conv, "Stunden", 100)
+    Dim Grid As DataGridView = Embed(New frmStoreWageProperties With {.Converter = Conv}).DataGridview1
+    Grid.CurrentCell = Grid.Rows(0).Cells("SpecialWageExport")
+    GridUser.Press(Grid, Keys.Shift Or Keys.Tab)
+    Assert.Equal("NeedDate", Grid.CurrentCell.OwningColumn.Name)
+  End Sub
+
   <Fact>
   Public Sub WageSettings_PickedWageType_ReachesTheDatabase()
     Dim Conv As Converter = StartLodas()
