@@ -34,14 +34,39 @@
 ' the list on its first entry and can't save a pick: DataError "zwei is not a valid value for Int32"), and a column
 ' bound through its DataPropertyName gets the bound field's type as its ValueType (Mono gives it only to the columns
 ' it generates itself; the Excel export writes only columns with a ValueType); it scrolls back to the first column as
-' its columns are cleared (Mono painted past the fewer ones built anew: the program ended), and Shift+Tab goes on past
-' a hidden column (Mono's stopped right of it).
+' its columns are cleared (Mono painted past the fewer ones built anew: the program ended), Shift+Tab goes on past
+' a hidden column (Mono's stopped right of it) and from the first cell of a split container's second panel to the first
+' panel's last control (Mono's panels stand in the other order), its scroll bars take no focus, and a current cell set
+' anew moves and scrolls nothing (Mono's did both: the click that gave the focus back picked another cell).
 ' The dekodiUniversal name inherits the ixnoviaUniversal one.
 
 Namespace ixnoviaUniversal
 
   Public Class DataGridview
     Inherits System.Windows.Forms.DataGridView
+
+    ''' <summary>
+    ''' Its scroll bars take no focus as they are clicked, as on .NET (Mono's took it from the grid, and a form that sets
+    ''' its last cell current again as the grid gets the focus back scrolled there before the next click picked a cell).
+    ''' </summary>
+    Public Sub New()
+      For Each Bar As ScrollBar In {HorizontalScrollBar, VerticalScrollBar}
+        GetType(Control).GetMethod("SetStyle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Bar, {ControlStyles.Selectable, False})
+      Next
+    End Sub
+
+    ''' <summary>
+    ''' Setting the current cell anew moves and scrolls nothing, as on .NET (Mono scrolled to it: a form that sets its
+    ''' last cell current again as the grid gets the focus back scrolled the grid under the click that gave it).
+    ''' </summary>
+    Public Shadows Property CurrentCell As DataGridViewCell
+      Get
+        Return MyBase.CurrentCell
+      End Get
+      Set(ByVal value As DataGridViewCell)
+        If value IsNot MyBase.CurrentCell Then MyBase.CurrentCell = value
+      End Set
+    End Property
 
     ''' <summary>When True, one click on an editable combo cell starts the edit and drops its list down (the cell the mouse made current: a sorted list may have moved the rows meanwhile).</summary>
     Public Property OpenCombosOnCellMouseClick As Boolean = False
@@ -328,14 +353,18 @@ Namespace ixnoviaUniversal
     ''' edit cancels the new row's item, as on .NET (Mono does nothing: the half row stays). Shift+Tab goes on to the
     ''' shown cell left of the current one, from a row's first to the row above's last, and out of the grid from the first
     ''' row's first, as on .NET (Mono's aimed at a hidden column left of it, and went on from there to the right: back to
-    ''' the current cell).
+    ''' the current cell); in a split container's second panel it goes on to the first panel's last control, as on .NET
+    ''' (Mono's panels stand in the other order, so its containers went round to the grid).
     ''' </summary>
     Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
       If {Keys.Enter, Keys.Down, Keys.Tab, Keys.Next}.Contains(e.KeyCode) Then DropUntouchedItem(CurrentCellAddress.Y + 1)
       If e.KeyData = (Keys.Shift Or Keys.Tab) AndAlso CurrentCell IsNot Nothing Then
         Dim Shown As List(Of DataGridViewColumn) = Columns.Cast(Of DataGridViewColumn)().Where(Function(Column) Column.Visible).OrderBy(Function(Column) Column.DisplayIndex).ToList()
         Dim Index As Integer = Shown.IndexOf(CurrentCell.OwningColumn)
-        If Index <= 0 AndAlso CurrentCellAddress.Y = 0 Then Return False
+        If Index <= 0 AndAlso CurrentCellAddress.Y = 0 Then
+          Dim Box As SplitContainer = TryCast(Parent.Parent, SplitContainer)
+          Return Box IsNot Nothing AndAlso Parent Is Box.Panel2 AndAlso Box.Panel1.SelectNextControl(Nothing, False, True, True, False)
+        End If
         CurrentCell = If(Index > 0, CurrentRow.Cells(Shown(Index - 1).Index), Rows(CurrentCellAddress.Y - 1).Cells(Shown.Last().Index))
         Return True
       End If

@@ -665,6 +665,17 @@ Public Class CashSettingsTests
     Assert.Equal({"Umsatz brutto im Haus pro Tag/8400/Umsatz"}, Templates())
   End Sub
 
+  ''' <summary>Shift+Tab from the first template's first cell leaves the grid for the control before it, the flag above.</summary>
+  <Fact>
+  Public Sub CashTemplates_ShiftTabFromTheFirstCell_GoesToTheFlagAbove()
+    AddTemplates({"Kassendifferenz pro Tag", "4900", "Differenz"})
+    Dim Frm As frmStoreCashAccountingProperties = Open()
+    GridUser.Click(Frm.DataGridview1, 0, "Text")
+    GridUser.Press(Frm.DataGridview1, Keys.Control Or Keys.Home)
+    GridUser.Press(Frm.DataGridview1, Keys.Shift Or Keys.Tab)
+    Assert.True(Frm.chkUseDatevCSVFile.Focused)
+  End Sub
+
   ''' <summary>
   ''' Esc twice in the new row after a written cell and a typed one: the first ends the edit, the second cancels the new
   ''' template, so only the new row is left and leaving it commits nothing.

@@ -322,6 +322,30 @@ Public Class WageSettingsTests
     Assert.Equal("NeedDate", Grid.CurrentCell.OwningColumn.Name)
   End Sub
 
+  ''' <summary>
+  ''' The first template's current name clicked (its edit begins), the grid scrolled by a press on its horizontal scroll
+  ''' bar, as the message loop hands it on: the edit keeps the focus, and a click then picks the cell under the mouse (the
+  ''' form sets the cell it recorded as the grid lost the focus current again as the grid gets it back, which scrolled the
+  ''' grid back before the click was placed).
+  ''' </summary>
+  <Fact>
+  Public Sub WageTemplate_ClickAfterAScrollBarPress_PicksTheCellUnderTheMouse()
+    Dim Conv As Converter = StartLodas()
+    AddTemplate(Conv, "Stunden", 100)
+    Dim Grid As DataGridView = Embed(New frmStoreWageProperties With {.Converter = Conv}).DataGridview1
+    GridUser.WindowClick(Grid, 0, "ShowAs")
+    Dim Bar As ScrollBar = CType(GetType(DataGridView).GetProperty("HorizontalScrollBar", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Grid), ScrollBar)
+    Dim Point As New IntPtr(Bar.Height \ 2 << 16 Or Bar.Width - 2 * Bar.Height)
+    For Each Msg As Integer In {&H201, &H202}
+      GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Bar, {Message.Create(Bar.Handle, Msg, New IntPtr(If(Msg = &H201, 1, 0)), Point)})
+    Next
+    Application.DoEvents()
+    Assert.True(Grid.EditingControl.Focused)
+    Dim Target As DataGridViewColumn = Grid.Columns(Grid.HitTest(Grid.Width * 3 \ 4, Grid.GetCellDisplayRectangle(-1, 0, False).Top + 2).ColumnIndex)
+    GridUser.WindowClick(Grid, 0, Target.Name)
+    Assert.Equal(Target.Name, Grid.CurrentCell.OwningColumn.Name)
+  End Sub
+
   <Fact>
   Public Sub WageSettings_PickedWageType_ReachesTheDatabase()
     Dim Conv As Converter = StartLodas()
