@@ -340,7 +340,7 @@ Friend Class Store
       DataSystemFound = True
       If StoreCostCenter.Length > 0 Then
         Try
-          Dim KoSt As Integer = Convert.ToInt32(StoreCostCenter)
+          Dim KoSt As Long = Convert.ToInt64(StoreCostCenter)
           If KoSt < 1 Or KoSt > 999999999999 Then
             If fShowErrorMsg Then MyConverter.Messenger.Message(228).Show()
           Else
@@ -350,7 +350,7 @@ Friend Class Store
             Res.CostCenterCircle = CostCenterCircle
           End If
         Catch ex As Exception
-          MyConverter.Messenger.Message(229).Show()
+          If fShowErrorMsg Then MyConverter.Messenger.Message(229).Show()
         End Try
       Else
         Res.IsValid = True
