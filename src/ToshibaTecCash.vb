@@ -363,6 +363,7 @@ Friend Class ToshibaTecCash
         ' and no half-edited state gets copied.
         CashAccountingTemplates.Table.AcceptChanges()
         MyDo_CashAccountingFieldsRowChangedEvents = False
+        Try
 
         Dim CurrentFFWINVersion As String = MyStore.ToshibaTec.FFWINVersion
         Using SourceStoreProperties As New DataView(MyConverter.StoresProperties,
@@ -537,8 +538,10 @@ Friend Class ToshibaTecCash
         R_FilePaymentTypes.Clear()
         CashAccountingFields.Clear()
 
-        ' Reached only on a normal return. An exception above leaves the flag False.
-        MyDo_CashAccountingFieldsRowChangedEvents = True
+        Finally
+            ' Runs on every exit, including exceptions, so the flag is always switched back on.
+            MyDo_CashAccountingFieldsRowChangedEvents = True
+        End Try
 
         Return ReturnValue
 
@@ -1527,10 +1530,10 @@ Friend Class ToshibaTecCash
                                     Dim CoinagetaxkeyContraaccount As String
                                     Dim CoinagetaxkeyAccount As String
 
-                                    ' The amount is the raw cash amount plus the rounded booking
-                                    ' amount. For example, cash 123.45 booked with a sign change
-                                    ' and Round510 as -120.00 leaves 3.45 for coinage.
-                                    MyCoinageBookingAmount = Convert.ToDecimal(CashData.Amount) + Convert.ToDecimal(BookingAmount)
+                                    ' The amount is the raw cash amount minus the rounded booking
+                                    ' amount without its sign change. For example, cash 123.45
+                                    ' booked with Round510 as 120.00 or -120.00 leaves 3.45.
+                                    MyCoinageBookingAmount = Convert.ToDecimal(CashData.Amount) + If(AccountingTemplate.ChangeSign, 1D, -1D) * Convert.ToDecimal(BookingAmount)
                                     ' GetBookingAccounts has already replaced 0 with the cash
                                     ' account and appended the prolongation, so this is 0 only
                                     ' when the cash account is 0 and the prolongation is empty.
@@ -2052,18 +2055,19 @@ Friend Class ToshibaTecCash
                 Dim CurrentValueCorrectionAmount As Decimal = New Decimal(0)
 
                 For Each Template As NorroDex.tabStoreCashAccountingTemplatesRow In Templates
-                    ' The filter uses the template's own account numbers, without the cash-account
-                    ' substitution or prolongation applied at booking time. The values 0 are left
+                    ' The filter uses the account numbers as booked, with the cash-account
+                    ' substitution and prolongation applied. The values 0 are left
                     ' out of the filter.
+                    Dim BookedAccounts As GetBookingAccountsResult = GetBookingAccounts(Template, Me.GetCashAccountNo(False), MyStore.GetAccountProlongation())
                     Dim filter As String = "Date =" & dekodiUniversal.DateTime.SqlDate(Row.BookingDate, False)
-                    If Template.Account <> 0 Then
-                        filter = filter & " AND Account=" & Template.Account.ToString()
+                    If BookedAccounts.Account <> 0 Then
+                        filter = filter & " AND Account=" & BookedAccounts.Account.ToString()
                     End If
-                    If Template.ContraAccount <> 0 Then
-                        filter = filter & " AND ContraAccount=" & Template.ContraAccount.ToString()
+                    If BookedAccounts.Contraaccount <> 0 Then
+                        filter = filter & " AND ContraAccount=" & BookedAccounts.Contraaccount.ToString()
                     End If
                     If Template.TaxKeyContraAccount <> "" Then
-                        filter = filter & " AND TaxKeyContraAccount=" & Template.TaxKeyContraAccount
+                        filter = filter & " AND TaxKeyContraAccount='" & Template.TaxKeyContraAccount.Replace("'", "''") & "'"
                     End If
 
                     Using View As New DataView(Table, filter, "", DataViewRowState.CurrentRows)
@@ -2120,8 +2124,8 @@ Friend Class ToshibaTecCash
     ''' <summary>
     ''' Merges booking rows that agree in date, account, tax keys, contra account, cost center,
     ''' document numbers, booking text (ignoring case) and currency. The merged row keeps the first
-    ''' row's cost unit and loses its source IDs. Compression covers the whole booking table as soon
-    ''' as one template has CompressToDay.
+    ''' row's cost unit and loses its source IDs. Only rows of a template with CompressToDay are
+    ''' merged, and only with rows of the same template.
     ''' </summary>
     Private Sub CompressBookings()
         Dim DeleteIDs As New List(Of Integer)
@@ -2130,7 +2134,7 @@ Friend Class ToshibaTecCash
             Dim AccTemplate As NorroDex.tabStoreCashAccountingTemplatesRow = CashTemplate.Row
 
             If AccTemplate.CompressToDay Then
-                DeleteIDs.Add(AccTemplate.Account)
+                DeleteIDs.Add(AccTemplate.CashAccountingTemplateID)
             End If
         Next CashTemplate
         'Gibt es komprimierbaren Buchungen?
@@ -2144,7 +2148,7 @@ Friend Class ToshibaTecCash
                 Using AccountingData As DataView = MyStore.ToshibaTec.Cash.CashAccountingData
                     For Each Drv As DataRowView In AccountingData
                         Dim Row As DataRow = Drv.Row
-                        If Not Convert.ToBoolean(Row.Item("CanBeDeleted")) Then
+                        If Not Convert.ToBoolean(Row.Item("CanBeDeleted")) AndAlso Convert.ToInt32(Row.Item("AccountingTemplateID")) = DeleteID Then
                             RowList.Add(Row)
                         End If
                     Next Drv
@@ -2427,6 +2431,8 @@ Friend Class ToshibaTecCash
         MyOldText = Text.ToUpper()
         MyOldWord = OldWord.ToUpper()
         WordStartPos = InStr(MyOldText, MyOldWord)
+        ' A word that starts with a letter only matches at the start of a word.
+        If WordStartPos > 1 AndAlso Char.IsLetter(MyOldWord, 0) AndAlso Char.IsLetter(MyOldText, WordStartPos - 2) Then WordStartPos = 0
         WordEndPos = -1
         If WordStartPos > 0 Then
             For j = WordStartPos - 1 To MyOldText.Length() - 1
@@ -2563,7 +2569,7 @@ Friend Class ToshibaTecCash
                 drTemplate = Drv.Row
                 AccountingFields = MyStore.ToshibaTec.Cash.GetCashAccountingFieldDetails(drTemplate.CashAccountingFieldID)
                 DTFileField = Me.Get_D_T_FileField(AccountingFields.D_T_FileFieldID)
-                If DTFileField.D_T_FileFieldID = DTCoinageFieldID Then
+                If AccountingFields.D_T_FileFieldID <> -1 AndAlso DTFileField.D_T_FileFieldID = DTCoinageFieldID Then
                     MatchingCoinageTemplate.Add(drTemplate)
                 End If
             Next Drv
@@ -2806,13 +2812,13 @@ Friend Class ToshibaTecCash
                           Format(Day, "dd.MM.yyyy") & _
                           TemplateText.Substring(TagEndPosition, TemplateText.Length - TagEndPosition)
         End If
-        DateiPosition = TempText.IndexOf("#DATEI#")
+        DateiPosition = ReturnValue.ToUpper().IndexOf("#DATEI#")
         If DateiPosition >= 0 Then
             Dim DateiEndPosition As Integer
             DateiEndPosition = DateiPosition + 7
-            ReturnValue = TemplateText.Substring(0, DateiPosition) & _
+            ReturnValue = ReturnValue.Substring(0, DateiPosition) & _
                           DFileName & _
-                          TemplateText.Substring(DateiEndPosition, TemplateText.Length - DateiEndPosition)
+                          ReturnValue.Substring(DateiEndPosition, ReturnValue.Length - DateiEndPosition)
         End If
 
 
@@ -3283,6 +3289,9 @@ Friend Class ToshibaTecCash
             AccountingField = e.Row
             If AccountingField.L_FilePaymentTypeID = -1 And _
                AccountingField.R_FilePaymentTypeID = -1 Then
+                CreateAccountingTemplateRow = False
+            End If
+            If AccountingField.StoreID <> Me.MyStore.StoreID Then
                 CreateAccountingTemplateRow = False
             End If
         End If
