@@ -287,6 +287,7 @@ Friend Class ToshibaTecPettyCash
           Dim KFileRow As NorroDex.tabStore_K_FileRow = drv.Row
           KFileRow.Delete()
         Next drv
+        K_FileData.Table.AcceptChanges()
       End If   'If My_K_FileData.Count > 0
     End If   'If My_K_FileData IsNot Nothing
 
