@@ -130,7 +130,7 @@ Partial Friend Class ToshibaTecWage
             ' A null date leaves xDate at the default Date value and counts as undated. A stored
             ' minimum date counts the same way.
             If Not x.IsValidFromEntryDateNull Then
-                xDate = x.ValidFromEntryDate
+                xDate = x.ValidFromEntryDate.Date
             End If
             If Not y.IsValidFromEntryDateNull Then
                 yDate = y.ValidFromEntryDate.Date
