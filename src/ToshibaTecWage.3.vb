@@ -125,6 +125,7 @@ Partial Friend Class ToshibaTecWage
 
         For Each drv As DataRowView In WageDataTemplateColumnMappings
             Dim myMapping As NorroDex.tabStoreWageDataTemplateColumnMappingRow = drv.Row
+            myMapping.Delete()
         Next
         WageDataTemplateColumnMappings.Table.AcceptChanges()
 
@@ -181,6 +182,7 @@ Partial Friend Class ToshibaTecWage
         If Not WageDataTemplateColumnMappings Is Nothing Then
             For Each drv As DataRowView In WageDataTemplateColumnMappings
                 Dim myMapping As NorroDex.tabStoreWageDataTemplateColumnMappingRow = drv.Row
+                myMapping.Delete()
             Next
             WageDataTemplateColumnMappings.Table.AcceptChanges()
         End If
@@ -709,7 +711,9 @@ Partial Friend Class ToshibaTecWage
                                              "FieldShortName='" & combinationLAFieldName.Trim & "'", _
                                               "", DataViewRowState.CurrentRows)
 
-                    myAllowedCombinations.Add(myLAFieldCombination.Item(0).Row)
+                    If myLAFieldCombination.Count > 0 Then
+                        myAllowedCombinations.Add(myLAFieldCombination.Item(0).Row)
+                    End If
 
                 Next
             Next
