@@ -530,6 +530,7 @@ Partial Class ToshibaTecWage
 
                                             End Try
                                         Next
+                                        If b_Result = False Then Exit For
                                     Else
                                         ' No template for either type: logged with 502477 and
                                         ' counted. The entry is not booked.
