@@ -411,7 +411,7 @@ Partial Class ToshibaTecWage
 
         ' This is reached only without an exception, because the Catch always rethrows.
         result.CreatedFileName = ImportFileName
-        If Not IsDefaultMandateNo Then
+        If IsDefaultMandateNo Then
             Try
                 Dim clip = My.Computer.Clipboard
                 clip.Clear()
