@@ -100,7 +100,7 @@ Partial Friend Class ToshibaTecWage
     Private Sub MyCurrentStoreWagePropertiesTable_RowChanged(ByVal sender As Object, ByVal e As DataRowChangeEventArgs) Handles MyCurrentStoreWagePropertiesTable.RowChanged
         ' Commit is raised by AcceptChanges, so plain edits do not notify the store until they
         ' are accepted.
-        If e.Action = DataRowAction.Commit Then
+        If e.Action = DataRowAction.Commit AndAlso (e.Row.RowState = DataRowState.Detached OrElse CInt(e.Row("StoreID")) = MyStore.StoreID) Then
             MyStore.StorePropertiesChanging()
         End If
     End Sub
