@@ -49,8 +49,13 @@ Friend Class clsPDFParser
         'Alle angegebenen PDF-Files auflösen
         '
 
-        If Not IO.Directory.Exists(Path) Then Throw New ArgumentException("Importpfad ist ungültig oder existiert nicht mehr!")
-        RawPDFFiles = IO.Directory.GetFiles(Path)
+        Try
+            If Not IO.Directory.Exists(Path) Then Throw New ArgumentException("Importpfad ist ungültig oder existiert nicht mehr!")
+            RawPDFFiles = IO.Directory.GetFiles(Path)
+        Catch
+            PDFManager.Dispose()
+            Throw
+        End Try
 
         If fParser Then
 
