@@ -397,9 +397,7 @@ Class dlgAccountingSplit
     Private Sub DataGridView1_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles DataGridView1.RowsRemoved
         'Wenn Zeile gelöscht wurde
         If e.RowIndex < Me.DataGridView1.Rows.Count Then
-            If Me.DataGridView1.Rows(e.RowIndex).IsNewRow = False Then
-                Me.CalcDiffAmount()
-            End If
+            Me.CalcDiffAmount()
         End If
     End Sub
 
@@ -588,8 +586,8 @@ Class dlgAccountingSplit
                 'SplitAmount konnte nicht bestimmt werden
             End Try
         Next
-        Me.MyDiffAmount = OriginAmount + SplitAmount
-        ' Rounded only for display. MyDiffAmount itself keeps full precision for the zero test.
+        Me.MyDiffAmount = Math.Round(OriginAmount + SplitAmount, 2)
+        ' MyDiffAmount is rounded to cents, so tiny residues from adding doubles count as zero.
         Me.lblDiffAmount.Text = Format(Math.Round(Me.MyDiffAmount, 2), "###,##0.00")
 
         'Fehlerprovider überschreiben
