@@ -190,9 +190,8 @@ Partial Friend Class dlgImport
 
         If ok Then
             With MyConverter.GeneralProperties
-                ' Stores the converter's ImportMode as it stands now, because the import routines
-                ' called below set it only afterwards.
-                .LastImportMode = MyConverter.ImportMode
+                ' Stores the import mode chosen in the dialog, so the next opening preselects it.
+                .LastImportMode = If(Me.rdBtnRundRuf.Checked, GarriZa.Converter.ImportModes.GlobalCall, GarriZa.Converter.ImportModes.SingleCall)
                 .LastImportedYear = Me.cbxJahr.Text
                 ' SelectedIndex is 0-based, so January at index 0 is stored as month 1.
                 .LastImportedMonth = Me.cbxMonat.SelectedIndex + 1
@@ -372,7 +371,7 @@ Partial Friend Class dlgImport
         If ImportOK Then
             Dim SavedCursor As Cursor
             SavedCursor = MyConverter.Parentform.Cursor
-            Me.Cursor = Cursors.WaitCursor
+            MyConverter.Parentform.Cursor = Cursors.WaitCursor
 
             If MyStore.ZalbeVia.ImportInvoices(MyStore.CurrentPeriodYear, MyStore.CurrentPeriodMonth) Then
                 MyConverter.Messenger.Message(NorroDex.InfoTexts.Info_ImportStoreData_Successful).Show(MyStore.StoreNo.ToString, MyStore.CurrentPeriodText)
@@ -383,7 +382,7 @@ Partial Friend Class dlgImport
                 Me.Close()
             End If
 
-            Me.Cursor = SavedCursor
+            MyConverter.Parentform.Cursor = SavedCursor
         End If
     End Sub
 
@@ -589,6 +588,8 @@ Partial Friend Class dlgImport
                 End Try
 
             Next
+
+            fGlobalCallInProgress = False
 
             ToolStripLabelSammelabruf.Visible = False
             ToolStripProgressBarSammelabruf.Visible = False
