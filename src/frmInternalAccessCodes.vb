@@ -20,7 +20,7 @@ Public Class frmInternalAccessCodes
         Dim ftpstring As String = ""
         Me.lblFTPINfo.Text = ""
         Me.txtIECode.Text = ""
-        ftpstring = "ftp://" + FTPParams.UserName + ":" + FTPParams.PassWord + "@203.0.113.10"
+        ftpstring = "ftp://" + Uri.EscapeDataString(FTPParams.UserName) + ":" + Uri.EscapeDataString(FTPParams.PassWord) + "@203.0.113.10"
         ' The port is appended only when positive; otherwise the browser uses the FTP default
         ' port.
         If FTPParams.FTPPort > 0 Then
