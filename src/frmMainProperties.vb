@@ -772,6 +772,7 @@ Public Class frmMainProperties
                     MyGeneralProperties.AcceptChanges()
                     MyGeneralProperties.Table.AcceptChanges()
                     MyConverter.ChangeWageSystem()
+                    DoEvents = True
                     Me.frmMainProperties_Shown(Nothing, Nothing)
                     MyConverter.Messenger.Message(464).Show()
                 End If
