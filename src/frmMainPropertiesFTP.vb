@@ -120,7 +120,7 @@ Class frmMainPropertiesFTP
         End If
 
         If InitialRun Or (ControlName = Me.txtFTPAlternateUserName.Name) Then
-            If (Me.txtFTPAlternateUserName.Text.Length > 0) And (Me.txtFTPAlternateServer.Text.Trim.Length = 0) Then
+            If (Me.txtFTPAlternateUserName.Text.Trim.Length > 0) And (Me.txtFTPAlternateServer.Text.Trim.Length = 0) Then
                 Err = 502489
                 IsFormValid = Err
                 MyConverter.Messenger.Message(Err).Show()
@@ -193,7 +193,7 @@ Class frmMainPropertiesFTP
 
 
         If InitialRun Or (ControlName = Me.txtProxyUser.Name) Then
-            If Me.txtProxyUser.Text.Length = 0 Then
+            If Me.txtProxyUser.Text.Length > 0 Then
                 IsFormValid(Me.txtProxyFTPName)
             End If
         End If
