@@ -155,8 +155,10 @@ Friend Class frmMainSpecialProperties
     Private Sub frmMainSpecialProperties_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' Runs on every close, including after OK. Because OK accepts the changes first, this only
         ' rolls back edits made since the last accept, which happens on Cancel or the window's
-        ' close box.
-        MyConverter.GeneralProperties.RejectChanges()
+        ' close box. Nothing is rolled back while the close is cancelled.
+        If Not e.Cancel Then
+            MyConverter.GeneralProperties.RejectChanges()
+        End If
     End Sub
 
 
