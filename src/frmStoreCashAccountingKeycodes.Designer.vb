@@ -117,8 +117,8 @@ Partial Class frmStoreCashAccountingKeycodes
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(531, 516)
-        Me.Controls.Add(Me.DataGridview1)
         Me.Controls.Add(Me.TableLayoutPanel1)
+        Me.Controls.Add(Me.DataGridview1)
         Me.Controls.Add(Me.ToolStrip1)
         Me.TableLayoutPanel1.BringToFront()
         Me.KeyPreview = True
