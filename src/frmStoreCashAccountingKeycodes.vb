@@ -128,6 +128,7 @@ Friend Class frmStoreCashAccountingKeycodes
         Else
             MyConverter.Messenger.Message(502439).Show()
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub frmStoreCashAccountingKeycodes_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
@@ -214,7 +215,10 @@ Friend Class frmStoreCashAccountingKeycodes
                 Dim s As String = dgc.EditedFormattedValue.ToString.Trim.ToUpper
                 If s <> "U" AndAlso s <> "V" AndAlso s <> "" Then
                     inError = 502658
-                    If ShowMessage Then MyConverter.Messenger.Message(inError).Show()
+                    If ShowMessage Then
+                        MyConverter.Messenger.Message(inError).Show()
+                        MessageCode = inError
+                    End If
                 End If
 
             Case "TAXKEYACCOUNT"
