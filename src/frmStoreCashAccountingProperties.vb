@@ -122,6 +122,7 @@ Friend Class frmStoreCashAccountingProperties
         Else
             MyConverter.Messenger.Message(298).Show()  'Keine Buchungsvorlage in diesem Store vorhanden.
         End If
+        CopyTemplate.Dispose()
     End Sub
 
     ''' <summary>
@@ -753,7 +754,7 @@ Friend Class frmStoreCashAccountingProperties
                 MyTemplate.ClearErrors()
                 MyTemplate.SetColumnError("Account", MyConverter.Messenger.Message(502534).Text)
                 MyTemplate.AcceptChanges()
-                fRC = True
+                fRC = False
             End If
         Next
 
