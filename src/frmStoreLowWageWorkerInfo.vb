@@ -101,6 +101,7 @@ Friend Class frmStoreLowWageWorkerInfo
             If Remarks.Length > 0 Then Remarks = Remarks + vbCrLf + vbCrLf
             Remarks += "Bitte prüfen Sie die Abrechnungsdaten."
         Else
+            If Remarks.Length > 0 Then Remarks = Remarks + vbCrLf + vbCrLf
             Remarks += "Die gesetzlichen Vorschriften wurden eingehalten."
         End If
         lblRemarks.Text = Remarks
