@@ -201,7 +201,7 @@ Public Class frmStorePersMapping
 
         ' Only right-clicks on data rows build the menu; the header row has index -1.
         If e.Button <> Windows.Forms.MouseButtons.Right OrElse e.RowIndex < 0 Then Exit Sub
-        If DataGridView1.Rows.Item(e.RowIndex).Cells("PersNoImport").Value.ToString.Trim.Length = 0 Then
+        If Convert.ToString(DataGridView1.Rows.Item(e.RowIndex).Cells("PersNoImport").Value).Trim.Length = 0 Then
             ' Das ist der Fall wenn in der Personalumschlüsslungs-Tabelle ein Eintrag manuell z.B. von import-Pers.-no.: "0" in eoxport-Pers-Nr: "999" hinzugefügt wird.
             MyGridContextMenue.Items.Add("Die Umschlüsselung wurde manuell erstellt. Keine Stamndaten verfügbar!")
         Else
