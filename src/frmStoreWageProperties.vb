@@ -172,6 +172,7 @@ Public Class frmStoreWageProperties
         Else
             MyConverter.Messenger.Message(54).Show()
         End If
+        MyDlg.Dispose()
 
     End Sub
 
@@ -240,7 +241,7 @@ Public Class frmStoreWageProperties
         If chkCashDifferenceViaPettyCash.Checked Then
             txtCashDifference.Enabled = False
         Else
-            txtCashDifference.Enabled = True
+            txtCashDifference.Enabled = chkCashDifferenceViaPettyCash.Enabled
         End If
 
     End Sub
@@ -1010,6 +1011,7 @@ Public Class frmStoreWageProperties
                 Dim S As String = Me.DataGridview1.CurrentRow.Cells("MainFactor").Value.ToString
                 Me.DataGridview1.CurrentRow.Cells("MainFactor").Value = ""
                 Me.DataGridview1.CurrentRow.Cells("MainFactor").Value = S
+                MyDlg.Dispose()
             End If
 
             If DataGridview1.Columns(DataGridview1.CurrentCell.ColumnIndex).Name = "WageTemplateModeOfEmploymentMappID" Then
@@ -1024,6 +1026,7 @@ Public Class frmStoreWageProperties
                 Dim S As String = Me.DataGridview1.CurrentRow.Cells("ModeOfEmploymentInfo").Value.ToString
                 Me.DataGridview1.CurrentRow.Cells("ModeOfEmploymentInfo").Value = ""
                 Me.DataGridview1.CurrentRow.Cells("ModeOfEmploymentInfo").Value = S
+                MyModeOfEmploymentMappingDlg.Dispose()
             End If
 
             ' Grid validieren
@@ -1031,6 +1034,7 @@ Public Class frmStoreWageProperties
         End If
 
         txtDummy.Visible = False
+        fValidateComplete = True
 
     End Sub
 
@@ -1867,7 +1871,7 @@ Public Class frmStoreWageProperties
                                     If MyConverter.WageSystem = "Addison" Then
                                         MyError = 502617
                                     End If
-                                    If fShowMsgErr Then
+                                    If fShowMsgErr And MyError <> 0 Then
                                         MyConverter.Messenger.Message(MyError).Show()
                                     End If
                                 End If
@@ -2125,7 +2129,7 @@ Public Class frmStoreWageProperties
                     End If
 
                     ' Prüfen, ob PersNoumfang überschnitten ist
-                    If CheckNoCircleEnd <> CheckNoCircleEnd Then
+                    If MyCurrTemplateID <> MyTestTemplateID Then
                         Dim fCheckNoCircles As Boolean = True
                         If CheckNoCircleStart < MyTestNoCircleStart And CheckNoCircleEnd < MyTestNoCircleStart Then
                             ' Bereich liegt vollständig davor
