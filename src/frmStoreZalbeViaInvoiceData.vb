@@ -254,8 +254,8 @@ Friend Class frmStoreZalbeViaInvoiceData
     End Sub
 
     ''' <summary>
-    ''' If InvoiceID is negative, or the view is Nothing or empty, DataGridView2 and ToolStripLabel2
-    ''' keep whatever they showed before.
+    ''' If InvoiceID is negative, DataGridView2 and ToolStripLabel2 keep whatever they showed before.
+    ''' If the view is Nothing or empty, both are cleared.
     ''' </summary>
     Private Sub SetDatagridView2DataSource(ByVal InvoiceID As Integer, ByVal InvoiceNo As Integer)
         'DataGridView2 aufbauen oder reset falls Neuladen notwendig ist
@@ -385,6 +385,10 @@ Friend Class frmStoreZalbeViaInvoiceData
                     End If
 
                 End With
+            Else
+                DataGridView2.DataSource = Nothing
+                DataGridView2.Columns.Clear()
+                ToolStripLabel2.Text = ""
             End If
 
         End If
