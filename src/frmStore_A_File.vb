@@ -323,7 +323,7 @@ Public Class frmStore_A_File
         ' wenn Spalte "DocumentNo" oder "No" formatieren, indem
         ' Nullwerte keine 0 zeigen...
         e.FormattingApplied = False
-        If Me.IsSaving = True AndAlso e.Value IsNot Nothing Then
+        If Me.IsSaving = False AndAlso e.Value IsNot Nothing Then
             Select Case Me.DataGridView1.Columns(e.ColumnIndex).Name.ToUpper
                 Case ""
                 ' Column names are compared in upper case, so "No" matches regardless of how it is
