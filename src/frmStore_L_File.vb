@@ -351,7 +351,7 @@ Public Class frmStore_L_File
                 Dim PaymentType As NorroDex.tabStore_L_FilePaymentTypesRow = MyConverter.Stores_L_FilesPaymentTypes.FindByL_FilePaymentTypeID(RowPayments.L_FilePaymentTypeID)
                 FInSL_PaymentType &= " PaymentType=" & PaymentType.PaymentType.ToString
             Next
-            FInSl_Personal &= " AND " & "(" & FInSL_PaymentType & ")"
+            FInSl_Personal &= " AND " & "(" & If(FInSL_PaymentType.Length > 0, FInSL_PaymentType, "False") & ")"
 
             ' This text becomes the "Umfang" line of the print header.
             MyCurrentFilterText = "Pers.-Nr. Store: " & PersNoImport.ToString & ", Pers.-Nr. Lohn: " & PersNoExport.ToString & ", " & PersName
