@@ -387,7 +387,7 @@ Public Class frmStoreWageData
             Me.DataGridview1.SuspendLayout()
             ' A blank PersNoImport value marks a manually created row. It has no clock data, so
             ' only a notice item is added.
-            If Me.DataGridview1.Rows(e.RowIndex).Cells("PersNoImport").Value.ToString.Trim.Length = 0 Then
+            If Convert.ToString(Me.DataGridview1.Rows(e.RowIndex).Cells("PersNoImport").Value).Trim.Length = 0 Then
                 'Eintrag wurde manuell erstellt und hat keine Stempeldaten
                 Me.MyGridContextMenue.Items.Add("Die Lohnbuchung wurde manuell erstellt. Keine Stempeldaten verfügbar!")
             Else
