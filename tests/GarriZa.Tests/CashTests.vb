@@ -200,6 +200,32 @@ Public Class CashTests
     Assert.DoesNotContain(Rows, Function(r) CInt(r("ContraAccount")) = 4980)
   End Sub
 
+  ''' <summary>A Datev petty-cash text over 30 characters is shortened by whole words: a listed word inside another ("und" in "Stunden") stays.</summary>
+  <Fact>
+  Public Sub BookingText_OverThirtyCharacters_ShortensOnlyWordsThatStartWithAListedOne()
+    Conv.Store.SelectStore(StoreNo)
+    Assert.Equal(" 1002 Schäfer K.Diff. Stunden", Conv.Store.ToshibaTec.Cash.ReworkBookingText("1002, Schäfer, Kassendifferenz Stunden"))
+  End Sub
+
+  ''' <summary>A daily deposit rounded to 5 or 10 books the cash amount less the rounded deposit as coinage: 0.00 on 2850.00.</summary>
+  <Fact>
+  Public Sub CreateBookings_ARoundedDailyDeposit_BooksItsRemainderAsCoinage()
+    Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV,
+            MoreTemplates:={({"Gesamte Einzahlung Bank pro Tag", "1369", "0", "Bank", "round510"}), ({"Münzgeld pro Tag", "1370", "0", "Münzgeld"})})
+    OpenBookingScreen().btnReloadData.PerformClick()
+    Assert.Contains("1370/1000: 31 x 0.00", ByAccounts(Bookings()))
+  End Sub
+
+  ''' <summary>CompressToDay merges the same day's equal bookings of its own template only, not those of another template.</summary>
+  <Fact>
+  Public Sub CreateBookings_CompressToDay_MergesOnlyItsOwnTemplatesBookings()
+    Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV,
+            MoreTemplates:={({"Soll Bank pro Tag", "1365", "0", "Einzahlung"}), ({"2. Bank Einzahlung pro Tag", "1365", "0", "Einzahlung"}),
+                             ({"Abfall pro Tag", "0", "4900", "Abfall", "CompressToDay"})})
+    OpenBookingScreen().btnReloadData.PerformClick()
+    Assert.Contains("1365/1000: 62 x 114700.00", ByAccounts(Bookings()))
+  End Sub
+
   <Fact>
   Public Sub CreateBookings_BelowFFWIN281_SolvesThePettyCashDayIntoItsAFileEntry()
     Prepare(Converter.AccountingSystemIDs.AccSystemDatev, Converter.AccountingExportFormatIDs.DatevCSV, FFWINVersion:="2.8.0",

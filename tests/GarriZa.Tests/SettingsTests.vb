@@ -154,6 +154,18 @@ Public Class GeneralSettingsTests
     Assert.Equal(ExpectedSystemID, CInt(Frm.cbxWageSystem.SelectedValue))
   End Sub
 
+  ''' <summary>After a confirmed change the page compares with the new system: a change back is asked (465) and deletes again.</summary>
+  <Fact>
+  Public Sub WageSystemChange_Confirmed_AChangeBackIsAskedAgain()
+    Dim Frm As frmMainProperties = Open(WageSystemID:=1)
+    Pick(Frm.cbxWageSystem, 2)
+    AddWageTemplate(1)
+    Messenger.Shown.Clear()
+    Pick(Frm.cbxWageSystem, 1)
+    Assert.Equal({465, 464}, TestEnv.ShownNumbers())
+    Assert.Equal(0, Conv.StoresWageTemplates.Rows.Count)
+  End Sub
+
   ''' <summary>After a confirmed change of the accounting system every list still shows the entry the options hold.</summary>
   <Fact>
   Public Sub AccountingSystemChange_ListsKeepShowingTheirEntry()
@@ -372,6 +384,7 @@ Public Class StoreSettingsTests
   <InlineData("txtStoreCostCenter", 2, "0", 227)>
   <InlineData("txtStoreCostCenter", 2, "K-100", 0)>
   <InlineData("txtStoreCostCenter", 1, "12a", 229)>
+  <InlineData("txtStoreCostCenter", 1, "12345678901", 0)>
   <InlineData("txtStoreCostCenter", 0, "12a", 0)>
   <InlineData("txtStoreCostUnit", 2, "123456789012", 502649)>
   <InlineData("txtStoreCostUnit", 2, "12345678901", 0)>
