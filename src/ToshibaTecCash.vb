@@ -365,178 +365,178 @@ Friend Class ToshibaTecCash
         MyDo_CashAccountingFieldsRowChangedEvents = False
         Try
 
-        Dim CurrentFFWINVersion As String = MyStore.ToshibaTec.FFWINVersion
-        Using SourceStoreProperties As New DataView(MyConverter.StoresProperties,
-                                                    "StoreID=" & SourceStoreID.ToString(),
-                                                    "",
-                                                    DataViewRowState.CurrentRows)
-            ' Item(0) throws when the source store has no properties row.
-            Dim SourceStoreProps As NorroDex.tabStorePropertiesRow = SourceStoreProperties.Item(0).Row
+            Dim CurrentFFWINVersion As String = MyStore.ToshibaTec.FFWINVersion
+            Using SourceStoreProperties As New DataView(MyConverter.StoresProperties,
+                                                        "StoreID=" & SourceStoreID.ToString(),
+                                                        "",
+                                                        DataViewRowState.CurrentRows)
+                ' Item(0) throws when the source store has no properties row.
+                Dim SourceStoreProps As NorroDex.tabStorePropertiesRow = SourceStoreProperties.Item(0).Row
 
-            ' Nothing has been deleted at this point, so a version mismatch leaves the destination
-            ' store as it was.
-            If SourceStoreProps.FFWINVersion <> CurrentFFWINVersion Then
-                Throw New ApplicationException("Stores haben unterschiedliche FFWIN-Versionen! Kopiervorgang wird abgebrochen!")
-            End If
-        End Using
-
-        ' Removes this store's imported D_T rows, missing-file rows, booking table, protocol and
-        ' export log. Old bookings would no longer match the copied templates.
-        ClearData(False)
-
-        Using DestProps As New DataView(MyConverter.StoresCashAccountingTemplates,
-                                        "StoreID=" & DestStoreID.ToString(),
-                                        "",
-                                        DataViewRowState.CurrentRows)
-            For Each Rows As DataRowView In DestProps
-                Rows.Delete()
-            Next Rows
-        End Using
-
-        ' The returned lists map source payment-type IDs to the destination IDs. Field rows whose
-        ' type has no entry get -1 below.
-        L_FilePaymentTypes =
-            MyStore.ToshibaTec.DataProvider.Sync_L_FilePaymentTypes(SourceStoreID,
-                                                                    DestStoreID)
-        R_FilePaymentTypes =
-            MyStore.ToshibaTec.DataProvider.Sync_R_FilePaymentTypes(SourceStoreID,
-                                                                    DestStoreID)
-
-        'Doppelte Felder entfernen
-        Using DestStoreAccTemplates As New DataView(MyConverter.StoresCashAccountingFields,
-                                                    "StoreID=" & DestStoreID.ToString(),
-                                                    "",
-                                                    DataViewRowState.CurrentRows)
-            For Each Rows As DataRowView In DestStoreAccTemplates
-                Rows.Delete()
-            Next Rows
-        End Using
-        Using SourceStoreField As New DataView(MyConverter.StoresCashAccountingFields,
-                                               "StoreID=" & SourceStoreID.ToString(),
-                                               "",
-                                               DataViewRowState.CurrentRows)
-            Dim SourceStoreFieldRow As NorroDex.tabStoreCashAccountingFieldsRow
-            Dim NewSourceStoreFieldRow As NorroDex.tabStoreCashAccountingFieldsRow
-            Dim NewCashAccountingFieldsInfo As CashAccountingFieldCopyInfo
-            For Each Rws As DataRowView In SourceStoreField
-                SourceStoreFieldRow = Rws.Row
-                ' -1 is also the value that means "no L payment type", so an unmapped type turns
-                ' the copied field into one without an L source.
-                Dim LPositionID As Integer = -1
-                If L_FilePaymentTypes.Count > 0 Then
-                    For Each Pos As ToshibaTecDataProvider.FieldCopyInfo In L_FilePaymentTypes
-                        If Pos.SourceID = SourceStoreFieldRow.L_FilePaymentTypeID Then
-                            LPositionID = Pos.DestID
-                            Exit For
-                        End If
-                    Next Pos
+                ' Nothing has been deleted at this point, so a version mismatch leaves the destination
+                ' store as it was.
+                If SourceStoreProps.FFWINVersion <> CurrentFFWINVersion Then
+                    Throw New ApplicationException("Stores haben unterschiedliche FFWIN-Versionen! Kopiervorgang wird abgebrochen!")
                 End If
-                Dim RPositionID As Integer = -1
-                If R_FilePaymentTypes.Count > 0 Then
-                    For Each Pos As ToshibaTecDataProvider.FieldCopyInfo In R_FilePaymentTypes
-                        If Pos.SourceID = SourceStoreFieldRow.R_FilePaymentTypeID Then
-                            RPositionID = Pos.DestID
-                            Exit For
-                        End If
-                    Next Pos
-                End If
-                ' The new row's CashAccountingFieldID is read after adding. It is stored next to
-                ' the source ID so the copied templates can be pointed at the new fields.
-                NewSourceStoreFieldRow = MyConverter.StoresCashAccountingFields.NewtabStoreCashAccountingFieldsRow()
-                NewSourceStoreFieldRow.StoreID = DestStoreID
-                NewSourceStoreFieldRow.A_FileRecordTypeID = SourceStoreFieldRow.A_FileRecordTypeID
-                NewSourceStoreFieldRow.L_FilePaymentTypeID = LPositionID
-                NewSourceStoreFieldRow.R_FilePaymentTypeID = RPositionID
-                NewSourceStoreFieldRow.D_T_FileFieldID = SourceStoreFieldRow.D_T_FileFieldID
-                ' The RowChanged handler is switched off by
-                ' MyDo_CashAccountingFieldsRowChangedEvents, so no empty template is created for
-                ' this field.
-                MyConverter.StoresCashAccountingFields.AddtabStoreCashAccountingFieldsRow(NewSourceStoreFieldRow)
-                ' Assigning Nothing to a Structure resets all its fields to their defaults before
-                ' it is refilled.
-                NewCashAccountingFieldsInfo = Nothing
-                NewCashAccountingFieldsInfo.SourceID = SourceStoreFieldRow.CashAccountingFieldID
-                NewCashAccountingFieldsInfo.DestID = NewSourceStoreFieldRow.CashAccountingFieldID
-                CashAccountingFields.Add(NewCashAccountingFieldsInfo)
-            Next
-        End Using
-        ' Accepting here turns the destination's deleted field rows into removed rows before the
-        ' templates are rebuilt.
-        MyConverter.StoresCashAccountingFields.AcceptChanges()
-        'Kontonummer etc. kopieren
+            End Using
 
-        Using SourceProperties As New DataView(MyConverter.StoresCashAccountingProperties,
-                                               "StoreID=" & SourceStoreID.ToString(),
-                                               "",
-                                               DataViewRowState.CurrentRows)
-            Dim SourceRow As NorroDex.tabStoreCashAccountingPropertiesRow
-            Dim DestRow As NorroDex.tabStoreCashAccountingPropertiesRow
+            ' Removes this store's imported D_T rows, missing-file rows, booking table, protocol and
+            ' export log. Old bookings would no longer match the copied templates.
+            ClearData(False)
 
+            Using DestProps As New DataView(MyConverter.StoresCashAccountingTemplates,
+                                            "StoreID=" & DestStoreID.ToString(),
+                                            "",
+                                            DataViewRowState.CurrentRows)
+                For Each Rows As DataRowView In DestProps
+                    Rows.Delete()
+                Next Rows
+            End Using
 
-            ' DestRow is this instance's properties row, not the one looked up by DestStoreID. It
-            ' is Nothing when the store has none, and the assignment below then fails.
-            SourceRow = SourceProperties.Item(0).Row
-            DestRow = MyStore.ToshibaTec.Cash.CashAccountingProperties
-            DestRow.CashAccountNo = SourceRow.CashAccountNo
-            DestRow.UseDatevCSVFile = SourceRow.UseDatevCSVFile
-            DestRow.AcceptChanges()
-        End Using
+            ' The returned lists map source payment-type IDs to the destination IDs. Field rows whose
+            ' type has no entry get -1 below.
+            L_FilePaymentTypes =
+                MyStore.ToshibaTec.DataProvider.Sync_L_FilePaymentTypes(SourceStoreID,
+                                                                        DestStoreID)
+            R_FilePaymentTypes =
+                MyStore.ToshibaTec.DataProvider.Sync_R_FilePaymentTypes(SourceStoreID,
+                                                                        DestStoreID)
 
-
-        Using SourceTemplates As New DataView(MyConverter.StoresCashAccountingTemplates,
-                                              "StoreID=" & SourceStoreID.ToString(),
-                                              "",
-                                              DataViewRowState.CurrentRows)
-            Dim SourceTemplateRow As NorroDex.tabStoreCashAccountingTemplatesRow
-            Dim NewTemplateRow As NorroDex.tabStoreCashAccountingTemplatesRow
-            Dim LookupCashFieldID As Integer
-
-            For Each Drv As DataRowView In SourceTemplates
-                SourceTemplateRow = Drv.Row
-                ' Stays -1 when the source template's field was not copied. IDs are unique, so at
-                ' most one entry matches even though the loop does not exit early.
-                LookupCashFieldID = -1
-                For Each CashAccountingField As CashAccountingFieldCopyInfo In CashAccountingFields
-                    If CashAccountingField.SourceID = SourceTemplateRow.CashAccountingFieldID Then
-                        LookupCashFieldID = CashAccountingField.DestID
+            'Doppelte Felder entfernen
+            Using DestStoreAccTemplates As New DataView(MyConverter.StoresCashAccountingFields,
+                                                        "StoreID=" & DestStoreID.ToString(),
+                                                        "",
+                                                        DataViewRowState.CurrentRows)
+                For Each Rows As DataRowView In DestStoreAccTemplates
+                    Rows.Delete()
+                Next Rows
+            End Using
+            Using SourceStoreField As New DataView(MyConverter.StoresCashAccountingFields,
+                                                   "StoreID=" & SourceStoreID.ToString(),
+                                                   "",
+                                                   DataViewRowState.CurrentRows)
+                Dim SourceStoreFieldRow As NorroDex.tabStoreCashAccountingFieldsRow
+                Dim NewSourceStoreFieldRow As NorroDex.tabStoreCashAccountingFieldsRow
+                Dim NewCashAccountingFieldsInfo As CashAccountingFieldCopyInfo
+                For Each Rws As DataRowView In SourceStoreField
+                    SourceStoreFieldRow = Rws.Row
+                    ' -1 is also the value that means "no L payment type", so an unmapped type turns
+                    ' the copied field into one without an L source.
+                    Dim LPositionID As Integer = -1
+                    If L_FilePaymentTypes.Count > 0 Then
+                        For Each Pos As ToshibaTecDataProvider.FieldCopyInfo In L_FilePaymentTypes
+                            If Pos.SourceID = SourceStoreFieldRow.L_FilePaymentTypeID Then
+                                LPositionID = Pos.DestID
+                                Exit For
+                            End If
+                        Next Pos
                     End If
-                Next CashAccountingField
+                    Dim RPositionID As Integer = -1
+                    If R_FilePaymentTypes.Count > 0 Then
+                        For Each Pos As ToshibaTecDataProvider.FieldCopyInfo In R_FilePaymentTypes
+                            If Pos.SourceID = SourceStoreFieldRow.R_FilePaymentTypeID Then
+                                RPositionID = Pos.DestID
+                                Exit For
+                            End If
+                        Next Pos
+                    End If
+                    ' The new row's CashAccountingFieldID is read after adding. It is stored next to
+                    ' the source ID so the copied templates can be pointed at the new fields.
+                    NewSourceStoreFieldRow = MyConverter.StoresCashAccountingFields.NewtabStoreCashAccountingFieldsRow()
+                    NewSourceStoreFieldRow.StoreID = DestStoreID
+                    NewSourceStoreFieldRow.A_FileRecordTypeID = SourceStoreFieldRow.A_FileRecordTypeID
+                    NewSourceStoreFieldRow.L_FilePaymentTypeID = LPositionID
+                    NewSourceStoreFieldRow.R_FilePaymentTypeID = RPositionID
+                    NewSourceStoreFieldRow.D_T_FileFieldID = SourceStoreFieldRow.D_T_FileFieldID
+                    ' The RowChanged handler is switched off by
+                    ' MyDo_CashAccountingFieldsRowChangedEvents, so no empty template is created for
+                    ' this field.
+                    MyConverter.StoresCashAccountingFields.AddtabStoreCashAccountingFieldsRow(NewSourceStoreFieldRow)
+                    ' Assigning Nothing to a Structure resets all its fields to their defaults before
+                    ' it is refilled.
+                    NewCashAccountingFieldsInfo = Nothing
+                    NewCashAccountingFieldsInfo.SourceID = SourceStoreFieldRow.CashAccountingFieldID
+                    NewCashAccountingFieldsInfo.DestID = NewSourceStoreFieldRow.CashAccountingFieldID
+                    CashAccountingFields.Add(NewCashAccountingFieldsInfo)
+                Next
+            End Using
+            ' Accepting here turns the destination's deleted field rows into removed rows before the
+            ' templates are rebuilt.
+            MyConverter.StoresCashAccountingFields.AcceptChanges()
+            'Kontonummer etc. kopieren
 
-                NewTemplateRow = MyConverter.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
-                NewTemplateRow.StoreID = DestStoreID
-                NewTemplateRow.CashAccountingFieldID = LookupCashFieldID
-                NewTemplateRow.TaxCodeContraAccount = SourceTemplateRow.TaxCodeContraAccount
-                NewTemplateRow.TaxKeyContraAccount = SourceTemplateRow.TaxKeyContraAccount
-                NewTemplateRow.ContraAccount = SourceTemplateRow.ContraAccount
-                NewTemplateRow.TaxKeyAccount = SourceTemplateRow.TaxKeyAccount
-                NewTemplateRow.Account = SourceTemplateRow.Account
-                NewTemplateRow.DocNo1 = SourceTemplateRow.DocNo1
-                NewTemplateRow.CostCenter = SourceTemplateRow.CostCenter
-                NewTemplateRow.CostUnit = SourceTemplateRow.CostUnit
-                NewTemplateRow.Text = SourceTemplateRow.Text
-                NewTemplateRow.KeyWords = SourceTemplateRow.KeyWords
-                NewTemplateRow.ChangeSign = SourceTemplateRow.ChangeSign
-                NewTemplateRow.Round510 = SourceTemplateRow.Round510
-                NewTemplateRow.CompressToMonth = SourceTemplateRow.CompressToMonth
-                NewTemplateRow.CompressToDay = SourceTemplateRow.CompressToDay
-                NewTemplateRow.ShowDetailPositions = SourceTemplateRow.ShowDetailPositions
-                NewTemplateRow.BookWithoutCostCenter = SourceTemplateRow.BookWithoutCostCenter
-                NewTemplateRow.ValueCorrectionFactor = SourceTemplateRow.ValueCorrectionFactor
-                MyConverter.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(NewTemplateRow)
-                ' Each added template is committed on its own, so the count in CopiesCount always
-                ' matches the rows that were committed.
-                MyConverter.StoresCashAccountingTemplates.AcceptChanges()
-                CopiesCount += 1
-            Next Drv
-            ReturnValue.CopiesCount = CopiesCount
-        End Using
+            Using SourceProperties As New DataView(MyConverter.StoresCashAccountingProperties,
+                                                   "StoreID=" & SourceStoreID.ToString(),
+                                                   "",
+                                                   DataViewRowState.CurrentRows)
+                Dim SourceRow As NorroDex.tabStoreCashAccountingPropertiesRow
+                Dim DestRow As NorroDex.tabStoreCashAccountingPropertiesRow
 
-        MyConverter.StoresCashAccountingTemplates.AcceptChanges()
 
-        'Listen löschen
-        L_FilePaymentTypes.Clear()
-        R_FilePaymentTypes.Clear()
-        CashAccountingFields.Clear()
+                ' DestRow is this instance's properties row, not the one looked up by DestStoreID. It
+                ' is Nothing when the store has none, and the assignment below then fails.
+                SourceRow = SourceProperties.Item(0).Row
+                DestRow = MyStore.ToshibaTec.Cash.CashAccountingProperties
+                DestRow.CashAccountNo = SourceRow.CashAccountNo
+                DestRow.UseDatevCSVFile = SourceRow.UseDatevCSVFile
+                DestRow.AcceptChanges()
+            End Using
+
+
+            Using SourceTemplates As New DataView(MyConverter.StoresCashAccountingTemplates,
+                                                  "StoreID=" & SourceStoreID.ToString(),
+                                                  "",
+                                                  DataViewRowState.CurrentRows)
+                Dim SourceTemplateRow As NorroDex.tabStoreCashAccountingTemplatesRow
+                Dim NewTemplateRow As NorroDex.tabStoreCashAccountingTemplatesRow
+                Dim LookupCashFieldID As Integer
+
+                For Each Drv As DataRowView In SourceTemplates
+                    SourceTemplateRow = Drv.Row
+                    ' Stays -1 when the source template's field was not copied. IDs are unique, so at
+                    ' most one entry matches even though the loop does not exit early.
+                    LookupCashFieldID = -1
+                    For Each CashAccountingField As CashAccountingFieldCopyInfo In CashAccountingFields
+                        If CashAccountingField.SourceID = SourceTemplateRow.CashAccountingFieldID Then
+                            LookupCashFieldID = CashAccountingField.DestID
+                        End If
+                    Next CashAccountingField
+
+                    NewTemplateRow = MyConverter.StoresCashAccountingTemplates.NewtabStoreCashAccountingTemplatesRow()
+                    NewTemplateRow.StoreID = DestStoreID
+                    NewTemplateRow.CashAccountingFieldID = LookupCashFieldID
+                    NewTemplateRow.TaxCodeContraAccount = SourceTemplateRow.TaxCodeContraAccount
+                    NewTemplateRow.TaxKeyContraAccount = SourceTemplateRow.TaxKeyContraAccount
+                    NewTemplateRow.ContraAccount = SourceTemplateRow.ContraAccount
+                    NewTemplateRow.TaxKeyAccount = SourceTemplateRow.TaxKeyAccount
+                    NewTemplateRow.Account = SourceTemplateRow.Account
+                    NewTemplateRow.DocNo1 = SourceTemplateRow.DocNo1
+                    NewTemplateRow.CostCenter = SourceTemplateRow.CostCenter
+                    NewTemplateRow.CostUnit = SourceTemplateRow.CostUnit
+                    NewTemplateRow.Text = SourceTemplateRow.Text
+                    NewTemplateRow.KeyWords = SourceTemplateRow.KeyWords
+                    NewTemplateRow.ChangeSign = SourceTemplateRow.ChangeSign
+                    NewTemplateRow.Round510 = SourceTemplateRow.Round510
+                    NewTemplateRow.CompressToMonth = SourceTemplateRow.CompressToMonth
+                    NewTemplateRow.CompressToDay = SourceTemplateRow.CompressToDay
+                    NewTemplateRow.ShowDetailPositions = SourceTemplateRow.ShowDetailPositions
+                    NewTemplateRow.BookWithoutCostCenter = SourceTemplateRow.BookWithoutCostCenter
+                    NewTemplateRow.ValueCorrectionFactor = SourceTemplateRow.ValueCorrectionFactor
+                    MyConverter.StoresCashAccountingTemplates.AddtabStoreCashAccountingTemplatesRow(NewTemplateRow)
+                    ' Each added template is committed on its own, so the count in CopiesCount always
+                    ' matches the rows that were committed.
+                    MyConverter.StoresCashAccountingTemplates.AcceptChanges()
+                    CopiesCount += 1
+                Next Drv
+                ReturnValue.CopiesCount = CopiesCount
+            End Using
+
+            MyConverter.StoresCashAccountingTemplates.AcceptChanges()
+
+            'Listen löschen
+            L_FilePaymentTypes.Clear()
+            R_FilePaymentTypes.Clear()
+            CashAccountingFields.Clear()
 
         Finally
             ' Runs on every exit, including exceptions, so the flag is always switched back on.
