@@ -1028,9 +1028,6 @@ Public Class frmStoreWageProperties
                 Me.DataGridview1.CurrentRow.Cells("ModeOfEmploymentInfo").Value = S
                 MyModeOfEmploymentMappingDlg.Dispose()
             End If
-
-            ' Grid validieren
-            fValidateComplete = True
         End If
 
         txtDummy.Visible = False
