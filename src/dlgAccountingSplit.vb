@@ -588,7 +588,7 @@ Class dlgAccountingSplit
         Next
         Me.MyDiffAmount = Math.Round(OriginAmount + SplitAmount, 2)
         ' MyDiffAmount is rounded to cents, so tiny residues from adding doubles count as zero.
-        Me.lblDiffAmount.Text = Format(Math.Round(Me.MyDiffAmount, 2), "###,##0.00")
+        Me.lblDiffAmount.Text = Format(Me.MyDiffAmount, "###,##0.00")
 
         'Fehlerprovider überschreiben
         MyErrorProvider.SetError(lblDiffAmount, "")
