@@ -1828,7 +1828,9 @@ Friend Class ZalbeVia
                                                                   CBool(InvoiceAccount.Item("IsMerchValue")), _
                                                                   CDbl(InvoiceAccount.Item("VATPercent")))
 
-
+                                    ' Each line starts without cost center and cost unit.
+                                    CCenter = ""
+                                    CUnit = ""
                                     If Not TranscodeRow Is Nothing Then
                                         ' With the Net amount type, AmountBrut holds the net
                                         ' amount; the name of the variable does not change

@@ -344,6 +344,17 @@ Public Class ZalbeViaTests
     Assert.Equal(LastBooking, String.Join(":", Rows.Last()("Account"), Rows.Last()("ContraAccount"), Rows.Last()("Amount"), Rows.Last()("BookingText")))
   End Sub
 
+  ' The store's cost center goes with a transcoded line only; the invoice's next lines, without a transcode, book none.
+  <Fact>
+  Public Sub ConvertInvoices_CostCenterOfATranscodedLine_StaysOnThatLine()
+    StartStore()
+    Conv.Store.Properties.StoreCostCenter = "300"
+    WriteInvoice("RG4711.pdf")
+    Assert.True(ImportInvoices(), ShownText())
+    Assert.True(Conv.Store.ZalbeVia.ConvertInvoices(True))
+    Assert.Equal({"3410:300", "4730:", "3200:"}, Bookings().Select(Function(r) r("ContraAccount").ToString & ":" & r("CostCenter").ToString).ToArray())
+  End Sub
+
   ' Each format ZalbeVia.ExportAccountingData offers: the file, its first booking line and the count.
   <Theory>
   <InlineData(2, 1, "EXTF_Buchungsstapel_ZalbeVia_123_03_2024_42.csv", 2, "107,00;""H"";""EUR"";;;;70000;3410;""9"";1503;""4711"";"""";;""Lebensmittel"";;;;;;;;;;;;;;;;;;;;;;;"""";""""")>
