@@ -360,10 +360,9 @@ Friend Class Coworker
 
         If strStoreCoworkerNo.Length > 5 Then
 
-            ' This tries the first 5, then 4, then 3 digits of the store number, and the first
-            ' match is stripped. With store 12345, 123450017 gives 17. A store number shorter than
-            ' five digits makes Substring throw.
-            For i As Integer = 5 To 3 Step -1
+            ' This tries the first 5, then 4, then 3 digits of the store number (as many as it
+            ' has), and the first match is stripped. With store 12345, 123450017 gives 17.
+            For i As Integer = Math.Min(5, storeNo.Length) To 3 Step -1
 
                 Dim s As String = storeNo.Substring(0, i)
 

@@ -682,7 +682,7 @@ Partial Friend Class ToshibaTecWage
 
     Friend ReadOnly Property P_FileFieldsSecondFactorAllowed As DataView
         Get
-            Return New DataView(MyConverter.P_FileFields, "SecondFakorAllowed=true", "", DataViewRowState.CurrentRows)
+            Return New DataView(MyConverter.P_FileFields, "SecondFactorAllowed=true", "", DataViewRowState.CurrentRows)
         End Get
     End Property
 
@@ -728,7 +728,7 @@ Partial Friend Class ToshibaTecWage
     ''' </summary>
     Friend ReadOnly Property P_FileFieldsChangeHoursToDaysAllowed As DataView
         Get
-            Return New DataView(MyConverter.P_FileFields, "SecondFactorAllowed=true", "", DataViewRowState.CurrentRows)
+            Return New DataView(MyConverter.P_FileFields, "ChangeHoursInDaysAllowed=true", "", DataViewRowState.CurrentRows)
         End Get
     End Property
 

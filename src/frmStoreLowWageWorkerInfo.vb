@@ -75,15 +75,14 @@ Friend Class frmStoreLowWageWorkerInfo
         If MyLowWageWorkerInfo.NotPayableDays > 0 Then
             ' A blank line goes before each later remark only when earlier text exists.
             If Remarks.Length > 0 Then Remarks = Remarks + vbCrLf + vbCrLf
-            ' Only the month numbers of entry and exit are compared with the store's current
-            ' period month.
-            If MyLowWageWorkerInfo.EntryDate.Month = MyStore.CurrentPeriodMonth And Not MyLowWageWorkerInfo.ExitDate.Month = MyStore.CurrentPeriodMonth Then
+            ' Entry and exit are compared with the store's current period, month and year.
+            If (MyLowWageWorkerInfo.EntryDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.EntryDate.Year = MyStore.CurrentPeriodYear) And Not (MyLowWageWorkerInfo.ExitDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.ExitDate.Year = MyStore.CurrentPeriodYear) Then
                 Remarks += "Der Eintritt des Mitarbeiters erfolgt am " & Format(MyLowWageWorkerInfo.EntryDate, "dd.MM.yyyy") & vbCrLf & "Deshalb können " & MyLowWageWorkerInfo.NotPayableDays.ToString & "Tage nicht für die Lohnabrechnung herangezogen werden."
             End If
-            If Not MyLowWageWorkerInfo.EntryDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.ExitDate.Month = MyStore.CurrentPeriodMonth Then
+            If Not (MyLowWageWorkerInfo.EntryDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.EntryDate.Year = MyStore.CurrentPeriodYear) And (MyLowWageWorkerInfo.ExitDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.ExitDate.Year = MyStore.CurrentPeriodYear) Then
                 Remarks += "Der Austritt des Mitarbeiters erfolgt am " & Format(MyLowWageWorkerInfo.ExitDate, "dd.MM.yyyy") & vbCrLf & "Deshalb können " & MyLowWageWorkerInfo.NotPayableDays.ToString & "Tage nicht für die Lohnabrechnung herangezogen werden."
             End If
-            If MyLowWageWorkerInfo.EntryDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.ExitDate.Month = MyStore.CurrentPeriodMonth Then
+            If (MyLowWageWorkerInfo.EntryDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.EntryDate.Year = MyStore.CurrentPeriodYear) And (MyLowWageWorkerInfo.ExitDate.Month = MyStore.CurrentPeriodMonth And MyLowWageWorkerInfo.ExitDate.Year = MyStore.CurrentPeriodYear) Then
                 Remarks += "Der Eintritt des Mitarbeiters erfolgt am " & Format(MyLowWageWorkerInfo.EntryDate, "dd.MM.yyyy") & vbCrLf & ", der Austritt des Mitarbeiters erfolgt am " & Format(MyLowWageWorkerInfo.ExitDate, "dd.MM.yyyy") & vbCrLf & "Deshalb können " & MyLowWageWorkerInfo.NotPayableDays.ToString & "Tage nicht für die Lohnabrechnung herangezogen werden."
             End If
         End If

@@ -1027,6 +1027,8 @@ Public Class frmStoreWageData
 
     Private Sub MyGridContextMenue_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles MyGridContextMenue.ItemClicked
         GridNameTextToolTip.Hide(Me)
+        ' The notice on a manually created row has no name and no stored row.
+        If String.IsNullOrEmpty(e.ClickedItem.Name) Then Exit Sub
 
         Dim CoworkerName As String = Me.DataGridview1.Rows(Me.GridContextMenuOpenRow).Cells("Name").Value.ToString()
         Dim fPersNoIMport As Integer = Convert.ToInt32(Me.DataGridview1.Rows(Me.GridContextMenuOpenRow).Cells("PersNoImport").Value)
@@ -1517,11 +1519,11 @@ Public Class frmStoreWageData
             If errNo <> 0 AndAlso fShowErrorMessages Then
                 MyConverter.Messenger.Message(errNo).Show(MyConverter.WageSystemNoCircleLowerBound().ToString.Trim, MyConverter.WageSystemNoCircleUpperBound().ToString.Trim)
             End If
-            If fColname = "NAME" AndAlso dgc.EditedFormattedValue.ToString.Trim.Length = 0 Then
-                errNo = 202
-                If fShowErrorMessages Then
-                    MyConverter.Messenger.Message(errNo).Show()
-                End If
+        End If
+        If fColname = "NAME" AndAlso dgc.EditedFormattedValue.ToString.Trim.Length = 0 Then
+            errNo = 202
+            If fShowErrorMessages Then
+                MyConverter.Messenger.Message(errNo).Show()
             End If
         End If
 
@@ -1533,8 +1535,8 @@ Public Class frmStoreWageData
                 If ValueToCheck <> "MONAT" Then
                     Dim VCDate As DateTime = Convert.ToDateTime(ValueToCheck)
                     If Not VCDate = tdf Then
-                        If Not (VCDate.Month = MyStore.CurrentPeriodMonth) And
-                            Not (VCDate.Month = MyStore.CurrentPeriodYear) Then errNo = 203
+                        If Not (VCDate.Month = MyStore.CurrentPeriodMonth) Or
+                            Not (VCDate.Year = MyStore.CurrentPeriodYear) Then errNo = 203
                     End If
                 End If
             Catch ex As Exception
@@ -1548,68 +1550,68 @@ Public Class frmStoreWageData
                     Dim LinqCount As Integer = LINQvalues.Count
                 End If
             End If
+        End If
 
-            If fColname.Contains("COSTCENTER") Then
-                ' A blank cost field is stored as "" before the checks run.
-                If dgc.EditedFormattedValue.ToString.Trim.Length = 0 Then dgc.Value = ""
-                Select Case MyConverter.AccountingSystem
-                    Case "Datev Kanzlei-Rewe"
-                        Select Case Tools.IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case Tools.IsCostCenterOrUnitValidResult.OutOfRange
-                                errNo = 343
-                            Case Tools.IsCostCenterOrUnitValidResult.IsZero
-                                errNo = 342
-                        End Select
-                    Case "SBW-Rewe 32"
-                        Select Case Tools.IsNumericValueValid(dgc.EditedFormattedValue, GetType(Int32), 1, 9999999)
-                            Case Tools.IsNumericValueValidResult.IsZero
-                                errNo = 344
-                            Case Tools.IsNumericValueValidResult.OutOfRange
-                                errNo = 345
-                            Case Tools.IsNumericValueValidResult.ContentsInvalidChars
-                                errNo = 346
-                        End Select
-                    Case "Sage Office Line"
-                        If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
-                            errNo = 502650
-                        End If
-                End Select
-                If fShowErrorMessages = True And errNo <> 0 Then
-                    MyConverter.Messenger.Message(errNo).Show()
-                End If
+        If fColname.Contains("COSTCENTER") Then
+            ' A blank cost field is stored as "" before the checks run.
+            If dgc.EditedFormattedValue.ToString.Trim.Length = 0 Then dgc.Value = ""
+            Select Case MyConverter.AccountingSystem
+                Case "Datev Kanzlei-Rewe"
+                    Select Case Tools.IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
+                        Case Tools.IsCostCenterOrUnitValidResult.OutOfRange
+                            errNo = 343
+                        Case Tools.IsCostCenterOrUnitValidResult.IsZero
+                            errNo = 342
+                    End Select
+                Case "SBW-Rewe 32"
+                    Select Case Tools.IsNumericValueValid(dgc.EditedFormattedValue, GetType(Int32), 1, 9999999)
+                        Case Tools.IsNumericValueValidResult.IsZero
+                            errNo = 344
+                        Case Tools.IsNumericValueValidResult.OutOfRange
+                            errNo = 345
+                        Case Tools.IsNumericValueValidResult.ContentsInvalidChars
+                            errNo = 346
+                    End Select
+                Case "Sage Office Line"
+                    If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
+                        errNo = 502650
+                    End If
+            End Select
+            If fShowErrorMessages = True And errNo <> 0 Then
+                MyConverter.Messenger.Message(errNo).Show()
             End If
-            If fColname.Contains("COSTUNIT") Then
-                If dgc.EditedFormattedValue.ToString.Trim.Length = 0 Then dgc.Value = ""
-                Select Case MyConverter.AccountingSystem
-                    Case "Datev Kanzlei-Rewe"
-                        Select Case Tools.IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
-                            Case Tools.IsCostCenterOrUnitValidResult.OutOfRange
-                                errNo = 502692
-                            Case Tools.IsCostCenterOrUnitValidResult.IsZero
-                                errNo = 502695
-                        End Select
-                    Case "SBW-Rewe 32"
-                        Select Case Tools.IsNumericValueValid(dgc.EditedFormattedValue, GetType(Int32), 1, 9999999)
-                            Case Tools.IsNumericValueValidResult.IsZero
-                                errNo = 502695
-                            Case Tools.IsNumericValueValidResult.OutOfRange
-                                errNo = 502693
-                            Case Tools.IsNumericValueValidResult.ContentsInvalidChars
-                                errNo = 502694
-                        End Select
-                    Case "Sage Office Line"
-                        If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
-                            errNo = 502650
-                        End If
-                End Select
-                If fShowErrorMessages = True And errNo <> 0 Then
-                    MyConverter.Messenger.Message(errNo).Show()
-                End If
+        End If
+        If fColname.Contains("COSTUNIT") Then
+            If dgc.EditedFormattedValue.ToString.Trim.Length = 0 Then dgc.Value = ""
+            Select Case MyConverter.AccountingSystem
+                Case "Datev Kanzlei-Rewe"
+                    Select Case Tools.IsDatevCostCenterOrUnit_Or_Unit_Valid(dgc.EditedFormattedValue.ToString)
+                        Case Tools.IsCostCenterOrUnitValidResult.OutOfRange
+                            errNo = 502692
+                        Case Tools.IsCostCenterOrUnitValidResult.IsZero
+                            errNo = 502695
+                    End Select
+                Case "SBW-Rewe 32"
+                    Select Case Tools.IsNumericValueValid(dgc.EditedFormattedValue, GetType(Int32), 1, 9999999)
+                        Case Tools.IsNumericValueValidResult.IsZero
+                            errNo = 502695
+                        Case Tools.IsNumericValueValidResult.OutOfRange
+                            errNo = 502693
+                        Case Tools.IsNumericValueValidResult.ContentsInvalidChars
+                            errNo = 502694
+                    End Select
+                Case "Sage Office Line"
+                    If Tools.IsSageCostCenter_Or_Unit_Valid(dgc.EditedFormattedValue.ToString) <> Tools.IsCostCenterOrUnitValidResult.Ok Then
+                        errNo = 502650
+                    End If
+            End Select
+            If fShowErrorMessages = True And errNo <> 0 Then
+                MyConverter.Messenger.Message(errNo).Show()
             End If
+        End If
 
-            If errNo <> 0 Then
-                If fShowErrorMessages = True Then MyConverter.Messenger.Message(errNo).Show(MyStore.CurrentPeriodText)
-            End If
+        If fColname = "DATE" AndAlso errNo <> 0 Then
+            If fShowErrorMessages = True Then MyConverter.Messenger.Message(errNo).Show(MyStore.CurrentPeriodText)
         End If
 
         'Prüfung der Lohnwert-Spalten (Faktor A bzw. Faktor B):

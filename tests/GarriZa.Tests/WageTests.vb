@@ -51,9 +51,9 @@ Public Class WageTests
   ''' overtime above 20 hours, mandate 77, staff numbers "nie umschlüsseln", the L payment type "Vorschuss" mapped
   ''' to the wage advance (frmStoreWagePettyMapping), and one template per work symbol (AddTemplate).
   ''' </summary>
-  Private Sub ImportMonth(ByVal WageSystemID As Integer, Optional ByVal AdvanceInFollowingMonth As Boolean = False)
-    Conv = TestEnv.Start(42)
-    Dim ZipFolder As String = StoreFiles.WriteZip(Path.Combine(Path.GetTempPath(), "GarriZaWage_" & Guid.NewGuid().ToString("N")), 42, 2024, 3)
+  Private Sub ImportMonth(ByVal WageSystemID As Integer, Optional ByVal AdvanceInFollowingMonth As Boolean = False, Optional ByVal StoreNo As Integer = 42)
+    Conv = TestEnv.Start(StoreNo)
+    Dim ZipFolder As String = StoreFiles.WriteZip(Path.Combine(Path.GetTempPath(), "GarriZaWage_" & Guid.NewGuid().ToString("N")), StoreNo, 2024, 3)
     ExportFolder = Path.Combine(Path.GetDirectoryName(ZipFolder), "Lohn")
     Directory.CreateDirectory(ExportFolder)
     With Conv.GeneralProperties
@@ -332,6 +332,77 @@ Public Class WageTests
       Assert.Equal({"1001 01.03.", "1001 02.03.", "1001 03.03."}, FromDialog(Of frmStore_P_File, String())(AddressOf TimeSheetRows, Click))
       Assert.Empty(TestEnv.ShownNumbers())
     End If
+  End Sub
+
+  ' The grid's menu on the new row, a row without clock data, holds only its notice; a click on it does nothing.
+  <Fact>
+  Public Sub GridMenuOfTheNewRow_ClickOnItsNotice_DoesNothing()
+    ImportMonth(Lodas)
+    OpenWageData()
+    CreateBookings()
+    Frm.DataGridview1.GetType().GetMethod("OnCellMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+      Invoke(Frm.DataGridview1, {New DataGridViewCellMouseEventArgs(0, Frm.DataGridview1.NewRowIndex, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 1, 1, 0))})
+    Dim Menu As ContextMenuStrip = Frm.DataGridview1.ContextMenuStrip
+    Dim Notice As ToolStripItem = Assert.Single(Menu.Items.Cast(Of ToolStripItem))
+    TestEnv.AnswerAll()
+    Menu.GetType().GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Menu, {New ToolStripItemClickedEventArgs(Notice)})
+    Assert.Empty(TestEnv.ShownNumbers())
+  End Sub
+
+  ' A cell of "Lohn - buchen" is checked by its column's rule when left: a cost center longer than Datev's eight
+  ' digits, a date outside the period 3/2024 and an emptied name are refused with their message.
+  <Theory>
+  <InlineData("CostCenter", "123456789", 343)>
+  <InlineData("Date", "15.03.2023", 203)>
+  <InlineData("Name", "", 202)>
+  Public Sub EditedCell_IsRefusedByItsColumnsRule(ByVal Column As String, ByVal Text As String, ByVal MessageNo As Integer)
+    ImportMonth(Lodas)
+    Conv.GeneralProperties.AccountingSystemID = 2
+    Conv.Store.Properties.StoreCostCenter = "300"
+    OpenWageData()
+    CreateBookings()
+    Dim Name As String = Frm.DataGridview1.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Name.EndsWith(Column)).Name
+    TestEnv.AnswerAll()
+    GridUser.Enter(Frm.DataGridview1, 0, Name, Text)
+    Assert.Equal({MessageNo}, TestEnv.ShownNumbers())
+  End Sub
+
+  ' Staff numbers "automatische Store-Nr.-Erkennung": the store's number, here of three digits, is taken off the
+  ' front of a longer staff number.
+  <Fact>
+  Public Sub PersNoExport_StoreNoExtraction_TakesOffAThreeDigitStoreNo()
+    ImportMonth(Lodas, StoreNo:=131)
+    For Each Row As DataRow In Conv.Stores_P_Files.Select("StaffNumber=1001")
+      Row("StaffNumber") = 131000017
+    Next
+    Conv.Store.ToshibaTec.Wage.WageProperties.PersNoMappingModeID = ToshibaTecWage.PersNoMappingModeValues.PersNoStoreAutoExtract
+    With Conv.Store.ToshibaTec.Wage.Coworker
+      .SelectCoworker(131000017, False)
+      Assert.Equal(17, .PersNoExport())
+    End With
+  End Sub
+
+  ' The time-sheet field lists of the template settings hold the fields that their own flag allows.
+  <Fact>
+  Public Sub TimeSheetFieldLists_HoldTheFieldsOfTheirFlag()
+    Conv = TestEnv.Start(42)
+    Dim Names = Function(View As DataView) View.Cast(Of DataRowView).Select(Function(v) v("FieldShortName").ToString).ToArray()
+    Assert.Equal(Conv.P_FileFields.Where(Function(f) f.SecondFactorAllowed).Select(Function(f) f.FieldShortName), Names(Conv.Store.ToshibaTec.Wage.P_FileFieldsSecondFactorAllowed))
+    Assert.Equal(Conv.P_FileFields.Where(Function(f) f.ChangeHoursInDaysAllowed).Select(Function(f) f.FieldShortName), Names(Conv.Store.ToshibaTec.Wage.P_FileFieldsChangeHoursToDaysAllowed))
+  End Sub
+
+  ' "Abrechnungsinformationen geringfg. Besch." of a person who entered in March of an earlier year and leaves in
+  ' the period 3/2024: only the exit is remarked.
+  <Fact>
+  Public Sub LowWageWorkerInfo_EntryInTheSameMonthOfAnEarlierYear_RemarksOnlyTheExit()
+    Conv = TestEnv.Start(42)
+    Conv.Store.Properties.PeriodYear = 2024 : Conv.Store.Properties.PeriodMonth = 3
+    Dim Info As New Coworker.LowWageWorkerInfo With {.EntryDate = #3/15/2023#, .ExitDate = #3/10/2024#, .NotPayableDays = 21}
+    Using Dlg As New frmStoreLowWageWorkerInfo(Conv, 1003, "Neu, Nina", Info)
+      Dlg.Show()
+      Application.DoEvents()
+      Assert.StartsWith("Der Austritt des Mitarbeiters erfolgt am 10.03.2024", Dlg.lblRemarks.Text)
+    End Using
   End Sub
 
   ' "Protokoll anzeigen" (btnShowProtoCol): the protocol of the bookings just created in frmStoreWageDataProtoCol.
